@@ -933,6 +933,14 @@ Module ES
     End Function
 
     ''' <summary>
+    ''' The folder the export for version 5 (Update5) is written to: the program folder, without a
+    ''' trailing backslash, since the caller appends "\" and the file name.
+    ''' </summary>
+    Public Function ES5DirectoryPath() As String
+        Return My.Application.Info.DirectoryPath
+    End Function
+
+    ''' <summary>
     ''' The result always ends with a backslash, so callers append names directly.
     ''' </summary>
     Public Function RealDirectoryPath() As String

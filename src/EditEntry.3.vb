@@ -55,6 +55,51 @@ Partial Public Class EditEntry
         End If
     End Sub
 
+    Private Sub MultimediaOpsEditPicture()
+        Dim NewLink As String
+        If PicturesThumbnails.SelectedItems.Count > 0 Then
+            ' InputBox returns "" on Cancel, so an empty link leaves the picture as it was. The Tag
+            ' is kept, so a picture with a Multimedia row still saves to that row.
+            NewLink = InputBox(MainWindow.TranslateLine("TextLink"), "LanveLin: " & MainWindow.TranslateLine("TextEdit"), PicturesThumbnails.SelectedItems(0).Text)
+            If NewLink <> "" Then
+                ' A link already in Multimedia (the unchanged one, too) is not taken again.
+                If MultimediaFileExists(NewLink) = False Then
+                    PicturesThumbnails.SelectedItems(0).Text = NewLink
+                    PicturesThumbnails.SelectedItems(0).ToolTipText = NewLink
+                End If
+                PicturesThumbnails.SelectedItems(0).SubItems(1).Text = InputBox(MainWindow.TranslateLine("TextDescription"), "LanveLin: " & MainWindow.TranslateLine("TextEdit"), PicturesThumbnails.SelectedItems(0).SubItems(1).Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub MultimediaOpsDeletePicture()
+        If PicturesThumbnails.SelectedItems.Count > 0 Then
+            ' A loaded picture's Tag holds its Multimedia ID. The ID is queued, and the row is
+            ' deleted when the entry is saved; a new picture (Tag "") only leaves the list.
+            If PicturesThumbnails.SelectedItems(0).Tag.ToString <> "" Then
+                MultimediaToDeleteListbox.Items.Add(PicturesThumbnails.SelectedItems(0).Tag.ToString)
+            End If
+            PicturesThumbnails.SelectedItems(0).Remove()
+        End If
+    End Sub
+
+    Private Sub MultimediaOpsAddOnlinePicture()
+        ' A dragged link is already in the box, so the dialog is shown only when no link came
+        ' from a drag.
+        If URLFromDrag = False Then
+            AddOnline.ClearAll()
+            If AddOnline.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
+        End If
+        If AddOnline.AddPictureURLTextBox.Text <> "" And MultimediaFileExists(AddOnline.AddPictureURLTextBox.Text) = False Then
+            PicturesThumbnails.Items.Add(AddOnline.AddPictureURLTextBox.Text)
+            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).ToolTipText = AddOnline.AddPictureURLTextBox.Text
+            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).SubItems.Add("")
+            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).Tag = ""
+        End If
+    End Sub
+
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()

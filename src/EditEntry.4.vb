@@ -136,6 +136,22 @@ Partial Public Class EditEntry
         End If
     End Sub
 
+    Private Sub MultimediaOpsAddOnlineMusic()
+        ' A dragged link is already in the box; otherwise the link is asked for.
+        If URLFromDrag = False Then
+            AddOnline.ClearAll()
+            If AddOnline.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
+        End If
+        If AddOnline.AddMusicURLTextBox.Text <> "" And MultimediaFileExists(AddOnline.AddMusicURLTextBox.Text) = False Then
+            AddMusicText.Items.Add(AddOnline.AddMusicURLTextBox.Text)
+            AddMusicText.Items(AddMusicText.Items.Count - 1).ToolTipText = AddOnline.AddMusicURLTextBox.Text
+            AddMusicText.Items(AddMusicText.Items.Count - 1).SubItems.Add("")
+            AddMusicText.Items(AddMusicText.Items.Count - 1).Tag = ""
+        End If
+    End Sub
+
     Private Sub MultimediaOpsAddVideo()
         Dim myStream As IO.Stream
         myStream = Nothing
@@ -172,6 +188,30 @@ Partial Public Class EditEntry
                 End If
             End Try
             Me.Cursor = Cursors.Default
+        End If
+    End Sub
+
+    Private Sub MultimediaOpsAddYTVideo()
+        Dim Link As String
+        If URLFromDrag = False Then
+            AddOnline.ClearAll()
+            If AddOnline.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
+        End If
+        ' The stored link is what the players hand to the Flash control, so a YouTube watch page
+        ' is kept in its /v/ form. Other links give "" there and are kept as they are.
+        Link = YouTubeVideoNameDecode(AddOnline.AddVideoURLTextBox.Text)
+        If Link = "" Then
+            Link = AddOnline.AddVideoURLTextBox.Text
+        End If
+        If Link <> "" And MultimediaFileExists(Link) = False Then
+            AddVideoText.Items.Add(Link)
+            AddVideoText.Items(AddVideoText.Items.Count - 1).ToolTipText = Link
+            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
+            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
+            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
+            AddVideoText.Items(AddVideoText.Items.Count - 1).Tag = ""
         End If
     End Sub
 

@@ -238,6 +238,7 @@ Partial Public Class MainWindow
                             tmpEntryRow.SetPointsNull()
                         End If
                         reader.MoveToAttribute("ArtistID")
+                        tmpString = ""
                         ' Each listed package ID is looked up in column 2 and replaced by the
                         ' database ID from column 3. The results are joined with commas. For
                         ' example, package IDs mapped to 41 and 42 give "41,42". An ID that is not
@@ -256,6 +257,7 @@ Partial Public Class MainWindow
                         Next
                         tmpEntryRow.ArtistID = tmpString
                         reader.MoveToAttribute("ComposerID")
+                        tmpString = ""
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
                             For j As Integer = 0 To Package.ArtistsListView.Items.Count - 1
                                 If Package.ArtistsListView.Items(j).SubItems(2).Text = GetSyntelestisID(reader.Value, i) Then
@@ -270,6 +272,7 @@ Partial Public Class MainWindow
                         Next
                         tmpEntryRow.ComposerID = tmpString
                         reader.MoveToAttribute("LyricistID")
+                        tmpString = ""
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
                             For j As Integer = 0 To Package.ArtistsListView.Items.Count - 1
                                 If Package.ArtistsListView.Items(j).SubItems(2).Text = GetSyntelestisID(reader.Value, i) Then
@@ -412,6 +415,81 @@ Partial Public Class MainWindow
             Return ""
         End Try
     End Function
+
+    ''' <summary>
+    ''' Writes the contest of one year as a package, esc&lt;year&gt;.es4 in the program folder, in
+    ''' the form ReadPackage reads: the Contest, then every Artist its entries name (composers and
+    ''' lyricists too) with their database IDs, then its Entry elements. Every attribute is
+    ''' written, "" standing for a null column. The Package window shows the progress, and its
+    ''' button selects the file once it is written.
+    ''' </summary>
+    Public Sub WritePackage(ByVal WhatYear As String)
+        Dim ContestRow As ContestsDataSet.ContestsRow = ContestsDataSet.Contests.FindByYear(CShort(WhatYear))
+        Dim EntriesView As New DataView(ContestsDataSet.MainEntries)
+        Dim ArtistIDs As New List(Of String)
+        Dim PackageFile As String = RealDirectoryPath() & "esc" & WhatYear & ".es4"
+
+        Package.Show()
+        Package.ProgressListBox.Items.Clear()
+        Package.ProgressListBox.Items.Add(TranslateLine("TextCreateUpdate") & ": " & WhatYear)
+        EntriesView.RowFilter = "Year = '" & WhatYear & "'"
+        EntriesView.Sort = "ID"
+        For Each EntryView As DataRowView In EntriesView
+            For Each Column As String In {"ArtistID", "ComposerID", "LyricistID"}
+                If Not IsDBNull(EntryView(Column)) Then
+                    For Each ID As String In Split(CStr(EntryView(Column)), ",")
+                        If ID <> "" And Not ArtistIDs.Contains(ID) Then ArtistIDs.Add(ID)
+                    Next
+                End If
+            Next
+        Next
+
+        ' UTF-16, as the program's other XML files.
+        Dim Writer As New XmlTextWriter(PackageFile, New System.Text.UnicodeEncoding())
+        Writer.Formatting = Formatting.Indented
+        Writer.Indentation = 3
+        Writer.WriteStartDocument()
+        Writer.WriteStartElement("Package")
+        Writer.WriteStartElement("Contest")
+        Writer.WriteAttributeString("Year", WhatYear)
+        Writer.WriteAttributeString("City", If(ContestRow.IsCityNull, "", ContestRow.City))
+        ' The "MM/dd/yyyy" pattern ReadPackage parses, in the same culture.
+        Writer.WriteAttributeString("Semifinal", If(ContestRow.IsSemifinal_DateNull, "", Format(ContestRow.Semifinal_Date, "MM/dd/yyyy")))
+        Writer.WriteAttributeString("Final", If(ContestRow.IsFinal_DateNull, "", Format(ContestRow.Final_Date, "MM/dd/yyyy")))
+        Writer.WriteAttributeString("Venue", If(ContestRow.IsVenueNull, "", ContestRow.Venue))
+        Writer.WriteAttributeString("Presenters", If(ContestRow.IsPresentersNull, "", ContestRow.Presenters))
+        Writer.WriteAttributeString("Final_Act", If(ContestRow.IsFinal_ActNull, "", ContestRow.Final_Act))
+        Writer.WriteEndElement()
+
+        For Each ID As String In ArtistIDs
+            Dim Artist As ContestsDataSet.ArtistsRow = ContestsDataSet.Artists.FindByID(CInt(ID))
+            If Artist IsNot Nothing Then
+                Writer.WriteStartElement("Artist")
+                Writer.WriteAttributeString("Last_Name", If(Artist.IsLast_NameNull, "", Artist.Last_Name))
+                Writer.WriteAttributeString("First_Name", If(Artist.IsFirst_NameNull, "", Artist.First_Name))
+                Writer.WriteAttributeString("ID", ID)
+                Writer.WriteEndElement()
+            End If
+        Next
+        Package.ProgressListBox.Items.Add(TranslateLine("TextArtists") & ": " & ArtistIDs.Count)
+
+        ' Package attribute and MainEntries column of each Entry attribute, in ReadPackage's order.
+        Dim EntryAttributes As String(,) = {{"Year", "Year"}, {"Position", "Position"}, {"Country", "Country"}, {"Title", "SongTitle"}, {"Points", "Points"}, {"ArtistID", "ArtistID"}, {"ComposerID", "ComposerID"}, {"LyricistID", "LyricistID"}, {"SemiFinalNumber", "Picture 1"}, {"PositionSemiFinal", "PositionSemiFinal"}, {"PointsSemiFinal", "PointsSemiFinal"}, {"PlaceAppearSemiFinal", "PlaceAppearSemi"}, {"PlaceAppearFinal", "PlaceAppearFinal"}}
+        For Each EntryView As DataRowView In EntriesView
+            Writer.WriteStartElement("Entry")
+            For i As Integer = 0 To EntryAttributes.GetUpperBound(0)
+                Writer.WriteAttributeString(EntryAttributes(i, 0), EntryView(EntryAttributes(i, 1)).ToString)
+            Next
+            Writer.WriteEndElement()
+        Next
+        Package.ProgressListBox.Items.Add(TranslateLine("TextEntries") & ": " & EntriesView.Count)
+
+        Writer.WriteEndElement()
+        Writer.Close()
+        Package.ProgressListBox.Items.Add(TranslateLine("TextOperationSucceed"))
+        Package.FilenameLabel.Text = PackageFile
+        Package.Button2.Enabled = True
+    End Sub
 
     Private Sub PackageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' This needs a selected contest. With no selection, SelectedItems(0) raises an error.

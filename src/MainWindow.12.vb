@@ -30,6 +30,42 @@ Partial Public Class MainWindow
         WIN_ARROW_DOWN = &H200
         WIN_ARROW_UP = &H400
     End Enum
+    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByRef lParam As LVCOLUMN) As IntPtr
+    Private Const LVM_GETCOLUMN As Integer = &H1000 + 95
+    Private Const LVM_SETCOLUMN As Integer = &H1000 + 96
+    Private Const LVCF_FMT As Integer = &H1
+    Private Const LVCF_IMAGE As Integer = &H10
+    Private Const LVCFMT_IMAGE As Integer = &H800
+
+    ''' <summary>
+    ''' Shows a sort arrow, or the image ImageIndex of the list's own small image list, in a column
+    ''' header, clearing what the header showed before. The arrow is a flag of the native Windows
+    ''' column header, so elsewhere the headers stay plain.
+    ''' </summary>
+    Public Sub SetColumnHeaderImage(ByVal ListView As ListView, ByVal ColumnIndex As Integer, ByVal Align As HorizontalImageAlignment, ByVal ImageIndex As Integer, ByVal ShowImage As Boolean, ByVal ImgList As ImageList, ByVal Arrow As WindowsArrow)
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
+        If ImgList IsNot Nothing Then ListView.SmallImageList = ImgList
+        Dim Column As New LVCOLUMN
+        Column.mask = LVCF_FMT Or LVCF_IMAGE
+        SendMessage(ListView.Handle, LVM_GETCOLUMN, New IntPtr(ColumnIndex), Column)
+        Column.fmt = Column.fmt And Not (WindowsArrow.WIN_ARROW_UP Or WindowsArrow.WIN_ARROW_DOWN Or LVCFMT_IMAGE Or HorizontalImageAlignment.Right)
+        If ShowImage And ImageIndex >= 0 Then
+            Column.fmt = Column.fmt Or LVCFMT_IMAGE Or Align
+            Column.iImage = ImageIndex
+        ElseIf ShowImage Then
+            Column.fmt = Column.fmt Or Arrow
+        End If
+        SendMessage(ListView.Handle, LVM_SETCOLUMN, New IntPtr(ColumnIndex), Column)
+    End Sub
+
+    ''' <summary>
+    ''' Clears the sort arrows of every column header before a new one is shown.
+    ''' </summary>
+    Public Sub EraseSortArrows(ByVal ListView As ListView)
+        For ColumnIndex As Integer = 0 To ListView.Columns.Count - 1
+            SetColumnHeaderImage(ListView, ColumnIndex, HorizontalImageAlignment.Left, -1, False, Nothing, WindowsArrow.WIN_ARROW_UP)
+        Next
+    End Sub
 #End Region
 #End Region
 #Region "Context Menus"
@@ -175,5 +211,24 @@ End Class
             ' Swapping x and y reverses the ascending order.
             Return [String].Compare(CType(y, ListViewItem).SubItems(col).Text, CType(x, ListViewItem).SubItems(col).Text)
         End Function
+    End Class
+    ''' <summary>
+    ''' Sorts as ListViewItemComparerAsc3 does; the lists of EditLists, the search results and the
+    ''' points tables take it under this name.
+    ''' </summary>
+    Friend Class ListViewItemComparerAsc
+        Inherits ListViewItemComparerAsc3
+        Public Sub New(ByVal column As Integer)
+            MyBase.New(column)
+        End Sub
+    End Class
+    ''' <summary>
+    ''' Sorts as ListViewItemComparerDesc3 does, under the name the same callers use.
+    ''' </summary>
+    Friend Class ListViewItemComparerDesc
+        Inherits ListViewItemComparerDesc3
+        Public Sub New(ByVal column As Integer)
+            MyBase.New(column)
+        End Sub
     End Class
 #End Region

@@ -2,6 +2,18 @@ Imports System.IO
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
+    Public ContestPicture As System.Windows.Forms.PictureBox
+    Public TableAndMultimediaTab As System.Windows.Forms.TabControl
+    Public SemifinalsTab As System.Windows.Forms.TabControl
+    Public MultimediaButtons As System.Windows.Forms.ToolStrip
+    Public MultimediaButtonsPrint As System.Windows.Forms.ToolStripButton
+    Public MultimediaButtonsSep As System.Windows.Forms.ToolStripSeparator
+    Public MultimediaButtonsSep2 As System.Windows.Forms.ToolStripSeparator
+    Public MultimediaButtonsPics As System.Windows.Forms.ToolStripButton
+    Public MultimediaButtonsSound As System.Windows.Forms.ToolStripDropDownButton
+    Public MultimediaButtonsScoresheet As System.Windows.Forms.ToolStripDropDownButton
+    Public MultimediaPicturesImageList As System.Windows.Forms.ImageList
+
     ''' <summary>
     ''' Rebuilds the selected TabPanel2 page for one contest year: logo, title, details, entry
     ''' tables and the multimedia tab.
@@ -553,7 +565,7 @@ Partial Public Class MainWindow
             Else MultimediaButtonsPics.Enabled = True
             End If
             MultimediaButtonsPics.Tag = WhatYear
-            PicturesThumbList.Enabled = True
+            MultimediaPicturesThumbList.Enabled = True
         End If
 
         MultimediaFiltered.RowFilter = "Country = 'Contest' and ContestYear = '" & WhatYear & "' and Type = 'Music'"

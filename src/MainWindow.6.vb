@@ -84,7 +84,7 @@ Partial Public Class MainWindow
         Next CountriesRow
         Scoresheet.ScoresheetDataGrid.Columns(Scoresheet.ScoresheetDataGrid.ColumnCount - 1).Name = "Total"
         Dim ReadTextFile As Microsoft.VisualBasic.FileIO.TextFieldParser = _
-          New Microsoft.VisualBasic.FileIO.TextFieldParser(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt")
+          New Microsoft.VisualBasic.FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt"))
         Dim CurrentRow1 As String()
         Dim CurrentField1 As String
         Try
@@ -154,7 +154,7 @@ Partial Public Class MainWindow
         'Jury points
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt") Then
             Dim ReadTextFileJ As Microsoft.VisualBasic.FileIO.TextFieldParser = _
-            New Microsoft.VisualBasic.FileIO.TextFieldParser(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt")
+            New Microsoft.VisualBasic.FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt"))
             Dim CurrentRowJ As String()
             Dim CurrentFieldJ As String
             Try

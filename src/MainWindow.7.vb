@@ -1,6 +1,5 @@
 Imports System
 Imports System.Data
-Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports LanveLin.ES
@@ -96,7 +95,7 @@ Partial Public Class MainWindow
         ' Each file line fills one grid row from column 0 onward, including the name and Total
         ' cells. The file's row and field order must therefore match the row order above and the
         ' sorted column order.
-        Dim TFP As New FileIO.TextFieldParser(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt")
+        Dim TFP As New FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt"))
         Try
             TFP.TextFieldType = FileIO.FieldType.Delimited
             TFP.SetDelimiters(",")
@@ -169,7 +168,7 @@ Partial Public Class MainWindow
         ' after the televote list has already been built from them. Cells it does not reach keep
         ' their televote values.
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt") Then
-            Dim TFPj As New FileIO.TextFieldParser(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt")
+            Dim TFPj As New FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & "j.txt"))
             Try
                 TFPj.TextFieldType = FileIO.FieldType.Delimited
                 TFPj.SetDelimiters(",")

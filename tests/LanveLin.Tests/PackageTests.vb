@@ -1,0 +1,78 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports LanveLin.ContestsDataSetTableAdapters
+Imports Xunit
+
+Public Class PackageTests
+    Public Sub New()
+        TestDatabase.Reset()
+    End Sub
+
+    <Fact>
+    Public Sub APackageWrittenForAYearIsReadBackIntoAnotherDatabase()
+        Dim Data As New ContestsDataSet()
+        Data.Contests.AddContestsRow(2001, "Copenhagen", Nothing, New Date(2001, 5, 12), "Parken", "Two hosts", Nothing)
+        Data.Contests(0).SetSemifinal_DateNull()
+        Data.Contests(0).SetFinal_ActNull()
+        Data.Artists.AddArtistsRow("Lind", "Eva")
+        Data.Artists.AddArtistsRow("Berg", "Ole")
+        Data.Artists.AddArtistsRow("Holm", Nothing)
+        Call New ContestsTableAdapter().Update(Data.Contests)
+        Call New ArtistsTableAdapter().Update(Data.Artists)
+        Dim Entries As New ContestsDataSet()
+        AddEntry(Entries, "Sweden", "Song A", "1", "2,3", Nothing, 1, 180)
+        AddEntry(Entries, "Norway", "Song B", "2", Nothing, "3", 2, 150)
+        Call New MainEntriesTableAdapter().Update(Entries.MainEntries)
+
+        Dim Main As MainWindow = TestProgram.Window()
+        Main.WritePackage("2001")
+        Dim PackageFile As String = LanveLin.ES.RealDirectoryPath() & "esc2001.es4"
+        Assert.Equal(PackageFile, Forms.Package.FilenameLabel.Text)
+        Assert.True(Forms.Package.Button2.Enabled)
+        Forms.Package.Close()
+
+        ' Another database, whose artists already hold other IDs.
+        TestDatabase.Reset()
+        Dim Other As New ContestsDataSet()
+        Other.Artists.AddArtistsRow("Berg", "Ole")
+        Other.Artists.AddArtistsRow("Aho", "Kai")
+        Call New ArtistsTableAdapter().Update(Other.Artists)
+        Main = TestProgram.Window()
+        Dim Messages = TestProgram.Answering(DialogResult.OK, Sub() Main.ReadPackage(PackageFile))
+        Assert.Single(Messages)
+
+        Dim Read As New ContestsDataSet()
+        Call New ContestsTableAdapter().Fill(Read.Contests)
+        Call New ArtistsTableAdapter().Fill(Read.Artists)
+        Call New CountriesTableAdapter().Fill(Read.Countries)
+        Call New MainEntriesTableAdapter().Fill(Read.MainEntries)
+        Assert.Equal("Copenhagen", Read.Contests.FindByYear(2001).City)
+        Assert.Equal(New Date(2001, 5, 12), Read.Contests.FindByYear(2001).Final_Date)
+        Assert.True(Read.Contests.FindByYear(2001).IsSemifinal_DateNull)
+        Assert.Equal(2, Read.Countries.Count)
+        Dim Names = Function(IDs As String) String.Join(",", IDs.Split(","c).Where(Function(i) i <> "").Select(Function(i) Read.Artists.FindByID(CInt(i)).Last_Name))
+        Dim Sweden = Read.MainEntries.Single(Function(r) r.Country = "Sweden")
+        Dim Norway = Read.MainEntries.Single(Function(r) r.Country = "Norway")
+        Assert.Equal("Lind", Names(Sweden.ArtistID))
+        Assert.Equal("Berg,Holm", Names(Sweden.ComposerID))
+        Assert.Equal("", Names(Sweden.LyricistID))
+        Assert.Equal("Berg", Names(Norway.ArtistID))
+        Assert.Equal("", Names(Norway.ComposerID))
+        Assert.Equal("Holm", Names(Norway.LyricistID))
+        Assert.Equal(CShort(180), Sweden.Points)
+        Assert.Equal(4, Read.Artists.Count)
+    End Sub
+
+    Private Sub AddEntry(ByVal Data As ContestsDataSet, ByVal Country As String, ByVal Title As String, ByVal Artists As String, ByVal Composers As String, ByVal Lyricists As String, ByVal Position As Byte, ByVal Points As Short)
+        Dim Entry = Data.MainEntries.NewMainEntriesRow()
+        Entry.Year = 2001
+        Entry.Country = Country
+        Entry.SongTitle = Title
+        Entry.ArtistID = Artists
+        If Composers IsNot Nothing Then Entry.ComposerID = Composers
+        If Lyricists IsNot Nothing Then Entry.LyricistID = Lyricists
+        Entry.Position = Position
+        Entry.Points = Points
+        Data.MainEntries.AddMainEntriesRow(Entry)
+    End Sub
+End Class
