@@ -138,7 +138,7 @@ Module ES
     ''' </summary>
     Public Function GetString(ByVal Section As String, ByVal Key As String, ByVal strFileName As String, _
                            ByVal [Default] As String, Optional ByRef iniDirPathName As String = "") As String
-        Dim RetVal As String
+        Dim RetVal As String = ""
         Dim Ret As Integer
         Dim Temp As New System.Text.StringBuilder(256)
         If iniDirPathName = "" Then iniDirPathName = My.Application.Info.DirectoryPath
@@ -151,7 +151,7 @@ Module ES
         Dim INIFile As String = iniDirPathName & "\" & strFileName
         Ret = GetPrivateProfileString(Section, Key, [Default], Temp, Temp.Capacity, INIFile)
         ' When nothing is copied (an empty value, or a missing key with an empty default), RetVal
-        ' stays Nothing.
+        ' stays "", so the value can be written back as it is.
         If (Ret > 0) Then RetVal = Left(Temp.ToString, Ret)
         Return RetVal
     End Function

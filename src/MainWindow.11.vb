@@ -139,7 +139,7 @@ Partial Public Class MainWindow
     End Sub
 
 
-    Private Sub NextContestTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NextContestTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextContestTimer.Tick
         ' The label Tag selects the translated prefix. The text is rebuilt from that prefix each
         ' tick so the countdown is not appended twice.
         Select Case NextContestToolStripLabel.Tag

@@ -4,8 +4,14 @@ Imports LanveLin.ContestsDataSetTableAdapters
 Imports Xunit
 
 Public Class PackageTests
+    Implements IDisposable
+
     Public Sub New()
         TestDatabase.Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestProgram.CloseAll()
     End Sub
 
     <Fact>
@@ -19,12 +25,10 @@ Public Class PackageTests
         Data.Artists.AddArtistsRow("Holm", Nothing)
         Call New ContestsTableAdapter().Update(Data.Contests)
         Call New ArtistsTableAdapter().Update(Data.Artists)
-        Dim Entries As New ContestsDataSet()
-        AddEntry(Entries, "Sweden", "Song A", "1", "2,3", Nothing, 1, 180)
-        AddEntry(Entries, "Norway", "Song B", "2", Nothing, "3", 2, 150)
-        Call New MainEntriesTableAdapter().Update(Entries.MainEntries)
+        TestDatabase.AddEntry(2001, "Sweden", "Song A", "1", 1, 180, "2,3")
+        TestDatabase.AddEntry(2001, "Norway", "Song B", "2", 2, 150, Nothing, "3")
 
-        Dim Main As MainWindow = TestProgram.Window()
+        Dim Main As MainWindow = TestProgram.Start()
         Main.WritePackage("2001")
         Dim PackageFile As String = LanveLin.ES.RealDirectoryPath() & "esc2001.es4"
         Assert.Equal(PackageFile, Forms.Package.FilenameLabel.Text)
@@ -37,7 +41,8 @@ Public Class PackageTests
         Other.Artists.AddArtistsRow("Berg", "Ole")
         Other.Artists.AddArtistsRow("Aho", "Kai")
         Call New ArtistsTableAdapter().Update(Other.Artists)
-        Main = TestProgram.Window()
+        Main.Close()
+        Main = TestProgram.Start()
         Dim Messages = TestProgram.Answering(DialogResult.OK, Sub() Main.ReadPackage(PackageFile))
         Assert.Single(Messages)
 
@@ -61,18 +66,5 @@ Public Class PackageTests
         Assert.Equal("Holm", Names(Norway.LyricistID))
         Assert.Equal(CShort(180), Sweden.Points)
         Assert.Equal(4, Read.Artists.Count)
-    End Sub
-
-    Private Sub AddEntry(ByVal Data As ContestsDataSet, ByVal Country As String, ByVal Title As String, ByVal Artists As String, ByVal Composers As String, ByVal Lyricists As String, ByVal Position As Byte, ByVal Points As Short)
-        Dim Entry = Data.MainEntries.NewMainEntriesRow()
-        Entry.Year = 2001
-        Entry.Country = Country
-        Entry.SongTitle = Title
-        Entry.ArtistID = Artists
-        If Composers IsNot Nothing Then Entry.ComposerID = Composers
-        If Lyricists IsNot Nothing Then Entry.LyricistID = Lyricists
-        Entry.Position = Position
-        Entry.Points = Points
-        Data.MainEntries.AddMainEntriesRow(Entry)
     End Sub
 End Class

@@ -12,31 +12,26 @@ Friend Module TestProgram
     End Property
 
     ''' <summary>
-    ''' The program's main window with its data set, binding sources and table adapters, filled
-    ''' from the test database.
+    ''' Starts the program's main window on the test database, as My.Application starts it, with
+    ''' no update check.
     ''' </summary>
-    Friend Function Window() As MainWindow
+    Friend Function Start() As MainWindow
+        LanveLin.ES.WriteINI("Internal", "CheckOnStartup", "0", "settings.ini")
         Dim Main As MainWindow = Forms.MainWindow
-        If Main.ContestsDataSet Is Nothing Then
-            Main.ContestsDataSet = New ContestsDataSet()
-            Main.ContestsTableAdapter = New ContestsDataSetTableAdapters.ContestsTableAdapter()
-            Main.ArtistsTableAdapter = New ContestsDataSetTableAdapters.ArtistsTableAdapter()
-            Main.CountriesTableAdapter = New ContestsDataSetTableAdapters.CountriesTableAdapter()
-            Main.MainEntriesTableAdapter = New ContestsDataSetTableAdapters.MainEntriesTableAdapter()
-            Main.MultimediaTableAdapter = New ContestsDataSetTableAdapters.MultimediaTableAdapter()
-            Main.ContestsBindingSource = New BindingSource(Main.ContestsDataSet, "Contests")
-            Main.ArtistsBindingSource = New BindingSource(Main.ContestsDataSet, "Artists")
-            Main.CountriesBindingSource = New BindingSource(Main.ContestsDataSet, "Countries")
-            Main.MainEntriesBindingSource = New BindingSource(Main.ContestsDataSet, "MainEntries")
-            Main.MultimediaBindingSource = New BindingSource(Main.ContestsDataSet, "Multimedia")
-        End If
-        Main.ContestsTableAdapter.Fill(Main.ContestsDataSet.Contests)
-        Main.ArtistsTableAdapter.Fill(Main.ContestsDataSet.Artists)
-        Main.CountriesTableAdapter.Fill(Main.ContestsDataSet.Countries)
-        Main.MainEntriesTableAdapter.Fill(Main.ContestsDataSet.MainEntries)
-        Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
+        Main.Show()
+        Application.DoEvents()
         Return Main
     End Function
+
+    ''' <summary>
+    ''' Closes every window the test left open.
+    ''' </summary>
+    Public Sub CloseAll()
+        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Open.Close()
+        Next
+        Application.DoEvents()
+    End Sub
 
     ''' <summary>
     ''' Answers every message box that opens while the action runs, and returns their texts.
