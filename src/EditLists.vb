@@ -118,15 +118,15 @@ Public Class EditLists
                     artist.FirstName = MainWindow.ContestsDataSet.Artists.Rows(counter).Item(2).ToString
 
                     ' ArtistID, ComposerID and LyricistID hold comma-separated ID lists (merge
-                    ' splits them on commas), so a LIKE filter counts the entries whose list text
-                    ' contains this ID.
-                    myView.RowFilter = "ArtistID Like '%" & MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString & "%'"
+                    ' splits them on commas), so the filter counts the entries whose list holds
+                    ' this ID as one of its items.
+                    myView.RowFilter = IDFilter("ArtistID", MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString)
                     artist.AsArtist = myView.Count
 
-                    myView.RowFilter = "ComposerID Like '%" & MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString & "%'"
+                    myView.RowFilter = IDFilter("ComposerID", MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString)
                     artist.AsComposer = myView.Count
 
-                    myView.RowFilter = "LyricistID Like '%" & MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString & "%'"
+                    myView.RowFilter = IDFilter("LyricistID", MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString)
                     artist.AsLyricist = myView.Count
 
                     artist.ID = CInt(MainWindow.ContestsDataSet.Artists.Rows(counter).Item(0).ToString)
@@ -374,9 +374,9 @@ Public Class EditLists
                 Dim lyricistIDarray() As String
 
                 For a = 1 To ListViewType.SelectedItems.Count - 1
-                    ' The three patterns match the ID as the whole field, or followed by a comma,
-                    ' or preceded by a comma, so the list "3,7,12" is found for 7.
-                    myView.RowFilter = "ArtistID = '" & ListViewType.SelectedItems(a).SubItems(5).Text & "' or ArtistID Like '*" & ListViewType.SelectedItems(a).SubItems(5).Text & ",*' or ArtistID Like '*," & ListViewType.SelectedItems(a).SubItems(5).Text & "*'"
+                    ' The filter finds the lists that hold the ID as one of their items, so the
+                    ' list "3,7,12" is found for 7 and "17,3" is not.
+                    myView.RowFilter = IDFilter("ArtistID", ListViewType.SelectedItems(a).SubItems(5).Text)
                     ' The loop relies on each edited row dropping out of the filter once EndEdit
                     ' commits it; otherwise myView(0) would keep returning the same row.
                     Do While myView.Count > 0
@@ -401,7 +401,7 @@ Public Class EditLists
                     ' Cleared before the composer pass so that it does not start with the artist
                     ' pass's text.
                     newstring = ""
-                    myView.RowFilter = "ComposerID = '" & ListViewType.SelectedItems(a).SubItems(5).Text & "' or ComposerID Like '*" & ListViewType.SelectedItems(a).SubItems(5).Text & ",*' or ComposerID Like '*," & ListViewType.SelectedItems(a).SubItems(5).Text & "*'"
+                    myView.RowFilter = IDFilter("ComposerID", ListViewType.SelectedItems(a).SubItems(5).Text)
                     Do While myView.Count > 0
                         composerIDarray = Split(CStr(myView(0).Item(8)), ",")
                         For b = 0 To composerIDarray.Count - 1
@@ -419,7 +419,7 @@ Public Class EditLists
                     Loop
 
                     newstring = ""
-                    myView.RowFilter = "LyricistID = '" & ListViewType.SelectedItems(a).SubItems(5).Text & "' or LyricistID Like '*" & ListViewType.SelectedItems(a).SubItems(5).Text & ",*' or LyricistID Like '*," & ListViewType.SelectedItems(a).SubItems(5).Text & "*'"
+                    myView.RowFilter = IDFilter("LyricistID", ListViewType.SelectedItems(a).SubItems(5).Text)
                     Do While myView.Count > 0
                         lyricistIDarray = Split(CStr(myView(0).Item(9)), ",")
                         For b = 0 To lyricistIDarray.Count - 1
@@ -505,6 +505,14 @@ Public Class EditLists
 #End Region
 
 #Region "functions"
+    ''' <summary>
+    ''' A row filter for the entries whose comma-separated ID list in Column holds ID as one of its
+    ''' items: the whole list, its first, a middle or its last item.
+    ''' </summary>
+    Private Function IDFilter(ByVal Column As String, ByVal ID As String) As String
+        Return Column & " = '" & ID & "' or " & Column & " Like '" & ID & ",*' or " & Column & " Like '*," & ID & ",*' or " & Column & " Like '*," & ID & "'"
+    End Function
+
     Private Sub FillLang()
         Me.Text = MainWindow.TranslateLine("TextViewCountriesParticipations")
         ToolStripButton1.ToolTipText = MainWindow.TranslateLine("TextEdit")

@@ -2,7 +2,7 @@ Public Class EditOnlyNames
     Dim IDNo As Integer
     Dim IndexNo As Integer
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+    Friend Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' The mode is decided only by which panel is visible, so every Display or Create method
         ' must set panel visibility before OK can be pressed.
         If OnlyNamesPanel.Visible Then ' user edits Only Names

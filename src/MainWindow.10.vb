@@ -491,7 +491,7 @@ Partial Public Class MainWindow
         Package.Button2.Enabled = True
     End Sub
 
-    Private Sub PackageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PackageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PackageToolStripMenuItem.Click
         ' This needs a selected contest. With no selection, SelectedItems(0) raises an error.
         WritePackage(ContestsListView.SelectedItems(0).Text)
     End Sub
@@ -504,7 +504,7 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub DonationMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DonationMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonationMenuItem.Click
         Try
             If MsgBox(TranslateLine("TextDonationMessage"), MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Donation Information") = MsgBoxResult.Yes Then
                 System.Diagnostics.Process.Start("http://songs-app.example/")
@@ -514,16 +514,16 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub DataErrorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataErrorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataErrorToolStripMenuItem.Click
         ErrorReport.Show()
     End Sub
 
-    Private Sub ToolStripSearchText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripSearchText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSearchText.Click
         ' Selecting the whole text lets new typing replace the previous search.
         Me.ToolStripSearchText.SelectAll()
     End Sub
 
-    Private Sub EntryMenuMusic_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub EntryMenuMusic_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles EntryMenuMusic.DropDownItemClicked
         ' The Tag holds the country before "@" and the year after it. For example, "Sweden@2015"
         ' shows the lyrics for Sweden, 2015. A Tag without "@" has no second part, and the call
         ' below fails.

@@ -22,7 +22,7 @@ Partial Public Class MainWindow
     Friend WithEvents ContestMusicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContestVideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Private Sub EntryMenuVideo_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub EntryMenuVideo_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles EntryMenuVideo.DropDownItemClicked
         Dim SplitText As String()
         ' EntryMenuVideo.Tag must hold at least "title@artist", because SplitText(1) is read on
         ' both branches.
@@ -50,7 +50,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub FacebookToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FacebookToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacebookToolStripButton.Click
         Try
             Process.Start("http://www.facebook.com/ContestArchiveApp")
         Catch ex As Exception
@@ -58,7 +58,7 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub ImportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportToolStripMenuItem.Click
         ImportOpenFileDialog.Filter = "Update files (*.es4)|*.es4"
         ImportOpenFileDialog.RestoreDirectory = True
         ImportOpenFileDialog.AutoUpgradeEnabled = True
@@ -74,13 +74,13 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub UpdateLinksStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateLinksStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateLinksStripMenuItem.Click
         Cursor = Cursors.WaitCursor
         UpdateLinks.ShowDialog()
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ShowImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowImagesToolStripMenuItem.Click
         CountriesListView.View = View.LargeIcon
         ContestsListView.View = View.LargeIcon
 
@@ -93,7 +93,7 @@ Partial Public Class MainWindow
         WriteINI("Internal", "LeftView", CInt(LeftViewAsDetails), "settings.ini", "")
     End Sub
 
-    Private Sub ShowDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowDetailsToolStripMenuItem.Click
         CountriesListView.View = View.Details
         ContestsListView.View = View.Details
 
@@ -104,7 +104,7 @@ Partial Public Class MainWindow
         WriteINI("Internal", "LeftView", CInt(LeftViewAsDetails), "settings.ini", "")
     End Sub
 
-    Private Sub FAQToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FAQToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FAQToolStripMenuItem.Click
         Try
             Process.Start("http://www.contest-archive.example/FAQ.php")
         Catch ex As Exception
@@ -112,11 +112,11 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub LinksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinksToolStripMenuItem.Click
         'Do nothing
     End Sub
 
-    Private Sub LinksToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub LinksToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LinksToolStripMenuItem.DropDownItemClicked
         ' Items with an empty Tag are ignored, so only entries carrying a link can launch a
         ' process.
         If e.ClickedItem.Tag <> "" Then
@@ -128,11 +128,11 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub TranslationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TranslationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TranslationToolStripMenuItem.Click
         'Do nothing
     End Sub
 
-    Private Sub UpdatePackagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdatePackagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatePackagesToolStripMenuItem.Click
         Cursor = Cursors.WaitCursor
         UpdatePackagesList.ShowDialog()
         Cursor = Cursors.Default
@@ -191,7 +191,7 @@ Partial Public Class MainWindow
         Return TextSeconds
     End Function
 
-    Private Sub DownloadMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DownloadMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadMultimediaToolStripMenuItem.Click
         If MsgBox(TranslateLine("TextConfirmAddMultimedia"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
             ' Needs a selected contest; the context menu disables this item when nothing is
             ' selected.
@@ -200,7 +200,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub CreateYearMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CreateYearMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateYearMultimediaToolStripMenuItem.Click
         Dim Result As String = InputBox("Γράψε το έτος του διαγωνισμού που θέλεις να γίνει πακέτο.", "Έτος", Date.Now.Year)
         If Result = "" Then Exit Sub
 
@@ -253,7 +253,7 @@ Partial Public Class MainWindow
         MsgBox(EntriesFound & " διαδικτυακά αρχεία πολυμέσων έχουν προστεθεί στο αρχείο.", MsgBoxStyle.Information, "Διαδικασία επιτυχής")
     End Sub
 
-    Private Sub FiltersToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub FiltersToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles FiltersToolStripMenuItem.DropDownItemClicked
         If e.ClickedItem.Tag <> "" Then
             Dim tmpArray As String()
             Try
@@ -271,7 +271,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub EditMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditMultimediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMultimediaToolStripMenuItem.Click
         ' The row index is captured before the dialogs run so the same row can be reselected after
         ' the page is rebuilt. This assumes the dialogs do not change the number of list items.
         Dim SelectedIndex As Integer = ContestsListView.SelectedItems(0).Index
@@ -282,7 +282,7 @@ Partial Public Class MainWindow
         ContestMultimedia.ShowDialog()
         ' The name editor is committed only after the multimedia dialog closes, so both edits are
         ' saved together.
-        EditOnlyNames.OK_Button.PerformClick()
+        EditOnlyNames.OK_Button_Click(EditOnlyNames.OK_Button, EventArgs.Empty)
 
         ' Tab 1 holds the contests list; it must be active before reselecting and scrolling to the
         ' item.
@@ -293,7 +293,7 @@ Partial Public Class MainWindow
     End Sub
 
 
-    Private Sub ContestsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContestsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContestsContextMenuStrip.Opening
         Dim ContestYearText As Integer = 0
 
         If ContestsListView.SelectedItems.Count = 0 Then

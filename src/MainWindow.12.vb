@@ -70,7 +70,7 @@ Partial Public Class MainWindow
 #End Region
 #Region "Context Menus"
 #Region "ContestListViewMenu"
-    Private Sub ContestPicsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ContestPicsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ContestPicsToolStripMenuItem.Click
         Dim MyView As New DataView(ContestsDataSet.Multimedia)
         Dim imageEx As System.IO.FileStream
         Dim imageItem As Image
@@ -139,7 +139,7 @@ Partial Public Class MainWindow
             End If
         End If
     End Sub
-    Private Sub ContestMusicToolStripMenuItem_DropDownItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub ContestMusicToolStripMenuItem_DropDownItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContestMusicToolStripMenuItem.DropDownItemClicked
         If IsURL(e.ClickedItem.Tag) Then
             Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
@@ -156,7 +156,7 @@ Partial Public Class MainWindow
             End If
         End If
     End Sub
-    Private Sub ContestVideosToolStripMenuItem_DropDownItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub ContestVideosToolStripMenuItem_DropDownItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContestVideosToolStripMenuItem.DropDownItemClicked
         Dim Res() As String
         If IsURL(e.ClickedItem.Tag.ToString) Then
             YoutubePlayer.Text = TranslateLine("TextShowingYTVideo") & " ESC (" & Val(ContestsListView.SelectedItems(0).Text) & ")"

@@ -88,7 +88,7 @@ Partial Public Class MainWindow
         MultimediaEditEntry_Click()
     End Sub
 
-    Private Sub PrintEntryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PrintEntryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
         PrintEntryLists(ListOfEntriesSemifinal, ListOfEntriesSemifinal2, ListOfEntriesFinal)
     End Sub
 
@@ -295,6 +295,11 @@ Partial Public Class MainWindow
         CheckUpdateMenuItem.Text = TranslateLine("TextCheckUpdate")
         DonationMenuItem.Text = TranslateLine("TextDonation")
         AboutToolStripMenuItem.Text = TranslateLine("TextAbout")
+        ' Each filter's Tag is "row filter|pictures|music|videos" as SearchByCriteria takes them.
+        FiltersToolStripMenuItem.DropDownItems.Clear()
+        For Each Filter As String() In {({"TextWinners", "Position = '1'|0|0|0"}), ({"TextWithPictures", "|2|0|0"}), ({"TextWithMusic", "|0|2|0"}), ({"TextWithVideo", "|0|0|2"}), ({"TextWithoutMultimedia", "|1|1|1"})}
+            FiltersToolStripMenuItem.DropDownItems.Add(TranslateLine(Filter(0))).Tag = Filter(1)
+        Next
 
         ToolStripEditContest.ToolTipText = TranslateLine("TextContestDetails")
         ToolStripEditCountry.ToolTipText = TranslateLine("TextCountries")

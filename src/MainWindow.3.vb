@@ -89,12 +89,12 @@ Partial Public Class MainWindow
             gr.Dispose()
         End If
     End Sub
-    Private Sub ContestsListView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ContestsListView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContestsListView.DoubleClick
         ' Val reads only the leading number of the text, and gives 0 when there is none.
         EditOnlyNames.DisplayContests(CInt(Val(ContestsListView.SelectedItems(0).Text)))
         EditOnlyNames.ShowDialog()
     End Sub
-    Private Sub ContestsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ContestsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContestsListView.SelectedIndexChanged
         ' A page is built for each selected contest in turn. When the selection is cleared, the
         ' loop runs zero times.
         For Each item As Integer In ContestsListView.SelectedIndices

@@ -238,7 +238,7 @@ Partial Public Class MainWindow
 #Region "Other Forms, Websites, Menu Items"
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteToolStripButton.Click
         Try
             ' A failure to start the browser shows a message instead of propagating.
             Process.Start("http://www.contestsite.example/Contact-Us.php")
@@ -248,7 +248,7 @@ Partial Public Class MainWindow
     End Sub
 
 
-    Private Sub EntryMenuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuOpen.Click
         Dim CurrentListButt As ListView
         If ListOfEntriesSemifinal.Focused = True Then
             CurrentListButt = ListOfEntriesSemifinal
@@ -273,7 +273,7 @@ Partial Public Class MainWindow
         Next
     End Sub
 
-    Private Sub EntryMenuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuEdit.Click
         Dim CurrentListButt As ListView
         If ListOfEntriesSemifinal.Focused = True Then
             CurrentListButt = ListOfEntriesSemifinal
@@ -307,7 +307,7 @@ Partial Public Class MainWindow
         Next
     End Sub
 
-    Private Sub EntryMenuOpenSame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuOpenSame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuOpenSame.Click
         Dim CurrentListButt As ListView
         If ListOfEntriesSemifinal.Focused = True Then
             CurrentListButt = ListOfEntriesSemifinal
@@ -330,13 +330,13 @@ Partial Public Class MainWindow
         Next
     End Sub
 
-    Private Sub EntryMenuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuPrint.Click
         ' Printing from the entry menu runs the same handler as the main print item.
         PrintToolStripMenuItem.PerformClick()
     End Sub
 
 
-    Private Sub WebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebsiteToolStripMenuItem.Click
         Try
             Process.Start("http://www.contestsite.example")
         Catch ex As Exception
@@ -352,7 +352,7 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, ToolStripAbout.Click
         Cursor = Cursors.WaitCursor
         About.ShowDialog()
         Cursor = Cursors.Default

@@ -4,8 +4,8 @@ Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
     Private SortAsc As Boolean
-    Private LanveLin3DataSet As LanveLin3DataSet
-    Private LanveLin3TableAdapter As LanveLin3DataSetTableAdapters.MainEntriesTableAdapter
+    Private LanveLin3DataSet As New LanveLin3DataSet
+    Private LanveLin3TableAdapter As New LanveLin3DataSetTableAdapters.MainEntriesTableAdapter
 
     Friend WithEvents TabPanel1 As System.Windows.Forms.TabControl
     Friend WithEvents ContestsBindingSource As System.Windows.Forms.BindingSource
@@ -21,7 +21,7 @@ Partial Public Class MainWindow
         LanveLin3TableAdapter.Fill(LanveLin3DataSet.MainEntries)
         Dim UnicodeEncoding As New UnicodeEncoding
         ' The file is written as UTF-16. The import reader detects this from the byte order mark.
-        Dim XMLDocument As New XmlTextWriter(RealDirectoryPath() & "\allentries.xml", UnicodeEncoding)
+        Dim XMLDocument As New XmlTextWriter(RealDirectoryPath() & "allentries.xml", UnicodeEncoding)
         Dim iSem As Integer
         XMLDocument.Formatting = Formatting.Indented
         XMLDocument.Indentation = 3
@@ -422,7 +422,7 @@ Partial Public Class MainWindow
             ContestEntriesSortAsc = SortAsc
         End If
     End Sub
-    Private Sub TranslationToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub TranslationToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles TranslationToolStripMenuItem.DropDownItemClicked
         ' Item 0 opens the translation editor. Every other item carries a language name in its
         ' Tag.
         If TranslationToolStripMenuItem.DropDownItems.IndexOf(e.ClickedItem) = 0 Then
@@ -440,7 +440,7 @@ Partial Public Class MainWindow
             CreateLanguageList()
         End If
     End Sub
-    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
         Dim SelectedLVIndex As Integer
         ' A contest must be selected, because SelectedItems(0) has no item otherwise.
         SelectedLVIndex = ContestsListView.SelectedItems(0).Index
@@ -453,12 +453,12 @@ Partial Public Class MainWindow
         ContestsListView.Items(SelectedLVIndex).Selected = True
         ContestsListView.Items(SelectedLVIndex).EnsureVisible()
     End Sub
-    Private Sub AddToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToolStripMenuItem.Click
         EditOnlyNames.CreateNewContest()
         EditOnlyNames.ShowDialog()
         TabPanel1.SelectedIndex = 1
     End Sub
-    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Dim SelectedLVIndex As Integer
         SelectedLVIndex = ContestsListView.SelectedItems(0).Index
         Call DeleteContest(ContestsListView.SelectedItems(0).Text)

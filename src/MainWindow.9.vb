@@ -79,7 +79,7 @@ Partial Public Class MainWindow
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub EntryMenuAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuAdd.Click
         'Adds a new entry manually
         Dim tabName As String
 
@@ -105,7 +105,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub EntryMenuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryMenuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuDelete.Click
         'Deletes an entry
         Dim item As Integer
         Dim ctrl As ListView
@@ -204,7 +204,7 @@ Partial Public Class MainWindow
         Return True
     End Function
 
-    Private Sub UpdateES3ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateES3ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateES3ToolStripMenuItem.Click
 
         'Update LanveLin 3.00 data
         Dim fd As OpenFileDialog = New OpenFileDialog()
@@ -218,7 +218,7 @@ Partial Public Class MainWindow
 
         If fd.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            If Strings.Right(LCase(fd.FileName), 15) <> "lanvelin.mdb" Then Return
+            If Strings.Right(LCase(fd.FileName), 12) <> "lanvelin.mdb" Then Return
             'Check whether the user has chosen the right file
             Try
                 FileOpen(1, fd.FileName, OpenMode.Input)

@@ -3,7 +3,7 @@ Partial Public Class MainWindow
 
 #Region "List of Countries"
 
-    Private Sub CountriesListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CountriesListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CountriesListView.SelectedIndexChanged
 
         Dim Item As Integer
         For Each Item In CountriesListView.SelectedIndices
@@ -15,7 +15,7 @@ Partial Public Class MainWindow
 
 #Region "TabPanel2"
 
-    Private Sub AddTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTabToolStripMenuItem.Click
         Dim MyTab2 As New TabPage
         TabPanel2.TabPages.Add(MyTab2)
         ' The page is added before the count is read, so the number matches the new count. With 2
@@ -25,7 +25,7 @@ Partial Public Class MainWindow
         TabPanel2.SelectedTab = MyTab2
     End Sub
 
-    Private Sub CloseAllTabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseAllTabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllTabsToolStripMenuItem.Click
         Dim MyTab1 As New TabPage
         ' After closing, a fresh "#1" tab is added, so TabPanel2 is never left without a page.
         If TabPanel2.TabPages.Count > 1 Then
@@ -40,7 +40,7 @@ Partial Public Class MainWindow
         TabPanel2.SelectedTab = MyTab1
     End Sub
 
-    Private Sub RemoveTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoveTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveTabToolStripMenuItem.Click
         Dim MyTab1 As New TabPage
         ' Removing the only tab replaces it with a fresh "#1" tab.
         If TabPanel2.TabPages.Count > 1 Then
@@ -126,7 +126,7 @@ Partial Public Class MainWindow
     End Sub
 
 
-    Private Sub TabPanel1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabPanel1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPanel1.SelectedIndexChanged
         Select Case TabPanel1.SelectedIndex
             Case 0
                 StatusStrip.Items(0).Text = TranslateLine("TextTotalCountries") & ": " & CStr(CountriesListView.Items.Count)
@@ -146,7 +146,7 @@ Partial Public Class MainWindow
 
 #Region "EntryTabPages"
 
-    Private Sub TabPanel2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TabPanel2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPanel2.DoubleClick
         Dim MyTab1 As New TabPage
         ' Double-clicking the tab strip closes the selected tab, the same way the remove command
         ' does.
@@ -160,7 +160,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub TabPanel2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TabPanel2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TabPanel2.SelectedIndexChanged
         RefreshSelectedTab()
     End Sub
 

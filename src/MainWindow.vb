@@ -46,6 +46,10 @@ Partial Public Class MainWindow
         FillLang()
         CreateLanguageList()
         RefreshLeftPanels()
+        ' The Links menu: the sites the program works with.
+        For Each Link As String In {"http://www.contestsite.example", "http://www.songcontestdata.example", "http://songs-app.example/Download-Languages.php", "http://www.facebook.com/ContestArchiveApp"}
+            LinksToolStripMenuItem.DropDownItems.Add(Link).Tag = Link
+        Next
 
         If ES.LeftViewAsDetails Then
             CountriesListView.View = View.Details

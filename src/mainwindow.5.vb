@@ -142,11 +142,11 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub CountryToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CountryToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountryToolStripMenuItem1.Click
         TabPanel1.SelectTab(0)
     End Sub
 
-    Private Sub ContestToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContestToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContestToolStripMenuItem1.Click
         TabPanel1.SelectTab(1)
     End Sub
 
@@ -440,22 +440,21 @@ Partial Public Class MainWindow
         TabPanel1.SelectTab(2)
 
         ListOfResults.ListViewItemSorter = New ListViewItemComparerAsc(1)
-        AddHandler ListOfResults.Click, AddressOf Me.ListOfResults_Click
         AddHandler ListOfResults.SelectedIndexChanged, AddressOf Me.ListOfResults_Click
         StatusStrip.Items(0).Text = TranslateLine("TextResults") & ": " & ListOfResults.Items.Count
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub SearchToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SearchToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchToolStripMenuItem2.Click
         Searching.ShowDialog()
     End Sub
 
-    Private Sub ToolStripSearchText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripSearchText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripSearchText.GotFocus
         ' Selecting all text lets a new search term replace the old one.
         ToolStripSearchText.SelectAll()
     End Sub
 
-    Private Sub ToolStripSearchText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ToolStripSearchText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripSearchText.KeyPress
         ' Only Enter starts the search. Other keys just edit the text.
         If e.KeyChar = ChrW(Keys.Return) Then
             SearchByText(ToolStripSearchText.Text)
@@ -470,7 +469,7 @@ Partial Public Class MainWindow
         TabPanel1.SelectTab(1)
     End Sub
 
-    Private Sub ArtistsToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ArtistsToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArtistsToolStripMenuItem1.Click, ToolStripEditArtist.Click
         Me.Cursor = Cursors.WaitCursor
         EditLists.ListType2.Text = TranslateLine("TextArtist")
         ' ListTypeHide gets the untranslated list name, and ListType2 the translated caption. The
@@ -490,7 +489,7 @@ Partial Public Class MainWindow
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub CountriesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CountriesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CountriesToolStripMenuItem.Click, ToolStripEditCountry.Click
         Me.Cursor = Cursors.WaitCursor
         EditLists.ListType2.Text = TranslateLine("TextCountries")
         EditLists.ListTypeHide.Text = "Countries"
@@ -508,14 +507,14 @@ Partial Public Class MainWindow
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ContestInfoToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ContestInfoToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContestInfoToolStripMenuItem1.Click, ToolStripEditContest.Click
         EditOnlyNames.DisplayContests(1956)
         If EditOnlyNames.ShowDialog() = DialogResult.OK Then
             RefreshSelectedTab()
         End If
     End Sub
 
-    Private Sub ToolStripFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripFilter.Click
         Searching.ShowDialog()
     End Sub
 

@@ -15,7 +15,7 @@ Public Class PackageTests
     End Sub
 
     <Fact>
-    Public Sub APackageWrittenForAYearIsReadBackIntoAnotherDatabase()
+    Public Sub AContestsPackageIsImportedIntoAnotherDatabase()
         Dim Data As New ContestsDataSet()
         Data.Contests.AddContestsRow(2001, "Copenhagen", Nothing, New Date(2001, 5, 12), "Parken", "Two hosts", Nothing)
         Data.Contests(0).SetSemifinal_DateNull()
@@ -28,23 +28,26 @@ Public Class PackageTests
         TestDatabase.AddEntry(2001, "Sweden", "Song A", "1", 1, 180, "2,3")
         TestDatabase.AddEntry(2001, "Norway", "Song B", "2", 2, 150, Nothing, "3")
 
+        ' Contest menu > Create package.
         Dim Main As MainWindow = TestProgram.Start()
-        Main.WritePackage("2001")
+        Main.ContestToolStripMenuItem1.PerformClick()
+        Main.ContestsListView.Items(0).Selected = True
+        Main.PackageToolStripMenuItem.PerformClick()
         Dim PackageFile As String = LanveLin.ES.RealDirectoryPath() & "esc2001.es4"
         Assert.Equal(PackageFile, Forms.Package.FilenameLabel.Text)
         Assert.True(Forms.Package.Button2.Enabled)
-        Forms.Package.Close()
+        Main.Close()
 
-        ' Another database, whose artists already hold other IDs.
+        ' File > Import, into another database whose artists already hold other IDs.
         TestDatabase.Reset()
         Dim Other As New ContestsDataSet()
         Other.Artists.AddArtistsRow("Berg", "Ole")
         Other.Artists.AddArtistsRow("Aho", "Kai")
         Call New ArtistsTableAdapter().Update(Other.Artists)
-        Main.Close()
         Main = TestProgram.Start()
-        Dim Messages = TestProgram.Answering(DialogResult.OK, Sub() Main.ReadPackage(PackageFile))
+        Dim Messages = TestProgram.Driving(Sub() Main.ImportToolStripMenuItem.PerformClick(), FileName:=PackageFile)
         Assert.Single(Messages)
+        Assert.Equal({"2001"}, Main.ContestsListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
 
         Dim Read As New ContestsDataSet()
         Call New ContestsTableAdapter().Fill(Read.Contests)

@@ -13,10 +13,11 @@ Friend Module TestProgram
 
     ''' <summary>
     ''' Starts the program's main window on the test database, as My.Application starts it, with
-    ''' no update check.
+    ''' no update check, in English.
     ''' </summary>
     Friend Function Start() As MainWindow
         LanveLin.ES.WriteINI("Internal", "CheckOnStartup", "0", "settings.ini")
+        LanveLin.ES.WriteINI("Internal", "Language", "English", "settings.ini")
         Dim Main As MainWindow = Forms.MainWindow
         Main.Show()
         Application.DoEvents()
@@ -34,16 +35,28 @@ Friend Module TestProgram
     End Sub
 
     ''' <summary>
-    ''' Answers every message box that opens while the action runs, and returns their texts.
+    ''' Runs the action while it answers the modal windows it opens: every message box with the
+    ''' answer, every file dialog with the file name, and every other window once with OnForm, when
+    ''' that returns True for it. Returns the texts of the message boxes.
     ''' </summary>
-    Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
+    Public Function Driving(ByVal Action As Action, Optional ByVal Answer As DialogResult = DialogResult.OK, Optional ByVal FileName As String = Nothing, Optional ByVal OnForm As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
+        Dim Handled As New HashSet(Of Form)
         Dim Clock As New Timer() With {.Interval = 50}
         AddHandler Clock.Tick, Sub()
                                    For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If Handled.Contains(Open) Or Not Open.Visible Then Continue For
                                        If Open.GetType().Name = "MessageBoxForm" Then
-                                           Texts.Add(String.Join(" ", Open.Controls.Cast(Of Control).Select(Function(c) c.Text)) & Open.Text)
+                                           Texts.Add(String.Join(" ", Open.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                           Handled.Add(Open)
                                            Open.DialogResult = Answer
+                                       ElseIf Open.GetType().Name = "DialogForm" And FileName IsNot Nothing Then
+                                           ' A file dialog: the name goes into its editable box, then Open or Save.
+                                           Handled.Add(Open)
+                                           AllControls(Open).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                           AllControls(Open).OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                                       ElseIf OnForm IsNot Nothing AndAlso OnForm(Open) Then
+                                           Handled.Add(Open)
                                        End If
                                    Next
                                End Sub
@@ -55,4 +68,16 @@ Friend Module TestProgram
         End Try
         Return Texts
     End Function
+
+    Private Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' Raises a protected On... event method of a control, as the user's action would.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
+        Target.GetType().GetMethod(Method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Target, {Args})
+        Application.DoEvents()
+    End Sub
 End Module

@@ -1,0 +1,279 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports LanveLin.ContestsDataSetTableAdapters
+Imports Xunit
+
+''' <summary>
+''' The main window's jobs, driven through its joined events on the two-contest test database.
+''' </summary>
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly Main As MainWindow
+
+    Public Sub New()
+        TestDatabase.Reset()
+        TestDatabase.TwoContests()
+        Main = TestProgram.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestProgram.CloseAll()
+    End Sub
+
+    Private Shared Function Texts(ByVal List As ListView, ByVal Column As Integer) As String()
+        Return List.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Column).Text).ToArray()
+    End Function
+
+    Private Sub SelectItem(ByVal List As ListView, ByVal Text As String, Optional ByVal Column As Integer = 0)
+        List.Focus()
+        List.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(Column).Text = Text).Selected = True
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAContestShowsItsPage()
+        Main.ContestToolStripMenuItem1.PerformClick()
+        SelectItem(Main.ContestsListView, "1999")
+        Assert.Equal("C1999", Main.TabPanel2.SelectedTab.Name)
+        Assert.Equal({"Sweden"}, Texts(Main.ListOfEntriesFinal, 2))
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingACountryShowsItsEntriesOverTheYears()
+        SelectItem(Main.CountriesListView, "Sweden")
+        Assert.Equal("FSweden", Main.TabPanel2.SelectedTab.Name)
+        Assert.Equal({"1999", "2001"}, Texts(Main.ListOfEntriesFinal, 0).OrderBy(Function(y) y).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TheEntryMenuOpensAnEntryInANewTab()
+        SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
+        Main.EntryMenuOpen.PerformClick()
+        Assert.Equal(2, Main.TabPanel2.TabCount)
+        Assert.StartsWith("E", Main.TabPanel2.SelectedTab.Name)
+        Assert.Contains(Main.SongDetails2.Items.Cast(Of String), Function(l) l.EndsWith("Song B"))
+        ' Open country, from the contest page's list.
+        Main.TabPanel2.SelectedIndex = 0
+        SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
+        Main.EntryMenuOpenCountry.PerformClick()
+        Assert.Equal("FNorway", Main.TabPanel2.SelectedTab.Name)
+    End Sub
+
+    <Fact>
+    Public Sub AColumnClickSortsTheListAndTurnsAtTheNextClick()
+        TestProgram.Raise(Main.ListOfEntriesFinal, "OnColumnClick", New ColumnClickEventArgs(5))
+        Assert.Equal({"150", "180"}, Texts(Main.ListOfEntriesFinal, 5))
+        TestProgram.Raise(Main.ListOfEntriesFinal, "OnColumnClick", New ColumnClickEventArgs(5))
+        Assert.Equal({"180", "150"}, Texts(Main.ListOfEntriesFinal, 5))
+        Assert.Equal(5, LanveLin.ES.ContestEntriesSortBy)
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchBoxListsTheEntriesWhoseTextMatches()
+        Main.ToolStripSearchText.Text = "song"
+        TestProgram.Raise(Main.ToolStripSearchText, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
+        Assert.Equal(3, Main.TabPanel1.TabCount)
+        Assert.Equal({"Song A", "Song B"}, Texts(Main.ListOfResults, 3).OrderBy(Function(t) t).ToArray())
+        ' Choosing a result opens it.
+        SelectItem(Main.ListOfResults, "Song A", 3)
+        Assert.StartsWith("E", Main.TabPanel2.SelectedTab.Name)
+    End Sub
+
+    <Fact>
+    Public Sub SearchByCriteriaAndTheFiltersListTheEntriesThatPass()
+        TestProgram.Driving(Sub() Main.SearchToolStripMenuItem2.PerformClick(), OnForm:=Function(Window)
+                                                                                         Dim Search = TryCast(Window, Searching)
+                                                                                         If Search Is Nothing Then Return False
+                                                                                         Search.CountryComboBox.SelectedItem = "Sweden"
+                                                                                         Search.OK_Button.PerformClick()
+                                                                                         Return True
+                                                                                     End Function)
+        Assert.Equal({"1999", "2001"}, Texts(Main.ListOfResults, 1))
+        Assert.All(Texts(Main.ListOfResults, 2), Sub(c) Assert.Equal("Sweden", c))
+        ' The winners filter.
+        Main.FiltersToolStripMenuItem.DropDownItems(0).PerformClick()
+        Application.DoEvents()
+        Assert.Equal({"Sweden", "Norway"}, Texts(Main.ListOfResults, 2))
+    End Sub
+
+    Private Shared Function Database() As ContestsDataSet
+        Dim Read As New ContestsDataSet()
+        Call New ContestsTableAdapter().Fill(Read.Contests)
+        Call New ArtistsTableAdapter().Fill(Read.Artists)
+        Call New MainEntriesTableAdapter().Fill(Read.MainEntries)
+        Call New MultimediaTableAdapter().Fill(Read.Multimedia)
+        Return Read
+    End Function
+
+    <Fact>
+    Public Sub AContestIsAddedEditedAndDeletedFromTheContestMenu()
+        Main.ContestToolStripMenuItem1.PerformClick()
+        TestProgram.Driving(Sub() Main.AddToolStripMenuItem.PerformClick(), OnForm:=Function(Window)
+                                                                                  Dim Editor = TryCast(Window, EditOnlyNames)
+                                                                                  If Editor Is Nothing Then Return False
+                                                                                  Editor.YearText.Text = "2003"
+                                                                                  Editor.CityText.Text = "Riga"
+                                                                                  Editor.VenueText.Text = "Skonto"
+                                                                                  Editor.PresentersText.Text = "Two"
+                                                                                  Editor.SemiFinalDatePicker.Value = New Date(2003, 5, 22)
+                                                                                  Editor.FinalDatePicker.Value = New Date(2003, 5, 24)
+                                                                                  Editor.OK_Button.PerformClick()
+                                                                                  Return True
+                                                                              End Function)
+        Assert.Equal("Riga", Database().Contests.FindByYear(2003).City)
+        Assert.Contains("2003", Texts(Main.ContestsListView, 0))
+
+        SelectItem(Main.ContestsListView, "2003")
+        TestProgram.Driving(Sub() Main.EditToolStripMenuItem.PerformClick(), OnForm:=Function(Window)
+                                                                                   Dim Editor = TryCast(Window, EditOnlyNames)
+                                                                                   If Editor Is Nothing Then Return False
+                                                                                   Editor.CityText.Text = "Old Riga"
+                                                                                   Editor.OK_Button.PerformClick()
+                                                                                   Return True
+                                                                               End Function)
+        Assert.Equal("Old Riga", Database().Contests.FindByYear(2003).City)
+
+        SelectItem(Main.ContestsListView, "2003")
+        Dim Asked = TestProgram.Driving(Sub() Main.DeleteToolStripMenuItem.PerformClick(), DialogResult.Yes)
+        Assert.Single(Asked)
+        Assert.Null(Database().Contests.FindByYear(2003))
+        Assert.DoesNotContain("2003", Texts(Main.ContestsListView, 0))
+    End Sub
+
+    <Fact>
+    Public Sub TheEntryMenuDeletesTheChosenEntry()
+        SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
+        TestProgram.Driving(Sub() Main.EntryMenuDelete.PerformClick(), DialogResult.Yes)
+        Assert.DoesNotContain(Database().MainEntries, Function(r) r.Country = "Norway")
+        Assert.Equal({"Sweden"}, Texts(Main.ListOfEntriesFinal, 2))
+    End Sub
+
+    <Fact>
+    Public Sub AVersion3DatabaseAddsItsMultimediaAndNotes()
+        ' A database of version 3: its own MainEntries columns, the multimedia in the entry row.
+        Dim Folder As String = Path.Combine(TestDatabase.Folder, "v3")
+        Directory.CreateDirectory(Folder)
+        Dim Old As New LanveLin3DataSet()
+        Dim Row = Old.MainEntries.NewMainEntriesRow()
+        Row.ID = 1
+        Row.Year = 1999
+        Row.Country = "Sweden"
+        Row.Picture_1 = "sweden99.jpg"
+        Row.Video = "clip.avi@30@120"
+        Row.Notes = "Winner"
+        Old.MainEntries.AddMainEntriesRow(Row)
+        Using Writer As New StreamWriter(Path.Combine(Folder, "LanveLin.mdb"))
+            Writer.WriteLine("Standard Jet DB")
+            Old.WriteXml(Writer, Data.XmlWriteMode.WriteSchema)
+        End Using
+
+        Dim Asked = TestProgram.Driving(Sub() Main.UpdateES3ToolStripMenuItem.PerformClick(), DialogResult.No, Path.Combine(Folder, "LanveLin.mdb"))
+        Assert.Single(Asked)
+        Dim Read = Database()
+        Assert.Equal("Winner", Read.MainEntries.Single(Function(r) r.Year = 1999).Notes)
+        Dim Video = Read.Multimedia.Single(Function(r) r.Type = "Video")
+        Assert.Equal({"clip.avi", "30", "120"}, {Video.Link, Video.StartTime, Video.Duration})
+        Assert.Equal("sweden99.jpg", Read.Multimedia.Single(Function(r) r.Type = "Picture").Link)
+    End Sub
+
+    <Fact>
+    Public Sub ABackupIsMadeAndRestored()
+        Dim Backup As String = Path.Combine(TestDatabase.Folder, "mine.esb")
+        File.Delete(Backup)
+        Dim Saved = TestProgram.Driving(Sub() Main.BackupToolStripMenuItem.PerformClick(), FileName:=Backup, OnForm:=Function(Window) Press(Window, Forms.BackupData.BackupButton))
+        Assert.Single(Saved)
+        Assert.True(File.Exists(Backup))
+
+        TestDatabase.Reset()
+        ' The restore ends in Application.Restart, which a test runner cannot do: its message is
+        ' the second one.
+        Dim Restored = TestProgram.Driving(Sub() Main.BackupToolStripMenuItem.PerformClick(), FileName:=Backup, OnForm:=Function(Window) Press(Window, Forms.BackupData.RestoreButton))
+        Assert.Equal(2, Restored.Count)
+        Assert.Equal(2, Database().Contests.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Presses a button of the dialog once it shows, then closes it.
+    ''' </summary>
+    Private Shared Function Press(ByVal Window As Form, ByVal Button As Control) As Boolean
+        If Window IsNot Button.FindForm() Then Return False
+        Window.BeginInvoke(Sub()
+                               DirectCast(Button, Object).PerformClick()
+                               Window.Close()
+                           End Sub)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub AnotherLanguageIsChosenAndATranslationSaved()
+        Dim Langs As String = LanveLin.ES.RealDirectoryPath() & "langs\"
+        File.WriteAllText(Langs & "Test.esl", File.ReadAllText(Langs & "English.esl").Replace("ID=""TextFile"" Text=""File""", "ID=""TextFile"" Text=""Datei"""), Text.Encoding.Unicode)
+        File.Delete(Langs & "Mine.esl")
+        Main.CreateLanguageList()
+        Main.TranslationToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).First(Function(i) CStr(i.Tag) = "Test").PerformClick()
+        Assert.Equal("Datei", Main.FileMenu.Text)
+        Assert.Contains("Language=Test", File.ReadAllText(LanveLin.ES.RealDirectoryPath() & "settings.ini"))
+
+        Dim Saved = TestProgram.Driving(Sub() Main.TranslationToolStripMenuItem.DropDownItems(0).PerformClick(), OnForm:=Function(Window)
+                                                                                                                          Dim Editor = TryCast(Window, Translation)
+                                                                                                                          If Editor Is Nothing Then Return False
+                                                                                                                          Editor.BeginInvoke(Sub()
+                                                                                                                                                 Editor.LanguageComboBox.Text = "Mine"
+                                                                                                                                                 Editor.CreatorTextBox.Text = "Tester"
+                                                                                                                                                 Editor.SaveToolStripButton.PerformClick()
+                                                                                                                                                 Editor.Close()
+                                                                                                                                             End Sub)
+                                                                                                                          Return True
+                                                                                                                      End Function)
+        Assert.Single(Saved)
+        Assert.Contains("Text=""Datei""", File.ReadAllText(Langs & "Mine.esl"))
+        Assert.Contains(Main.TranslationToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem), Function(i) CStr(i.Tag) = "Mine")
+        File.Delete(Langs & "Test.esl")
+        File.Delete(Langs & "Mine.esl")
+    End Sub
+
+    <Fact>
+    Public Sub MergingArtistsMovesTheirEntriesToTheOneKept()
+        ' Artists up to ID 11, and an entry of artist 11, which artist 1's ID must not match.
+        Dim More As New ContestsDataSet()
+        For ID As Integer = 3 To 11
+            More.Artists.AddArtistsRow("Extra" & ID, Nothing)
+        Next
+        Call New ArtistsTableAdapter().Update(More.Artists)
+        TestDatabase.AddEntry(2001, "Norway", "Song C", "11", 3, 10)
+        Main.ArtistsTableAdapter.Fill(Main.ContestsDataSet.Artists)
+        Main.MainEntriesTableAdapter.Fill(Main.ContestsDataSet.MainEntries)
+
+        Dim LindCount As String = ""
+        Dim Asked = TestProgram.Driving(Sub() Main.ArtistsToolStripMenuItem1.PerformClick(), DialogResult.Yes, OnForm:=Function(Window)
+                                                                                                                    Dim Lists = TryCast(Window, EditLists)
+                                                                                                                    If Lists Is Nothing Then Return False
+                                                                                                                    Lists.BeginInvoke(Sub()
+                                                                                                                                          Dim Lind = Lists.ListViewType.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Lind")
+                                                                                                                                          LindCount = Lind.SubItems(2).Text
+                                                                                                                                          Lists.ListViewType.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Berg").Selected = True
+                                                                                                                                          Lind.Selected = True
+                                                                                                                                          Lists.ToolStripButton5.PerformClick()
+                                                                                                                                          Lists.ToolStripButton4.PerformClick()
+                                                                                                                                      End Sub)
+                                                                                                                    Return True
+                                                                                                                End Function)
+        Assert.Equal("   2", LindCount)
+        Assert.Single(Asked)
+        Dim Read = Database()
+        Assert.Null(Read.Artists.FindByID(1))
+        Assert.Equal({"11", "2", "2", "2"}, Read.MainEntries.Select(Function(r) r.ArtistID).OrderBy(Function(a) a).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TabsAreAddedRemovedAndClosed()
+        Main.AddTabToolStripMenuItem.PerformClick()
+        Main.AddTabToolStripMenuItem.PerformClick()
+        Assert.Equal(3, Main.TabPanel2.TabCount)
+        Main.RemoveTabToolStripMenuItem.PerformClick()
+        Assert.Equal(2, Main.TabPanel2.TabCount)
+        Main.CloseAllTabsToolStripMenuItem.PerformClick()
+        Assert.Equal(1, Main.TabPanel2.TabCount)
+    End Sub
+End Class
