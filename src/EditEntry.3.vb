@@ -56,31 +56,11 @@ Partial Public Class EditEntry
     End Sub
 
     Private Sub MultimediaOpsEditPicture()
-        Dim NewLink As String
-        If PicturesThumbnails.SelectedItems.Count > 0 Then
-            ' InputBox returns "" on Cancel, so an empty link leaves the picture as it was. The Tag
-            ' is kept, so a picture with a Multimedia row still saves to that row.
-            NewLink = InputBox(MainWindow.TranslateLine("TextLink"), "LanveLin: " & MainWindow.TranslateLine("TextEdit"), PicturesThumbnails.SelectedItems(0).Text)
-            If NewLink <> "" Then
-                ' A link already in Multimedia (the unchanged one, too) is not taken again.
-                If MultimediaFileExists(NewLink) = False Then
-                    PicturesThumbnails.SelectedItems(0).Text = NewLink
-                    PicturesThumbnails.SelectedItems(0).ToolTipText = NewLink
-                End If
-                PicturesThumbnails.SelectedItems(0).SubItems(1).Text = InputBox(MainWindow.TranslateLine("TextDescription"), "LanveLin: " & MainWindow.TranslateLine("TextEdit"), PicturesThumbnails.SelectedItems(0).SubItems(1).Text)
-            End If
-        End If
+        MultimediaOpsEdit(PicturesThumbnails)
     End Sub
 
     Private Sub MultimediaOpsDeletePicture()
-        If PicturesThumbnails.SelectedItems.Count > 0 Then
-            ' A loaded picture's Tag holds its Multimedia ID. The ID is queued, and the row is
-            ' deleted when the entry is saved; a new picture (Tag "") only leaves the list.
-            If PicturesThumbnails.SelectedItems(0).Tag.ToString <> "" Then
-                MultimediaToDeleteListbox.Items.Add(PicturesThumbnails.SelectedItems(0).Tag.ToString)
-            End If
-            PicturesThumbnails.SelectedItems(0).Remove()
-        End If
+        MultimediaOpsDelete(PicturesThumbnails)
     End Sub
 
     Private Sub MultimediaOpsAddOnlinePicture()
@@ -92,12 +72,7 @@ Partial Public Class EditEntry
                 Exit Sub
             End If
         End If
-        If AddOnline.AddPictureURLTextBox.Text <> "" And MultimediaFileExists(AddOnline.AddPictureURLTextBox.Text) = False Then
-            PicturesThumbnails.Items.Add(AddOnline.AddPictureURLTextBox.Text)
-            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).ToolTipText = AddOnline.AddPictureURLTextBox.Text
-            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).SubItems.Add("")
-            PicturesThumbnails.Items.Item(PicturesThumbnails.Items.Count - 1).Tag = ""
-        End If
+        AddLink(PicturesThumbnails, AddOnline.AddPictureURLTextBox.Text, "")
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
@@ -163,29 +138,29 @@ Partial Public Class EditEntry
 
 #End Region
 
-    Private Sub EditArtist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditArtist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArtistText.DoubleClick
         ' The loop does not stop at a match, so every matching item opens the editor again.
         For I As Integer = 0 To ArtistTextHidden.Items.Count - 1
-            If ArtistTextHidden.Items(I).Text = ArtistText.Text Then
-                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, False, "")
+            If ArtistTextHidden.Items(I).Text = ArtistText.SelectedItems(0).Text Then
+                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, True, "")
                 EditOnlyNames.Show()
             End If
         Next I
     End Sub
 
-    Private Sub EditComposer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditComposer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComposerText.DoubleClick
         For I As Integer = 0 To ArtistTextHidden.Items.Count - 1
-            If ArtistTextHidden.Items(I).Text = ComposerText.Text Then
-                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, False, "")
+            If ArtistTextHidden.Items(I).Text = ComposerText.SelectedItems(0).Text Then
+                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, True, "")
                 EditOnlyNames.Show()
             End If
         Next I
     End Sub
 
-    Private Sub EditLyricist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditLyricist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LyricistText.DoubleClick
         For I As Integer = 0 To ArtistTextHidden.Items.Count - 1
-            If ArtistTextHidden.Items(I).Text = LyricistText.Text Then
-                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, False, "")
+            If ArtistTextHidden.Items(I).Text = LyricistText.SelectedItems(0).Text Then
+                EditOnlyNames.DisplayOnlyNames(ArtistTextHidden.Items(I).SubItems(1).Text, True, "")
                 EditOnlyNames.Show()
             End If
         Next I

@@ -144,12 +144,7 @@ Partial Public Class EditEntry
                 Exit Sub
             End If
         End If
-        If AddOnline.AddMusicURLTextBox.Text <> "" And MultimediaFileExists(AddOnline.AddMusicURLTextBox.Text) = False Then
-            AddMusicText.Items.Add(AddOnline.AddMusicURLTextBox.Text)
-            AddMusicText.Items(AddMusicText.Items.Count - 1).ToolTipText = AddOnline.AddMusicURLTextBox.Text
-            AddMusicText.Items(AddMusicText.Items.Count - 1).SubItems.Add("")
-            AddMusicText.Items(AddMusicText.Items.Count - 1).Tag = ""
-        End If
+        AddLink(AddMusicText, AddOnline.AddMusicURLTextBox.Text, "")
     End Sub
 
     Private Sub MultimediaOpsAddVideo()
@@ -205,14 +200,7 @@ Partial Public Class EditEntry
         If Link = "" Then
             Link = AddOnline.AddVideoURLTextBox.Text
         End If
-        If Link <> "" And MultimediaFileExists(Link) = False Then
-            AddVideoText.Items.Add(Link)
-            AddVideoText.Items(AddVideoText.Items.Count - 1).ToolTipText = Link
-            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
-            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
-            AddVideoText.Items(AddVideoText.Items.Count - 1).SubItems.Add("")
-            AddVideoText.Items(AddVideoText.Items.Count - 1).Tag = ""
-        End If
+        AddLink(AddVideoText, Link, "")
     End Sub
 
 End Class

@@ -198,10 +198,10 @@ Public Class MainWindowTests
     ''' </summary>
     Private Shared Function Press(ByVal Window As Form, ByVal Button As Control) As Boolean
         If Window IsNot Button.FindForm() Then Return False
-        Window.BeginInvoke(Sub()
-                               DirectCast(Button, Object).PerformClick()
-                               Window.Close()
-                           End Sub)
+        TestProgram.Later(Window, Sub()
+                                      DirectCast(Button, Object).PerformClick()
+                                      Window.Close()
+                                  End Sub)
         Return True
     End Function
 
@@ -218,7 +218,7 @@ Public Class MainWindowTests
         Dim Saved = TestProgram.Driving(Sub() Main.TranslationToolStripMenuItem.DropDownItems(0).PerformClick(), OnForm:=Function(Window)
                                                                                                                           Dim Editor = TryCast(Window, Translation)
                                                                                                                           If Editor Is Nothing Then Return False
-                                                                                                                          Editor.BeginInvoke(Sub()
+                                                                                                                          TestProgram.Later(Editor, Sub()
                                                                                                                                                  Editor.LanguageComboBox.Text = "Mine"
                                                                                                                                                  Editor.CreatorTextBox.Text = "Tester"
                                                                                                                                                  Editor.SaveToolStripButton.PerformClick()
@@ -249,7 +249,7 @@ Public Class MainWindowTests
         Dim Asked = TestProgram.Driving(Sub() Main.ArtistsToolStripMenuItem1.PerformClick(), DialogResult.Yes, OnForm:=Function(Window)
                                                                                                                     Dim Lists = TryCast(Window, EditLists)
                                                                                                                     If Lists Is Nothing Then Return False
-                                                                                                                    Lists.BeginInvoke(Sub()
+                                                                                                                    TestProgram.Later(Lists, Sub()
                                                                                                                                           Dim Lind = Lists.ListViewType.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Lind")
                                                                                                                                           LindCount = Lind.SubItems(2).Text
                                                                                                                                           Lists.ListViewType.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Berg").Selected = True

@@ -60,14 +60,33 @@ Friend Module TestProgram
                                        End If
                                    Next
                                End Sub
+        Failure = Nothing
         Clock.Start()
         Try
             Action()
         Finally
             Clock.Stop()
         End Try
+        If Failure IsNot Nothing Then Throw New Exception("A step in a dialog failed", Failure)
         Return Texts
     End Function
+
+    Private Failure As Exception
+
+    ''' <summary>
+    ''' Does the steps in a window that has just shown, from its message loop; a step that fails
+    ''' closes the window, and Driving then fails with it.
+    ''' </summary>
+    Public Sub Later(ByVal Window As Form, ByVal Steps As Action)
+        Window.BeginInvoke(Sub()
+                               Try
+                                   Steps()
+                               Catch ex As Exception
+                                   Failure = ex
+                                   Window.Close()
+                               End Try
+                           End Sub)
+    End Sub
 
     Private Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))

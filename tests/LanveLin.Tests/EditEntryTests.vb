@@ -1,0 +1,144 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports LanveLin.ContestsDataSetTableAdapters
+Imports Xunit
+
+''' <summary>
+''' The entry dialog, opened from the entry menu of the 2001 contest page and driven through its
+''' own controls.
+''' </summary>
+Public Class EditEntryTests
+    Implements IDisposable
+
+    Private ReadOnly Main As MainWindow
+
+    Public Sub New()
+        TestDatabase.Reset()
+        TestDatabase.TwoContests()
+        Main = TestProgram.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestProgram.CloseAll()
+    End Sub
+
+    Private Shared Function Entries() As ContestsDataSet.MainEntriesDataTable
+        Dim Read As New ContestsDataSet()
+        Call New MainEntriesTableAdapter().Fill(Read.MainEntries)
+        Return Read.MainEntries
+    End Function
+
+    ''' <summary>
+    ''' Opens the entry dialog from the entry menu (on the chosen entry of the page, or to add
+    ''' one), does the steps in it once it shows, and answers the dialogs they open.
+    ''' </summary>
+    Private Sub InEntryDialog(ByVal Item As ToolStripItem, ByVal Country As String, ByVal Steps As Action(Of EditEntry), Optional ByVal OnOther As Func(Of Form, Boolean) = Nothing)
+        If Country IsNot Nothing Then
+            Main.ListOfEntriesFinal.Focus()
+            Main.ListOfEntriesFinal.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = Country).Selected = True
+        End If
+        TestProgram.Driving(Sub() Item.PerformClick(), OnForm:=Function(Window)
+                                                                   Dim Dialog = TryCast(Window, EditEntry)
+                                                                   If Dialog Is Nothing Then Return OnOther IsNot Nothing AndAlso OnOther(Window)
+                                                                   TestProgram.Later(Dialog, Sub() Steps(Dialog))
+                                                                   Return True
+                                                               End Function)
+    End Sub
+
+    <Fact>
+    Public Sub AnEntryAddedThroughTheDialogIsSavedThenEditedAgain()
+        InEntryDialog(Main.EntryMenuAdd, Nothing, Sub(Dialog)
+                                                      Dialog.CountriesComboBox.Text = "Denmark"
+                                                      Dialog.SongTitleText.Text = "New Song"
+                                                      Dialog.Add.PerformClick()
+                                                      Dialog.GoesSemiCheckBox.Checked = False
+                                                      Dialog.PositionNumeric2.Value = 3
+                                                      Dialog.PointsNumeric2.Value = 99
+                                                      Dialog.CheckBox1.Checked = False
+                                                      Dialog.TrackBar1.Value = 2
+                                                      Dialog.NotesText.Text = "A note"
+                                                      Dialog.LyricsText.Text = "La la"
+                                                      Dialog.OK_Button.PerformClick()
+                                                  End Sub, AddressOf NewName)
+        Dim Denmark = Entries().Single(Function(r) r.Country = "Denmark")
+        Assert.Equal({"2001", "New Song", "3", "99", "2", "A note"}, {CStr(Denmark.Year), Denmark.SongTitle, CStr(Denmark.Position), CStr(Denmark.Points), CStr(Denmark.TypeID), Denmark.Notes})
+        Assert.True(Denmark.IsPositionSemiFinalNull)
+        Assert.Equal("Nyberg", Main.ContestsDataSet.Artists.FindByID(CInt(Denmark.ArtistID)).Last_Name)
+        Assert.Equal("La la", File.ReadAllText(LanveLin.ES.RealDirectoryPath() & "Countries\Denmark\2001.txt"))
+        Assert.Contains("Denmark", Main.CountriesListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).Concat(Main.ContestsDataSet.Countries.Select(Function(c) c.Country_Name)))
+
+        InEntryDialog(Main.EntryMenuEdit, "Denmark", Sub(Dialog)
+                                                         Dialog.SongTitleText.Text = "Renamed"
+                                                         Dialog.OK_Button.PerformClick()
+                                                     End Sub)
+        Assert.Equal("Renamed", Entries().Single(Function(r) r.Country = "Denmark").SongTitle)
+    End Sub
+
+    ''' <summary>
+    ''' AddNames: a new artist by last name.
+    ''' </summary>
+    Private Function NewName(ByVal Window As Form) As Boolean
+        Dim Names = TryCast(Window, AddNames)
+        If Names Is Nothing Then Return False
+        TestProgram.Later(Names, Sub()
+                              Names.RadioButton2.Checked = True
+                              Names.LastNameText.Text = "Nyberg"
+                              Names.Button1.PerformClick()
+                          End Sub)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub APictureLinkIsAddedAndDeletedWithTheEntry()
+        Dim AddPicture = Sub(Dialog As EditEntry)
+                             ' The multimedia menu, opened on the pictures list.
+                             GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Dialog.MultimediaOptionsContextMenuStrip, {Dialog.PicturesThumbnails})
+                             Dialog.MultimediaOptionsContextMenuStrip.Show(Dialog.PicturesThumbnails, New Drawing.Point(1, 1))
+                             Dialog.AddOnlineToolStripMenuItem.PerformClick()
+                             Dialog.OK_Button.PerformClick()
+                         End Sub
+        InEntryDialog(Main.EntryMenuEdit, "Sweden", AddPicture, Function(Window)
+                                                                   Dim Online = TryCast(Window, AddOnline)
+                                                                   If Online Is Nothing Then Return False
+                                                                   TestProgram.Later(Online, Sub()
+                                                                                          Online.AddPictureURLTextBox.Text = "http://pictures.example/sweden.jpg"
+                                                                                          Online.OK_Button.PerformClick()
+                                                                                      End Sub)
+                                                                   Return True
+                                                               End Function)
+        Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
+        Dim Picture = Main.ContestsDataSet.Multimedia.Single()
+        Assert.Equal({"Sweden", "2001", "Picture", "http://pictures.example/sweden.jpg"}, {Picture.Country, CStr(Picture.ContestYear), Picture.Type, Picture.Link})
+
+        InEntryDialog(Main.EntryMenuEdit, "Sweden", Sub(Dialog)
+                                                        Dialog.PicturesThumbnails.Items(0).Selected = True
+                                                        TestProgram.Raise(Dialog.PicturesThumbnails, "OnKeyUp", New KeyEventArgs(Keys.Delete))
+                                                        Dialog.OK_Button.PerformClick()
+                                                    End Sub)
+        Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
+        Assert.Empty(Main.ContestsDataSet.Multimedia)
+    End Sub
+
+    <Fact>
+    Public Sub TheRoundCheckBoxesAndTheYearEnableTheirFields()
+        Dim Enabled As New List(Of Boolean)
+        InEntryDialog(Main.EntryMenuEdit, "Sweden", Sub(Dialog)
+                                                        Dialog.GoesSemiCheckBox.Checked = True
+                                                        Dialog.YearText.Text = "2009"
+                                                        Enabled.Add(Dialog.SFNumberComboBox.Enabled)
+                                                        Dialog.YearText.Text = "2001"
+                                                        Enabled.Add(Dialog.SFNumberComboBox.Enabled)
+                                                        Dialog.GoesSemiCheckBox.Checked = False
+                                                        Dialog.GoesFinalCheckBox.Checked = True
+                                                        Enabled.AddRange({Dialog.GroupBox2.Enabled, Dialog.GroupBox6.Enabled})
+                                                        Dialog.CheckBox1.Checked = True
+                                                        Enabled.Add(Dialog.TrackBar1.Enabled)
+                                                        Dialog.GoesFinalCheckBox.Checked = False
+                                                        Dialog.OK_Button.PerformClick()
+                                                    End Sub)
+        Assert.Equal({True, False, False, True, False}, Enabled.ToArray())
+        ' A round not checked keeps no result.
+        Dim Sweden = Entries().Single(Function(r) r.Country = "Sweden" And r.Year = 2001)
+        Assert.True(Sweden.IsPositionNull And Sweden.IsPointsNull And Sweden.IsTypeIDNull)
+    End Sub
+End Class
