@@ -55,6 +55,10 @@ Partial Public Class MainWindow
         End With
 
         Logos.ImageSize = New Size(27, 18)
+        ' The page has one list; the semifinal ones that the entry menu looks at first are new and
+        ' empty, as a contest page without semifinals leaves them.
+        ListOfEntriesSemifinal = New ListView
+        ListOfEntriesSemifinal2 = New ListView
         ListOfEntriesFinal = New ListView
         With ListOfEntriesFinal
             .Dock = DockStyle.Fill

@@ -25,11 +25,16 @@ Friend Module TestProgram
     End Function
 
     ''' <summary>
-    ''' Closes every window the test left open.
+    ''' Closes every window the test left open and disposes the program's forms, the dialogs that
+    ''' were only hidden too, so that none is left to the finalizers.
     ''' </summary>
     Public Sub CloseAll()
         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
             Open.Close()
+        Next
+        ' Setting a default form to Nothing disposes it.
+        For Each DefaultForm As Reflection.PropertyInfo In Forms.GetType().GetProperties().Where(Function(p) GetType(Form).IsAssignableFrom(p.PropertyType))
+            DefaultForm.SetValue(Forms, Nothing)
         Next
         Application.DoEvents()
     End Sub
@@ -53,8 +58,11 @@ Friend Module TestProgram
                                        ElseIf Open.GetType().Name = "DialogForm" And FileName IsNot Nothing Then
                                            ' A file dialog: the name goes into its editable box, then Open or Save.
                                            Handled.Add(Open)
-                                           AllControls(Open).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                                           AllControls(Open).OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                                           Dim Dialog As Form = Open
+                                           Later(Dialog, Sub()
+                                                             AllControls(Dialog).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                                             AllControls(Dialog).OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                                                         End Sub)
                                        ElseIf OnForm IsNot Nothing AndAlso OnForm(Open) Then
                                            Handled.Add(Open)
                                        End If
@@ -65,7 +73,7 @@ Friend Module TestProgram
         Try
             Action()
         Finally
-            Clock.Stop()
+            Clock.Dispose()
         End Try
         If Failure IsNot Nothing Then Throw New Exception("A step in a dialog failed", Failure)
         Return Texts
