@@ -63,15 +63,18 @@ Partial Public Class EditEntry
         MultimediaOpsDelete(PicturesThumbnails)
     End Sub
 
+    ''' <summary>
+    ''' True when AddOnline holds a link: a dragged one is already in its box, so the dialog is
+    ''' shown only when no link came from a drag.
+    ''' </summary>
+    Private Function OnlineLinkGiven() As Boolean
+        If URLFromDrag Then Return True
+        AddOnline.ClearAll()
+        Return AddOnline.ShowDialog() = DialogResult.OK
+    End Function
+
     Private Sub MultimediaOpsAddOnlinePicture()
-        ' A dragged link is already in the box, so the dialog is shown only when no link came
-        ' from a drag.
-        If URLFromDrag = False Then
-            AddOnline.ClearAll()
-            If AddOnline.ShowDialog() <> DialogResult.OK Then
-                Exit Sub
-            End If
-        End If
+        If Not OnlineLinkGiven() Then Exit Sub
         AddLink(PicturesThumbnails, AddOnline.AddPictureURLTextBox.Text, "")
     End Sub
 

@@ -137,13 +137,7 @@ Partial Public Class EditEntry
     End Sub
 
     Private Sub MultimediaOpsAddOnlineMusic()
-        ' A dragged link is already in the box; otherwise the link is asked for.
-        If URLFromDrag = False Then
-            AddOnline.ClearAll()
-            If AddOnline.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
-                Exit Sub
-            End If
-        End If
+        If Not OnlineLinkGiven() Then Exit Sub
         AddLink(AddMusicText, AddOnline.AddMusicURLTextBox.Text, "")
     End Sub
 
@@ -188,12 +182,7 @@ Partial Public Class EditEntry
 
     Private Sub MultimediaOpsAddYTVideo()
         Dim Link As String
-        If URLFromDrag = False Then
-            AddOnline.ClearAll()
-            If AddOnline.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
-                Exit Sub
-            End If
-        End If
+        If Not OnlineLinkGiven() Then Exit Sub
         ' The stored link is what the players hand to the Flash control, so a YouTube watch page
         ' is kept in its /v/ form. Other links give "" there and are kept as they are.
         Link = YouTubeVideoNameDecode(AddOnline.AddVideoURLTextBox.Text)
