@@ -101,9 +101,7 @@ Partial Public Class MainWindow
     ''' contest.
     ''' </summary>
     Private Sub ViewPicturesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim PicturesView As New DataView(ContestsDataSet.Multimedia)
-        PicturesView.RowFilter = "Country = 'Contest' and ContestYear = '" & MultimediaButtonsPics.Tag & "' and Type = 'Picture'"
-        ShowPictures((From Row As DataRowView In PicturesView Select ES.FilenameUnited(CStr(Row("Link")), "Picture")).ToList, TranslateLine("TextPicturesOf") & " " & MultimediaButtonsPics.Tag)
+        ShowPictures(PictureFiles("Contest", CStr(MultimediaButtonsPics.Tag)), TranslateLine("TextPicturesOf") & " " & MultimediaButtonsPics.Tag)
     End Sub
 
     ''' <summary>

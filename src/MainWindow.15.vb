@@ -79,9 +79,16 @@ Partial Public Class MainWindow
     End Sub
 
     Private Function EntryPictures(ByVal Entry As ContestsDataSet.MainEntriesRow) As List(Of String)
-        Dim PicturesView As New DataView(ContestsDataSet.Multimedia)
         If Entry Is Nothing Then Return New List(Of String)
-        PicturesView.RowFilter = "Country = '" & Entry.Country.Replace("'", "''") & "' and ContestYear = '" & Entry.Year & "' and Type = 'Picture'"
+        Return PictureFiles(Entry.Country, CStr(Entry.Year))
+    End Function
+
+    ''' <summary>
+    ''' The files or links of the pictures of a country ("Contest" for the contest's own) in a year.
+    ''' </summary>
+    Private Function PictureFiles(ByVal Country As String, ByVal Year As String) As List(Of String)
+        Dim PicturesView As New DataView(ContestsDataSet.Multimedia)
+        PicturesView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = 'Picture'"
         Return (From Row As DataRowView In PicturesView Select ES.FilenameUnited(CStr(Row("Link")), "Picture")).ToList
     End Function
 
