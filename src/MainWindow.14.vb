@@ -12,8 +12,6 @@ Partial Public Class MainWindow
     ''' </summary>
     Public Sub CreateCountryPage(ByVal WhatCountry As String, ByVal NewTab As Boolean)
         Dim EntriesView As New DataView(ContestsDataSet.MainEntries)
-        Dim CountryFlag As New PictureBox
-        Dim CountryName As New Label
         Dim GrpEntries As New GroupBox
         Dim Logos As New ImageList
 
@@ -25,28 +23,8 @@ Partial Public Class MainWindow
         TabPanel2.SelectedTab.BackColor = ES.WhatBackColor
         Me.Cursor = Cursors.WaitCursor
 
-        With CountryFlag
-            .Top = 0
-            .Left = 0
-            .Width = 120
-            .Height = 80
-            .SizeMode = PictureBoxSizeMode.Zoom
-            .Image = LeftPanelImage("Flags\S\" & WhatCountry & ".gif")
-        End With
-
-        With CountryName
-            .Top = 0
-            .Left = CountryFlag.Width
-            .Width = TabPanel2.SelectedTab.Width - .Left - 20
-            .Height = CountryFlag.Height
-            .Font = Label1.Font
-            .ForeColor = ES.WhatHeaderColor
-            .TextAlign = ContentAlignment.MiddleCenter
-            .Text = WhatCountry
-        End With
-
         With GrpEntries
-            .Top = CountryFlag.Height + 2
+            .Top = AddPageHeader(WhatCountry, WhatCountry) + 2
             .Left = 0
             .Width = TabPanel2.SelectedTab.Width - 20
             .Height = TabPanel2.SelectedTab.Height - .Top
@@ -120,8 +98,6 @@ Partial Public Class MainWindow
         End If
 
         GrpEntries.Controls.Add(ListOfEntriesFinal)
-        TabPanel2.SelectedTab.Controls.Add(CountryFlag)
-        TabPanel2.SelectedTab.Controls.Add(CountryName)
         TabPanel2.SelectedTab.Controls.Add(GrpEntries)
         StatusStrip.Items(1).Text = TranslateLine("TextEntries") & ": " & CStr(ListOfEntriesFinal.Items.Count)
         StatusStrip.Items(2).Text = ""
@@ -139,8 +115,6 @@ Partial Public Class MainWindow
     ''' </summary>
     Public Sub CreateEntryPage(ByVal EntryID As Integer, ByVal NewTab As Boolean)
         Dim Entry As ContestsDataSet.MainEntriesRow = ContestsDataSet.MainEntries.FindByID(EntryID)
-        Dim EntryFlag As New PictureBox
-        Dim EntryTitle As New Label
         Dim EntryButtons As New ToolStrip
         Dim EntryButtonsRefresh As New ToolStripButton
         Dim GrpPictures As New GroupBox
@@ -157,26 +131,6 @@ Partial Public Class MainWindow
         TabPanel2.SelectedTab.BackColor = ES.WhatBackColor
         Me.Cursor = Cursors.WaitCursor
 
-        With EntryFlag
-            .Top = 0
-            .Left = 0
-            .Width = 120
-            .Height = 80
-            .SizeMode = PictureBoxSizeMode.Zoom
-            .Image = LeftPanelImage("Flags\S\" & Country & ".gif")
-        End With
-
-        With EntryTitle
-            .Top = 0
-            .Left = EntryFlag.Width
-            .Width = TabPanel2.SelectedTab.Width - .Left - 20
-            .Height = EntryFlag.Height
-            .Font = Label1.Font
-            .ForeColor = ES.WhatHeaderColor
-            .TextAlign = ContentAlignment.MiddleCenter
-            .Text = Country & " " & Year & ": " & If(Entry.IsSongTitleNull, "", Entry.SongTitle)
-        End With
-
         EntryButtonsEdit = New ToolStripButton
         EntryButtonsSound = New ToolStripDropDownButton
         EntryButtonsVideo = New ToolStripDropDownButton
@@ -184,7 +138,7 @@ Partial Public Class MainWindow
         EntryButtonsPointsG = New ToolStripButton
         With EntryButtons
             .Dock = DockStyle.None
-            .Top = EntryFlag.Height + 2
+            .Top = AddPageHeader(Country, Country & " " & Year & ": " & If(Entry.IsSongTitleNull, "", Entry.SongTitle)) + 2
             .Left = 0
             .Width = TabPanel2.SelectedTab.Width - 20
             .Items.AddRange({EntryButtonsEdit, EntryButtonsRefresh, EntryButtonsSound, EntryButtonsVideo, EntryButtonsPointsR, EntryButtonsPointsG})
@@ -272,8 +226,6 @@ Partial Public Class MainWindow
         AddHandler PicturesThumbList.DoubleClick, AddressOf PicturesThumbList_DoubleClick
 
         GrpPictures.Controls.Add(PicturesThumbList)
-        TabPanel2.SelectedTab.Controls.Add(EntryFlag)
-        TabPanel2.SelectedTab.Controls.Add(EntryTitle)
         TabPanel2.SelectedTab.Controls.Add(EntryButtons)
         TabPanel2.SelectedTab.Controls.Add(SongDetails2)
         TabPanel2.SelectedTab.Controls.Add(GrpPictures)
@@ -281,6 +233,39 @@ Partial Public Class MainWindow
         StatusStrip.Items(2).Text = ""
         Me.Cursor = Cursors.Default
     End Sub
+
+    ''' <summary>
+    ''' Puts a country's flag and a title across the top of the selected TabPanel2 page, as the
+    ''' country and entry pages begin; returns the height the header takes.
+    ''' </summary>
+    Private Function AddPageHeader(ByVal Country As String, ByVal Title As String) As Integer
+        Dim Flag As New PictureBox
+        Dim Header As New Label
+
+        With Flag
+            .Top = 0
+            .Left = 0
+            .Width = 120
+            .Height = 80
+            .SizeMode = PictureBoxSizeMode.Zoom
+            .Image = LeftPanelImage("Flags\S\" & Country & ".gif")
+        End With
+
+        With Header
+            .Top = 0
+            .Left = Flag.Width
+            .Width = TabPanel2.SelectedTab.Width - .Left - 20
+            .Height = Flag.Height
+            .Font = Label1.Font
+            .ForeColor = ES.WhatHeaderColor
+            .TextAlign = ContentAlignment.MiddleCenter
+            .Text = Title
+        End With
+
+        TabPanel2.SelectedTab.Controls.Add(Flag)
+        TabPanel2.SelectedTab.Controls.Add(Header)
+        Return Flag.Height
+    End Function
 
     Private Sub SetEntryButton(ByVal Button As ToolStripItem, ByVal ImageIndex As Integer, ByVal TipCode As String, ByVal Tag As Object)
         Button.Image = ImagesForEntry.Images(ImageIndex)
