@@ -118,7 +118,6 @@ Partial Public Class MainWindow
         Dim EntryButtons As New ToolStrip
         Dim EntryButtonsRefresh As New ToolStripButton
         Dim GrpPictures As New GroupBox
-        Dim MultimediaView As New DataView(ContestsDataSet.Multimedia)
 
         If NewTab Then AddTabToolStripMenuItem_Click(Me, EventArgs.Empty)
         TabPanel2.SelectedTab.Controls.Clear()
@@ -199,7 +198,7 @@ Partial Public Class MainWindow
             .Dock = DockStyle.Fill
             .BackColor = ES.WhatBackColor
         End With
-        MultimediaView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = 'Picture'"
+        Dim MultimediaView As DataView = MultimediaOf(Country, Year, "Picture")
         For i As Integer = 0 To MultimediaView.Count - 1
             Dim Picture As String = ES.FilenameUnited(CStr(MultimediaView(i)("Link")), "Picture")
             ' Local files get their thumbnail drawn here; links go through the thumbnail cache.
@@ -280,9 +279,8 @@ Partial Public Class MainWindow
     ''' missing, as the contest page lists a contest's music.
     ''' </summary>
     Public Sub FillMusicItems(ByVal Items As ToolStripItemCollection, ByVal Country As String, ByVal Year As String)
-        Dim MusicView As New DataView(ContestsDataSet.Multimedia)
+        Dim MusicView As DataView = MultimediaOf(Country, Year, "Music")
         Items.Clear()
-        MusicView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = 'Music'"
         For i As Integer = 0 To MusicView.Count - 1
             Dim Item As ToolStripItem = AddMultimediaItem(Items, MusicView(i), "TextMusic", i)
             Item.Tag = ES.FilenameUnited(CStr(MusicView(i)("Link")), "Music")
@@ -295,9 +293,8 @@ Partial Public Class MainWindow
     ''' time and duration when they are set, joined with "@" as RunAVideo reads them.
     ''' </summary>
     Public Sub FillVideoItems(ByVal Items As ToolStripItemCollection, ByVal Country As String, ByVal Year As String)
-        Dim VideoView As New DataView(ContestsDataSet.Multimedia)
+        Dim VideoView As DataView = MultimediaOf(Country, Year, "Video")
         Items.Clear()
-        VideoView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = 'Video'"
         For i As Integer = 0 To VideoView.Count - 1
             Dim Item As ToolStripItem = AddMultimediaItem(Items, VideoView(i), "TextVideo", i)
             Dim Video As String = ES.FilenameUnited(CStr(VideoView(i)("Link")), "Video")
@@ -333,10 +330,18 @@ Partial Public Class MainWindow
     ''' "3x" for three rows of the type, or the "no" text, as the contest page counts them.
     ''' </summary>
     Private Function MultimediaCount(ByVal Country As String, ByVal Year As Integer, ByVal Type As String) As String
-        Dim MultimediaView As New DataView(ContestsDataSet.Multimedia)
-        MultimediaView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = '" & Type & "'"
+        Dim MultimediaView As DataView = MultimediaOf(Country, CStr(Year), Type)
         If MultimediaView.Count > 0 Then Return MultimediaView.Count & "x"
         Return TranslateLine("TextNo")
+    End Function
+
+    ''' <summary>
+    ''' The Multimedia rows of a type for a country ("Contest" for the contest's own) in a year.
+    ''' </summary>
+    Private Function MultimediaOf(ByVal Country As String, ByVal Year As String, ByVal Type As String) As DataView
+        Dim Rows As New DataView(ContestsDataSet.Multimedia)
+        Rows.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = '" & Type & "'"
+        Return Rows
     End Function
 
 #End Region

@@ -87,9 +87,7 @@ Partial Public Class MainWindow
     ''' The files or links of the pictures of a country ("Contest" for the contest's own) in a year.
     ''' </summary>
     Private Function PictureFiles(ByVal Country As String, ByVal Year As String) As List(Of String)
-        Dim PicturesView As New DataView(ContestsDataSet.Multimedia)
-        PicturesView.RowFilter = "Country = '" & Country.Replace("'", "''") & "' and ContestYear = '" & Year & "' and Type = 'Picture'"
-        Return (From Row As DataRowView In PicturesView Select ES.FilenameUnited(CStr(Row("Link")), "Picture")).ToList
+        Return (From Row As DataRowView In MultimediaOf(Country, Year, "Picture") Select ES.FilenameUnited(CStr(Row("Link")), "Picture")).ToList
     End Function
 
 #End Region
