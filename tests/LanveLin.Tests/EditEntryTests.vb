@@ -8,19 +8,7 @@ Imports Xunit
 ''' own controls.
 ''' </summary>
 Public Class EditEntryTests
-    Implements IDisposable
-
-    Private ReadOnly Main As MainWindow
-
-    Public Sub New()
-        TestDatabase.Reset()
-        TestDatabase.TwoContests()
-        Main = TestProgram.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        TestProgram.CloseAll()
-    End Sub
+    Inherits TwoContestsProgram
 
     Private Shared Function Entries() As ContestsDataSet.MainEntriesDataTable
         Dim Read As New ContestsDataSet()

@@ -7,19 +7,7 @@ Imports Xunit
 ''' The main window's jobs, driven through its joined events on the two-contest test database.
 ''' </summary>
 Public Class MainWindowTests
-    Implements IDisposable
-
-    Private ReadOnly Main As MainWindow
-
-    Public Sub New()
-        TestDatabase.Reset()
-        TestDatabase.TwoContests()
-        Main = TestProgram.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        TestProgram.CloseAll()
-    End Sub
+    Inherits TwoContestsProgram
 
     Private Shared Function Texts(ByVal List As ListView, ByVal Column As Integer) As String()
         Return List.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Column).Text).ToArray()

@@ -11,11 +11,10 @@ Imports Xunit
 ''' stand-in (mail.contestapp.example is this machine) writes to the folder mail.
 ''' </summary>
 Public Class OutsideHostsTests
-    Implements IDisposable
+    Inherits TwoContestsProgram
 
     Private Shared ReadOnly Web As String = Path.Combine(TestDatabase.Folder, "web")
     Private Shared ReadOnly Mail As String = Path.Combine(TestDatabase.Folder, "mail")
-    Private ReadOnly Main As MainWindow
 
     Shared Sub New()
         Dim Free As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -27,16 +26,6 @@ Public Class OutsideHostsTests
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Port & "/")
         ' Read again, in case an earlier test made a web request before http_proxy was set.
         WebRequest.DefaultWebProxy = WebRequest.GetSystemWebProxy()
-    End Sub
-
-    Public Sub New()
-        TestDatabase.Reset()
-        TestDatabase.TwoContests()
-        Main = TestProgram.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        TestProgram.CloseAll()
     End Sub
 
     ''' <summary>Puts a file on the web stand-in under its URL, given without "http://".</summary>

@@ -108,3 +108,22 @@ Friend Module TestProgram
         Application.DoEvents()
     End Sub
 End Module
+
+''' <summary>
+''' Tests on the two-contest database, with the program started on it and closed after each test.
+''' </summary>
+Public MustInherit Class TwoContestsProgram
+    Implements IDisposable
+
+    Protected ReadOnly Main As MainWindow
+
+    Protected Sub New()
+        TestDatabase.Reset()
+        TestDatabase.TwoContests()
+        Main = TestProgram.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestProgram.CloseAll()
+    End Sub
+End Class
