@@ -340,26 +340,26 @@ Module ES
     End Function
 
     ''' <summary>
-    ''' When the type's folder text occurs in the path, the front is cut by the folder length plus
+    ''' When the type's folder is set and its text occurs in the path, the front is cut by the folder length plus
     ''' one separator: with DirForPic C:\Pics, C:\Pics\a.jpg gives a.jpg. Other paths come back
     ''' whole, and an unknown type gives "".
     ''' </summary>
     Public Function FilenameSeparated(ByVal whatfile As String, ByVal whattype As String) As String
         Select Case whattype
             Case "Picture"
-                If InStr(whatfile, DirForPic, CompareMethod.Text) <> 0 Then
+                If DirForPic <> "" AndAlso InStr(whatfile, DirForPic, CompareMethod.Text) <> 0 Then
                     Return Right(whatfile, Len(whatfile) - Len(DirForPic) - 1)
                 Else
                     Return whatfile
                 End If
             Case "Music"
-                If InStr(whatfile, DirForMusic, CompareMethod.Text) <> 0 Then
+                If DirForMusic <> "" AndAlso InStr(whatfile, DirForMusic, CompareMethod.Text) <> 0 Then
                     Return Right(whatfile, Len(whatfile) - Len(DirForMusic) - 1)
                 Else
                     Return whatfile
                 End If
             Case "Video"
-                If InStr(whatfile, DirForVideo, CompareMethod.Text) <> 0 Then
+                If DirForVideo <> "" AndAlso InStr(whatfile, DirForVideo, CompareMethod.Text) <> 0 Then
                     Return Right(whatfile, Len(whatfile) - Len(DirForVideo) - 1)
                 Else
                     Return whatfile
@@ -783,8 +783,8 @@ Module ES
                 Return My.Resources.nopreview128
             End Try
             ' Thumbnails are cached as thumb\<id>.png and built only when that file is missing, so
-            ' deleting the file forces a rebuild. The returned image comes from Image.FromFile,
-            ' which keeps the file locked until the image is disposed.
+            ' deleting the file forces a rebuild. The files are read and written through a
+            ' FileStream, and the returned image is a copy that keeps no file open.
             If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "thumb\" & id & ".png") = False Then
                 Dim tempBMP As PictureBox = New PictureBox
                 Dim Origndef As Image
@@ -805,7 +805,9 @@ Module ES
                     End Try
                 Else
                     Try
-                        Origndef = New Bitmap(Image.FromFile(ES.FilenameUnited(Multirow.Link, "Picture")))
+                        Using PictureStream As New FileStream(ES.FilenameUnited(Multirow.Link, "Picture"), FileMode.Open, FileAccess.Read)
+                            Origndef = New Bitmap(Image.FromStream(PictureStream))
+                        End Using
                     Catch exp As Exception
                         Return My.Resources.nopreview128
                     End Try
@@ -820,10 +822,12 @@ Module ES
 
                 tempBMP.DrawToBitmap(b, tempBMP.ClientRectangle)
                 Try
-                    b.Save(RealDirectoryPath() & "thumb\" & id & ".png")
+                    Using ThumbStream As New FileStream(RealDirectoryPath() & "thumb\" & id & ".png", FileMode.Create)
+                        b.Save(ThumbStream, Imaging.ImageFormat.Png)
+                    End Using
                     Origndef.Dispose()
                     tempBMP.Dispose()
-                    Return Image.FromFile(RealDirectoryPath() & "thumb\" & id & ".png")
+                    Return b
                 Catch exp As Exception
                     If IsURL(Multirow.Link) Then
                         Return My.Resources.webfileicon
@@ -832,7 +836,9 @@ Module ES
                     End If
                 End Try
             Else
-                Return Image.FromFile(RealDirectoryPath() & "thumb\" & id & ".png")
+                Using ThumbStream As New FileStream(RealDirectoryPath() & "thumb\" & id & ".png", FileMode.Open, FileAccess.Read)
+                    Return New Bitmap(Image.FromStream(ThumbStream))
+                End Using
             End If
         End If
     End Function

@@ -270,7 +270,11 @@ Partial Public Class MainWindow
                                 End If
                             Next
                         Next
-                        tmpEntryRow.ComposerID = tmpString
+                        If tmpString = "" Then
+                            tmpEntryRow.SetComposerIDNull()
+                        Else
+                            tmpEntryRow.ComposerID = tmpString
+                        End If
                         reader.MoveToAttribute("LyricistID")
                         tmpString = ""
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
@@ -285,7 +289,11 @@ Partial Public Class MainWindow
                                 End If
                             Next
                         Next
-                        tmpEntryRow.LyricistID = tmpString
+                        If tmpString = "" Then
+                            tmpEntryRow.SetLyricistIDNull()
+                        Else
+                            tmpEntryRow.LyricistID = tmpString
+                        End If
                         reader.MoveToAttribute("SemiFinalNumber")
                         If reader.Value <> "" Then
                             ' The SemiFinalNumber attribute is stored in the Picture_1 column.
@@ -340,8 +348,16 @@ Partial Public Class MainWindow
                                 SearchEntryView(0)(5) = tmpEntryRow.Points
                             End If
                             SearchEntryView(0)(7) = tmpEntryRow.ArtistID
-                            SearchEntryView(0)(8) = tmpEntryRow.ComposerID
-                            SearchEntryView(0)(9) = tmpEntryRow.LyricistID
+                            If tmpEntryRow.IsComposerIDNull Then
+                                SearchEntryView(0)(8) = DBNull.Value
+                            Else
+                                SearchEntryView(0)(8) = tmpEntryRow.ComposerID
+                            End If
+                            If tmpEntryRow.IsLyricistIDNull Then
+                                SearchEntryView(0)(9) = DBNull.Value
+                            Else
+                                SearchEntryView(0)(9) = tmpEntryRow.LyricistID
+                            End If
                             If tmpEntryRow.IsPositionSemiFinalNull Then
                                 SearchEntryView(0)(11) = DBNull.Value
                             Else

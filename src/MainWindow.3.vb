@@ -58,7 +58,8 @@ Partial Public Class MainWindow
 			.Visible = False _
 		}
 		Dim cb As New Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
-		Dim provImage = New Bitmap(Filename)
+		Dim PictureStream As New FileStream(Filename, FileMode.Open, FileAccess.Read)
+		Dim provImage = New Bitmap(PictureStream)
 		Dim Screenshot As Image
 		' The height is scaled to keep the aspect ratio, e.g. 800x400 gives ratio 2 and a 160x80
 		' thumbnail, while 400x800 gives 160x320.
@@ -71,6 +72,7 @@ Partial Public Class MainWindow
 		Pict.DrawToBitmap(thumbBitmap, Pict.ClientRectangle)
 		PicturesImageList.Images.Add(CStr(Imagenumber), thumbBitmap)
 		provImage.Dispose()
+		PictureStream.Dispose()
 	End Sub
     Private Sub SongDetails2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim hovered = SongDetails2.PointToClient(MousePosition)

@@ -99,7 +99,7 @@ Partial Public Class MainWindow
                         ' Item takes the column first and then the row. Each line of the file
                         ' becomes a grid row and each field fills the next column, so a line must
                         ' not hold more fields than the grid has columns.
-                        Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField1
+                        If CurrentField1 <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField1
                         ' Any field equal to the chosen country, ignoring case, marks this line as
                         ' its row, and later matches override earlier ones. If the name never
                         ' appears, Country stays 0 and the first row is shown.

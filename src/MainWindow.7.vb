@@ -108,7 +108,7 @@ Partial Public Class MainWindow
                     CurrentRow = TFP.ReadFields()
 
                     For Each CurrentField In CurrentRow
-                        Scoresheet.ScoresheetDataGrid(FieldIndex, RowIndex).Value = CurrentField
+                        If CurrentField <> "" Then Scoresheet.ScoresheetDataGrid(FieldIndex, RowIndex).Value = CurrentField
                         FieldIndex = FieldIndex + 1
                     Next
                     FieldIndex = 0

@@ -20,12 +20,12 @@ Public Class EditEntryTests
     ''' Opens the entry dialog from the entry menu (on the chosen entry of the page, or to add
     ''' one), does the steps in it once it shows, and answers the dialogs they open.
     ''' </summary>
-    Private Sub InEntryDialog(ByVal Item As ToolStripItem, ByVal Country As String, ByVal Steps As Action(Of EditEntry), Optional ByVal OnOther As Func(Of Form, Boolean) = Nothing)
+    Private Sub InEntryDialog(ByVal Item As ToolStripItem, ByVal Country As String, ByVal Steps As Action(Of EditEntry), Optional ByVal OnOther As Func(Of Form, Boolean) = Nothing, Optional ByVal FileName As String = Nothing)
         If Country IsNot Nothing Then
             Main.ListOfEntriesFinal.Focus()
             Main.ListOfEntriesFinal.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = Country).Selected = True
         End If
-        TestProgram.Driving(Sub() Item.PerformClick(), OnForm:=Function(Window)
+        TestProgram.Driving(Sub() Item.PerformClick(), FileName:=FileName, OnForm:=Function(Window)
                                                                    Dim Dialog = TryCast(Window, EditEntry)
                                                                    If Dialog Is Nothing Then Return OnOther IsNot Nothing AndAlso OnOther(Window)
                                                                    TestProgram.Later(Dialog, Sub() Steps(Dialog))
@@ -79,9 +79,7 @@ Public Class EditEntryTests
     <Fact>
     Public Sub APictureLinkIsAddedAndDeletedWithTheEntry()
         Dim AddPicture = Sub(Dialog As EditEntry)
-                             ' The multimedia menu, opened on the pictures list.
-                             GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Dialog.MultimediaOptionsContextMenuStrip, {Dialog.PicturesThumbnails})
-                             Dialog.MultimediaOptionsContextMenuStrip.Show(Dialog.PicturesThumbnails, New Drawing.Point(1, 1))
+                             OpenPicturesMenu(Dialog)
                              Dialog.AddOnlineToolStripMenuItem.PerformClick()
                              Dialog.OK_Button.PerformClick()
                          End Sub
@@ -105,6 +103,47 @@ Public Class EditEntryTests
                                                     End Sub)
         Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
         Assert.Empty(Main.ContestsDataSet.Multimedia)
+    End Sub
+
+    ''' <summary>The multimedia menu, opened on the pictures list.</summary>
+    Private Shared Sub OpenPicturesMenu(ByVal Dialog As EditEntry)
+        GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Dialog.MultimediaOptionsContextMenuStrip, {Dialog.PicturesThumbnails})
+        Dialog.MultimediaOptionsContextMenuStrip.Show(Dialog.PicturesThumbnails, New Drawing.Point(1, 1))
+    End Sub
+
+    <Fact>
+    Public Sub ALocalPictureIsLinkedWholeWhenNoPicturesFolderIsSet()
+        Dim Picture As String = Path.Combine(TestDatabase.Folder, "pictures", "whole.png")
+        TestDatabase.RedPicture(Picture)
+        InEntryDialog(Main.EntryMenuEdit, "Sweden", Sub(Dialog)
+                                                        OpenPicturesMenu(Dialog)
+                                                        Dialog.AddToolStripMenuItem.PerformClick()
+                                                        Dialog.OK_Button.PerformClick()
+                                                    End Sub, FileName:=Picture)
+        Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
+        Assert.Equal(Picture, Main.ContestsDataSet.Multimedia.Single().Link)
+    End Sub
+
+    <Fact>
+    Public Sub AnImportedEntryWithNoComposersIsFoundAndEdited()
+        Dim Sample As String = Path.Combine(TestDatabase.Folder, "sample", "esc2013.es4")
+        Assert.Single(TestProgram.Driving(Sub() Main.ImportToolStripMenuItem.PerformClick(), FileName:=Sample))
+        ' Read again, the package overwrites its contest and entries once asked.
+        Assert.Equal(2, TestProgram.Driving(Sub() Main.ImportToolStripMenuItem.PerformClick(), DialogResult.Yes, Sample).Count)
+        Main.ToolStripSearchText.Text = "example"
+        TestProgram.Raise(Main.ToolStripSearchText, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
+        Assert.Equal(2, Main.ListOfResults.Items.Count)
+
+        Main.ContestToolStripMenuItem1.PerformClick()
+        Main.ContestsListView.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "2013").Selected = True
+        Dim Names As Integer = -1
+        InEntryDialog(Main.EntryMenuEdit, "Norway", Sub(Dialog)
+                                                        Names = Dialog.ComposerText.Items.Count + Dialog.LyricistText.Items.Count
+                                                        Dialog.OK_Button.PerformClick()
+                                                    End Sub)
+        Assert.Equal(0, Names)
+        Dim Norway = Entries().Single(Function(r) r.Year = 2013 And r.Country = "Norway")
+        Assert.True(Norway.IsComposerIDNull And Norway.IsLyricistIDNull)
     End Sub
 
     <Fact>

@@ -166,6 +166,45 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub PointsReceivedReadAnEmptyScoresheetCellAsNoPoints()
+        Dim Sheet As String = LanveLin.ES.RealDirectoryPath() & "Contests\Scoresheets\2001.txt"
+        File.WriteAllText(Sheet, "Norway,,12,12" & vbLf & "Sweden,10,,10")
+        SelectItem(Main.ListOfEntriesFinal, "Sweden", 2)
+        Main.EntryMenuOpen.PerformClick()
+        Dim Received As String() = Nothing
+        TestProgram.Driving(Sub() Main.EntryButtonsPointsR.PerformClick(), OnForm:=Function(Window)
+                                                                                 Dim Points = TryCast(Window, PointsTable)
+                                                                                 If Points Is Nothing Then Return False
+                                                                                 Received = Points.PointsList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & i.SubItems(1).Text).ToArray()
+                                                                                 Points.Close()
+                                                                                 Return True
+                                                                             End Function)
+        File.Delete(Sheet)
+        Assert.Equal({"Norway 10"}, Received)
+    End Sub
+
+    <Fact>
+    Public Sub ALocalPictureOfThePicturesFolderShowsOnTheEntryAndContestPages()
+        Dim Folder As String = Path.Combine(TestDatabase.Folder, "pictures")
+        Dim Thumbs As String = LanveLin.ES.RealDirectoryPath() & "thumb"
+        If Directory.Exists(Thumbs) Then Directory.Delete(Thumbs, True)
+        TestDatabase.RedPicture(Path.Combine(Folder, "sweden.png"))
+        TestDatabase.RedPicture(Path.Combine(Folder, "stage.png"))
+        LanveLin.ES.DirForPic = Folder
+        Main.AddMultimediaToDatabase("", "Sweden", "2001", "Picture", "sweden.png")
+        Main.AddMultimediaToDatabase("", "Contest", "2001", "Picture", "stage.png")
+        Dim Red = Function(Pictures As ImageList) CType(Pictures.Images(0), Drawing.Bitmap).GetPixel(80, 80).ToArgb() = Drawing.Color.Red.ToArgb()
+        ' The contest page, drawn once from the picture and again from its cached thumbnail.
+        For Each Draw As Integer In {1, 2}
+            Main.RefreshSelectedTab()
+            Assert.True(Red(Main.MultimediaPicturesImageList))
+        Next
+        SelectItem(Main.ListOfEntriesFinal, "Sweden", 2)
+        Main.EntryMenuOpen.PerformClick()
+        Assert.True(Red(Main.PicturesImageList))
+    End Sub
+
+    <Fact>
     Public Sub ABackupIsMadeAndRestored()
         Dim Backup As String = Path.Combine(TestDatabase.Folder, "mine.esb")
         File.Delete(Backup)

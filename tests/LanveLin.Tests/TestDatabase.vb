@@ -38,6 +38,15 @@ Public Module TestDatabase
         AddEntry(2001, "Norway", "Song B", "2", 1, 180)
     End Sub
 
+    ''' <summary>A red picture of 40 by 40, as a PNG file.</summary>
+    Public Sub RedPicture(ByVal FileName As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(FileName))
+        Using Picture As New Drawing.Bitmap(40, 40), Paint As Drawing.Graphics = Drawing.Graphics.FromImage(Picture)
+            Paint.Clear(Drawing.Color.Red)
+            Picture.Save(FileName, Drawing.Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
     Public Function AddEntry(ByVal Year As Integer, ByVal Country As String, ByVal Title As String, ByVal Artists As String, ByVal Position As Byte, ByVal Points As Short, Optional ByVal Composers As String = Nothing, Optional ByVal Lyricists As String = Nothing) As Integer
         Dim Data As New ContestsDataSet()
         Dim Entry = Data.MainEntries.NewMainEntriesRow()

@@ -13,11 +13,14 @@ Friend Module TestProgram
 
     ''' <summary>
     ''' Starts the program's main window on the test database, as My.Application starts it, with
-    ''' no update check, in English.
+    ''' no update check, in English, with no multimedia folders.
     ''' </summary>
     Friend Function Start() As MainWindow
         LanveLin.ES.WriteINI("Internal", "CheckOnStartup", "0", "settings.ini")
         LanveLin.ES.WriteINI("Internal", "Language", "English", "settings.ini")
+        For Each Folder As String In {"Pictures", "Music", "Videos"}
+            LanveLin.ES.WriteINI("Directories", Folder, "", "settings.ini")
+        Next
         Dim Main As MainWindow = Forms.MainWindow
         Main.Show()
         Application.DoEvents()
