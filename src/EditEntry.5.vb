@@ -90,6 +90,7 @@ Partial Public Class EditEntry
             If MainWindow.ContestsDataSet.Countries.FindByCountry_Name(Entry.Country) Is Nothing Then
                 MainWindow.ContestsDataSet.Countries.AddCountriesRow(Entry.Country)
                 MainWindow.CountriesTableAdapter.Update(MainWindow.ContestsDataSet.Countries)
+                MainWindow.RefreshLeftPanels()
             End If
             If Entry.RowState = DataRowState.Detached Then MainWindow.ContestsDataSet.MainEntries.AddMainEntriesRow(Entry)
             Me.Validate()

@@ -221,7 +221,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Video")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & Strings.Split(XmlReader.Value, "@")(0) & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 ' The stored value is "link@start@duration", and the start and

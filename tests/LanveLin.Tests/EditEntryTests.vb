@@ -53,7 +53,7 @@ Public Class EditEntryTests
         Assert.True(Denmark.IsPositionSemiFinalNull)
         Assert.Equal("Nyberg", Main.ContestsDataSet.Artists.FindByID(CInt(Denmark.ArtistID)).Last_Name)
         Assert.Equal("La la", File.ReadAllText(LanveLin.ES.RealDirectoryPath() & "Countries\Denmark\2001.txt"))
-        Assert.Contains("Denmark", Main.CountriesListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).Concat(Main.ContestsDataSet.Countries.Select(Function(c) c.Country_Name)))
+        Assert.Contains("Denmark", Main.CountriesListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
 
         InEntryDialog(Main.EntryMenuEdit, "Denmark", Sub(Dialog)
                                                          Dialog.SongTitleText.Text = "Renamed"

@@ -137,9 +137,11 @@ Public Class MainWindowTests
         Assert.Equal({"Sweden"}, Texts(Main.ListOfEntriesFinal, 2))
     End Sub
 
-    <Fact>
-    Public Sub AVersion3DatabaseAddsItsMultimediaAndNotes()
-        ' A database of version 3: its own MainEntries columns, the multimedia in the entry row.
+    ''' <summary>
+    ''' Tools > Update from version 3, on a database of version 3: its own MainEntries columns, the
+    ''' multimedia in the entry row.
+    ''' </summary>
+    Private Function UpdateFromVersion3() As List(Of String)
         Dim Folder As String = Path.Combine(TestDatabase.Folder, "v3")
         Directory.CreateDirectory(Folder)
         Dim Old As New LanveLin3DataSet()
@@ -155,14 +157,49 @@ Public Class MainWindowTests
             Writer.WriteLine("Standard Jet DB")
             Old.WriteXml(Writer, Data.XmlWriteMode.WriteSchema)
         End Using
+        Return TestProgram.Driving(Sub() Main.UpdateES3ToolStripMenuItem.PerformClick(), DialogResult.No, Path.Combine(Folder, "LanveLin.mdb"))
+    End Function
 
-        Dim Asked = TestProgram.Driving(Sub() Main.UpdateES3ToolStripMenuItem.PerformClick(), DialogResult.No, Path.Combine(Folder, "LanveLin.mdb"))
-        Assert.Single(Asked)
+    <Fact>
+    Public Sub AVersion3DatabaseAddsItsMultimediaAndNotes()
+        Assert.Single(UpdateFromVersion3())
         Dim Read = Database()
         Assert.Equal("Winner", Read.MainEntries.Single(Function(r) r.Year = 1999).Notes)
         Dim Video = Read.Multimedia.Single(Function(r) r.Type = "Video")
         Assert.Equal({"clip.avi", "30", "120"}, {Video.Link, Video.StartTime, Video.Duration})
         Assert.Equal("sweden99.jpg", Read.Multimedia.Single(Function(r) r.Type = "Picture").Link)
+    End Sub
+
+    <Fact>
+    Public Sub AVersion3DatabaseReadAgainAddsNoSecondLink()
+        UpdateFromVersion3()
+        UpdateFromVersion3()
+        Assert.Equal(2, Database().Multimedia.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateLinksLinksTheFilesOfTheMediaFoldersWhateverTheCaseOfTheirNames()
+        Dim Folder As String = Path.Combine(TestDatabase.Folder, "media")
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Directory.CreateDirectory(Folder)
+        For Each Name As String In {"Sweden1999.jpg", "Norway2001.PNG", "Sweden2001.mp3", "Norway2001.avi", "Denmark2001.mp3"}
+            File.WriteAllText(Path.Combine(Folder, Name), "")
+        Next
+        LanveLin.ES.DirForPic = Folder
+        LanveLin.ES.DirForMusic = Folder
+        LanveLin.ES.DirForVideo = Folder
+        Dim Results As New List(Of String)
+        For Run As Integer = 1 To 2
+            TestProgram.Driving(Sub() Main.UpdateLinksStripMenuItem.PerformClick(), OnForm:=Function(Window)
+                                                                                        Dim Links = TryCast(Window, UpdateLinks)
+                                                                                        If Links Is Nothing Then Return False
+                                                                                        Results.Add(Links.ResultLabel.Text)
+                                                                                        Links.Close()
+                                                                                        Return True
+                                                                                    End Function)
+        Next
+        Assert.Equal({"2 pictures added, 1 music files added, 1 videos added", "0 pictures added, 0 music files added, 0 videos added"}, Results.ToArray())
+        Assert.Equal({"Norway2001.PNG", "Norway2001.avi", "Sweden1999.jpg", "Sweden2001.mp3"}, Database().Multimedia.Select(Function(r) r.Link).OrderBy(Function(l) l, StringComparer.Ordinal).ToArray())
     End Sub
 
     <Fact>
