@@ -120,12 +120,14 @@ Module ES
         ' Create an array of filter string
         Dim MultipleFilters() As String = Filter.Split("|")
 
-        ' for each filter find mathing file names, ignoring case as Windows does
+        ' The folder is listed once; for each filter find mathing file names, ignoring case as
+        ' Windows does
+        Dim FolderFiles = My.Computer.FileSystem.GetFiles(SourceFolder, If(searchOption = System.IO.SearchOption.AllDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly))
         Dim FilterTemp As String
         ' Runs one search per pattern, so a file matching two patterns is listed twice.
         For Each FilterTemp In MultipleFilters
             ' add found file names to array list
-            alFiles.AddRange(My.Computer.FileSystem.GetFiles(SourceFolder, If(searchOption = System.IO.SearchOption.AllDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly)).Where(Function(FoundFile) UCase(FoundFile) Like UCase(FilterTemp)).ToArray())
+            alFiles.AddRange(FolderFiles.Where(Function(FoundFile) UCase(FoundFile) Like UCase(FilterTemp)).ToArray())
         Next
         ' returns string array of relevant file names
         getFiles = alFiles.ToArray(Type.GetType("System.String"))
