@@ -17,6 +17,10 @@ Public Module TestDatabase
 
     Public Sub Reset()
         File.Copy(Path.Combine(Folder, "empty.mdb"), DatabasePath, True)
+        ' The automatic backups of earlier tests go too, since the program numbers a day's backups
+        ' up to 255 only; the folder stays, as the backup dialogs open in it.
+        Dim Backups As String = Path.Combine(Folder, "Backups")
+        If Directory.Exists(Backups) Then Array.ForEach(Directory.GetFiles(Backups, "Autobackup*"), AddressOf File.Delete)
     End Sub
 
     ''' <summary>
