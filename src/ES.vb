@@ -313,25 +313,25 @@ Module ES
 
     ''' <summary>
     ''' Any colon marks an absolute path, either a drive letter or a URL, which is returned
-    ''' unchanged. Anything else is taken as relative to the folder for its type. An unknown type
-    ''' gives "".
+    ''' unchanged, as is a whole path that begins at a root. Anything else is taken as relative to
+    ''' the folder for its type. An unknown type gives "".
     ''' </summary>
     Public Function FilenameUnited(ByVal whatfile As String, ByVal whattype As String) As String
         Select Case whattype
             Case "Picture"
-                If InStr(whatfile, ":", CompareMethod.Text) <> 0 Then
+                If InStr(whatfile, ":", CompareMethod.Text) <> 0 OrElse Path.IsPathRooted(whatfile) Then
                     Return whatfile
                 Else
                     Return DirForPic & "\" & whatfile
                 End If
             Case "Music"
-                If InStr(whatfile, ":", CompareMethod.Text) <> 0 Then
+                If InStr(whatfile, ":", CompareMethod.Text) <> 0 OrElse Path.IsPathRooted(whatfile) Then
                     Return whatfile
                 Else
                     Return DirForMusic & "\" & whatfile
                 End If
             Case "Video"
-                If InStr(whatfile, ":", CompareMethod.Text) <> 0 Then
+                If InStr(whatfile, ":", CompareMethod.Text) <> 0 OrElse Path.IsPathRooted(whatfile) Then
                     Return whatfile
                 Else
                     Return DirForVideo & "\" & whatfile

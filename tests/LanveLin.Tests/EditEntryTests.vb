@@ -122,6 +122,11 @@ Public Class EditEntryTests
                                                     End Sub, FileName:=Picture)
         Main.MultimediaTableAdapter.Fill(Main.ContestsDataSet.Multimedia)
         Assert.Equal(Picture, Main.ContestsDataSet.Multimedia.Single().Link)
+        ' The entry's page finds it by its whole path: its own thumbnail, not the placeholder.
+        Main.ListOfEntriesFinal.Focus()
+        Main.ListOfEntriesFinal.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "Sweden").Selected = True
+        Main.EntryMenuOpen.PerformClick()
+        Assert.Equal(Drawing.Color.Red.ToArgb(), CType(Main.PicturesImageList.Images(0), Drawing.Bitmap).GetPixel(80, 80).ToArgb())
     End Sub
 
     <Fact>
