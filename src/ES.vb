@@ -124,7 +124,7 @@ Module ES
         ' Windows does
         Dim FolderFiles = My.Computer.FileSystem.GetFiles(SourceFolder, If(searchOption = System.IO.SearchOption.AllDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly))
         Dim FilterTemp As String
-        ' Runs one search per pattern, so a file matching two patterns is listed twice.
+        ' Each pattern is matched in turn, so a file matching two patterns is listed twice.
         For Each FilterTemp In MultipleFilters
             ' add found file names to array list
             alFiles.AddRange(FolderFiles.Where(Function(FoundFile) UCase(FoundFile) Like UCase(FilterTemp)).ToArray())
@@ -342,9 +342,9 @@ Module ES
     End Function
 
     ''' <summary>
-    ''' When the type's folder is set and its text occurs in the path, the front is cut by the folder length plus
-    ''' one separator: with DirForPic C:\Pics, C:\Pics\a.jpg gives a.jpg. Other paths come back
-    ''' whole, and an unknown type gives "".
+    ''' When the type's folder is set and its text occurs in the path, the front is cut by the
+    ''' folder length plus one separator: with DirForPic C:\Pics, C:\Pics\a.jpg gives a.jpg. Other
+    ''' paths come back whole, and an unknown type gives "".
     ''' </summary>
     Public Function FilenameSeparated(ByVal whatfile As String, ByVal whattype As String) As String
         Select Case whattype
