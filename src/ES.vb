@@ -16,7 +16,7 @@ Module ES
     ''' the named INI file to disk instead of writing a key.
     ''' </summary>
     Private Declare Function FlushPrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As Integer, ByVal lpKeyName As Integer, ByVal lpString As Integer, ByVal lpFileName As String) As Integer
-    Declare Function GetTickCount Lib "kernel32" () As Long
+    Declare Function GetTickCount Lib "kernel32" () As UInteger
 
     Public Class PersonsList
         Public ID As Integer
@@ -343,26 +343,26 @@ Module ES
 
     ''' <summary>
     ''' When the type's folder is set and its text occurs in the path, the front is cut by the
-    ''' folder length plus one separator: with DirForPic C:\Pics, C:\Pics\a.jpg gives a.jpg. Other
-    ''' paths come back whole, and an unknown type gives "".
+    ''' folder and its separator: with DirForPic C:\Pics or C:\Pics\, C:\Pics\a.jpg gives a.jpg.
+    ''' Other paths come back whole, and an unknown type gives "".
     ''' </summary>
     Public Function FilenameSeparated(ByVal whatfile As String, ByVal whattype As String) As String
         Select Case whattype
             Case "Picture"
                 If DirForPic <> "" AndAlso InStr(whatfile, DirForPic, CompareMethod.Text) <> 0 Then
-                    Return Right(whatfile, Len(whatfile) - Len(DirForPic) - 1)
+                    Return Right(whatfile, Len(whatfile) - Len(ApplySlash(DirForPic)))
                 Else
                     Return whatfile
                 End If
             Case "Music"
                 If DirForMusic <> "" AndAlso InStr(whatfile, DirForMusic, CompareMethod.Text) <> 0 Then
-                    Return Right(whatfile, Len(whatfile) - Len(DirForMusic) - 1)
+                    Return Right(whatfile, Len(whatfile) - Len(ApplySlash(DirForMusic)))
                 Else
                     Return whatfile
                 End If
             Case "Video"
                 If DirForVideo <> "" AndAlso InStr(whatfile, DirForVideo, CompareMethod.Text) <> 0 Then
-                    Return Right(whatfile, Len(whatfile) - Len(DirForVideo) - 1)
+                    Return Right(whatfile, Len(whatfile) - Len(ApplySlash(DirForVideo)))
                 Else
                     Return whatfile
                 End If
@@ -424,6 +424,7 @@ Module ES
                         Exit Sub
                     End If
                 Catch expp As Exception
+                    FileClose(1)
                     MsgBox((MainWindow.TranslateLine("TextOperationFailed") & vbCr & vbCr & expp.Message), MsgBoxStyle.OkOnly)
                     Exit Sub
                 End Try
@@ -607,8 +608,8 @@ Module ES
         ' Rnd returns a value from 0 up to but not including 1, so RndNum is 1 to 999.
         Dim RndNum As Integer = Int((999 * Rnd()) + 1)
         Dim RndString As String = Replace(Str(RndNum), " ", "")
-        If Len(Str(RndNum)) < 3 Then
-            Return SourceFilename & "-" & StrDup((3 - Len(RndString)), "0") & Str(RndNum) & "." & FilenameExtension
+        If Len(RndString) < 3 Then
+            Return SourceFilename & "-" & StrDup((3 - Len(RndString)), "0") & RndString & "." & FilenameExtension
         Else
             Return SourceFilename & "-" & RndString & "." & FilenameExtension
         End If

@@ -257,7 +257,7 @@ Partial Public Class EditEntry
                 PictureBox1.Image = RemoteImageToPicture(Picture)
             ElseIf My.Computer.FileSystem.FileExists(Picture) Then
                 Dim PictureStream As New FileStream(Picture, FileMode.Open, FileAccess.Read)
-                PictureBox1.Image = Image.FromStream(PictureStream)
+                PictureBox1.Image = New Bitmap(Image.FromStream(PictureStream))
                 PictureStream.Dispose()
             Else
                 PictureBox1.Image = My.Resources.nopicfound

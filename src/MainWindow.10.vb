@@ -72,12 +72,11 @@ Partial Public Class MainWindow
                                     tmpContestRow.City = reader.Value
                                     reader.MoveToAttribute("Semifinal")
                                     If reader.Value <> "" Then
-                                        ' No provider is given, so the current culture applies.
-                                        ' The "/" in the format then stands for that culture's
-                                        ' date separator. With "/" as separator, "05/14/2016"
-                                        ' reads as 14 May 2016. A value that does not parse is
-                                        ' stored as null and the import goes on.
-                                        If Date.TryParseExact(reader.Value, "MM/dd/yyyy", Nothing, Globalization.DateTimeStyles.None, DateValue) = False Then
+                                        ' Packages write dates with "/" whatever the culture,
+                                        ' so "05/14/2016" reads as 14 May 2016 everywhere. A
+                                        ' value that does not parse is stored as null and the
+                                        ' import goes on.
+                                        If Date.TryParseExact(reader.Value, "MM/dd/yyyy", InvariantCulture, Globalization.DateTimeStyles.None, DateValue) = False Then
                                             tmpContestRow.SetSemifinal_DateNull()
                                         Else
                                             tmpContestRow.Semifinal_Date = DateValue
@@ -88,7 +87,7 @@ Partial Public Class MainWindow
                                     reader.MoveToAttribute("Final")
                                     ' There is no empty check here. An empty value fails to parse
                                     ' and also ends up null.
-                                    If Date.TryParseExact(reader.Value, "MM/dd/yyyy", Nothing, Globalization.DateTimeStyles.None, DateValue) = False Then
+                                    If Date.TryParseExact(reader.Value, "MM/dd/yyyy", InvariantCulture, Globalization.DateTimeStyles.None, DateValue) = False Then
                                         tmpContestRow.SetFinal_DateNull()
                                     Else
                                         tmpContestRow.Final_Date = DateValue
@@ -126,7 +125,7 @@ Partial Public Class MainWindow
                                 tmpContestRow.City = reader.Value
                                 reader.MoveToAttribute("Semifinal")
                                 If reader.Value <> "" Then
-                                    If Date.TryParseExact(reader.Value, "MM/dd/yyyy", Nothing, Globalization.DateTimeStyles.None, DateValue) = False Then
+                                    If Date.TryParseExact(reader.Value, "MM/dd/yyyy", InvariantCulture, Globalization.DateTimeStyles.None, DateValue) = False Then
                                         tmpContestRow.SetSemifinal_DateNull()
                                     Else
                                         tmpContestRow.Semifinal_Date = DateValue
@@ -135,7 +134,7 @@ Partial Public Class MainWindow
                                     tmpContestRow.SetSemifinal_DateNull()
                                 End If
                                 reader.MoveToAttribute("Final")
-                                If Date.TryParseExact(reader.Value, "MM/dd/yyyy", Nothing, Globalization.DateTimeStyles.None, DateValue) = False Then
+                                If Date.TryParseExact(reader.Value, "MM/dd/yyyy", InvariantCulture, Globalization.DateTimeStyles.None, DateValue) = False Then
                                     tmpContestRow.SetFinal_DateNull()
                                 Else
                                     tmpContestRow.Final_Date = DateValue
@@ -160,6 +159,7 @@ Partial Public Class MainWindow
                                     ContestsBindingSource.EndEdit()
                                 Catch ex As Exception
                                     reader.Close()
+                                    WaitProcedure("", False)
                                     MsgBox(TranslateLine("TextUpdateFailed") & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Update Failed")
                                     Exit Sub
                                 End Try
@@ -193,6 +193,7 @@ Partial Public Class MainWindow
                                 Package.ArtistsListView.Items(Package.ArtistsListView.Items.Count - 1).SubItems.Add(tmpID)
                             Else
                                 reader.Close()
+                                WaitProcedure("", False)
                                 MsgBox(TranslateLine("TextUpdateFailed"), MsgBoxStyle.Critical, "Update Failed")
                                 Exit Sub
                             End If
@@ -225,6 +226,7 @@ Partial Public Class MainWindow
                                 CountriesBindingSource.EndEdit()
                             Catch ex As Exception
                                 reader.Close()
+                                WaitProcedure("", False)
                                 MsgBox(TranslateLine("TextUpdateFailed") & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Update Failed")
                                 Exit Sub
                             End Try
@@ -246,7 +248,7 @@ Partial Public Class MainWindow
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
                             For j As Integer = 0 To Package.ArtistsListView.Items.Count - 1
                                 If Package.ArtistsListView.Items(j).SubItems(2).Text = GetSyntelestisID(reader.Value, i) Then
-                                    If i = 0 Then
+                                    If tmpString = "" Then
                                         tmpString = Package.ArtistsListView.Items(j).SubItems(3).Text
                                     Else
                                         tmpString = tmpString & "," & Package.ArtistsListView.Items(j).SubItems(3).Text
@@ -261,7 +263,7 @@ Partial Public Class MainWindow
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
                             For j As Integer = 0 To Package.ArtistsListView.Items.Count - 1
                                 If Package.ArtistsListView.Items(j).SubItems(2).Text = GetSyntelestisID(reader.Value, i) Then
-                                    If i = 0 Then
+                                    If tmpString = "" Then
                                         tmpString = Package.ArtistsListView.Items(j).SubItems(3).Text
                                     Else
                                         tmpString = tmpString & "," & Package.ArtistsListView.Items(j).SubItems(3).Text
@@ -280,7 +282,7 @@ Partial Public Class MainWindow
                         For i As Byte = 0 To GetSyntelestisTotal(reader.Value) - 1
                             For j As Integer = 0 To Package.ArtistsListView.Items.Count - 1
                                 If Package.ArtistsListView.Items(j).SubItems(2).Text = GetSyntelestisID(reader.Value, i) Then
-                                    If i = 0 Then
+                                    If tmpString = "" Then
                                         tmpString = Package.ArtistsListView.Items(j).SubItems(3).Text
                                     Else
                                         tmpString = tmpString & "," & Package.ArtistsListView.Items(j).SubItems(3).Text
@@ -469,9 +471,9 @@ Partial Public Class MainWindow
         Writer.WriteStartElement("Contest")
         Writer.WriteAttributeString("Year", WhatYear)
         Writer.WriteAttributeString("City", If(ContestRow.IsCityNull, "", ContestRow.City))
-        ' The "MM/dd/yyyy" pattern ReadPackage parses, in the same culture.
-        Writer.WriteAttributeString("Semifinal", If(ContestRow.IsSemifinal_DateNull, "", Format(ContestRow.Semifinal_Date, "MM/dd/yyyy")))
-        Writer.WriteAttributeString("Final", If(ContestRow.IsFinal_DateNull, "", Format(ContestRow.Final_Date, "MM/dd/yyyy")))
+        ' The "MM/dd/yyyy" pattern ReadPackage parses, with "/" in any culture.
+        Writer.WriteAttributeString("Semifinal", If(ContestRow.IsSemifinal_DateNull, "", ContestRow.Semifinal_Date.ToString("MM/dd/yyyy", InvariantCulture)))
+        Writer.WriteAttributeString("Final", If(ContestRow.IsFinal_DateNull, "", ContestRow.Final_Date.ToString("MM/dd/yyyy", InvariantCulture)))
         Writer.WriteAttributeString("Venue", If(ContestRow.IsVenueNull, "", ContestRow.Venue))
         Writer.WriteAttributeString("Presenters", If(ContestRow.IsPresentersNull, "", ContestRow.Presenters))
         Writer.WriteAttributeString("Final_Act", If(ContestRow.IsFinal_ActNull, "", ContestRow.Final_Act))

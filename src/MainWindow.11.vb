@@ -173,7 +173,7 @@ Partial Public Class MainWindow
         Seconds = Seconds - (MinutesX * 60) - (HoursX * 3600) - (DaysX * 86400)
 
         TextSeconds = Seconds
-        If MinutesX > 0 Then
+        If MinutesX > 0 Or HoursX > 0 Then
             tmpText = MinutesX & ":"
             TextSeconds = tmpText & TextSeconds
         End If
@@ -365,14 +365,14 @@ Partial Public Class MainWindow
                 For i = 0 To DV.Count - 1
                     If Not IsDBNull(DV.Item(i)(6)) Then
                         ContestVideosToolStripMenuItem.DropDownItems.Add(DV.Item(i)(6))
-                        If DV.Item(i)(3).ToString.Contains("http:") Then
+                        If DV.Item(i)(3).ToString.Contains("http") Then
                             ContestVideosToolStripMenuItem.DropDownItems(ContestVideosToolStripMenuItem.DropDownItems.Count - 1).Image = My.Resources.network_32
                         Else
                             ContestVideosToolStripMenuItem.DropDownItems(ContestVideosToolStripMenuItem.DropDownItems.Count - 1).Image = My.Resources.pc_icon
                         End If
                     Else
                         ContestVideosToolStripMenuItem.DropDownItems.Add(TranslateLine("TextVideo") & " #" & i + 1)
-                        If DV.Item(i)(3).ToString.Contains("http:") Then
+                        If DV.Item(i)(3).ToString.Contains("http") Then
                             ContestVideosToolStripMenuItem.DropDownItems(ContestVideosToolStripMenuItem.DropDownItems.Count - 1).Image = My.Resources.network_32
                         Else
                             ContestVideosToolStripMenuItem.DropDownItems(ContestVideosToolStripMenuItem.DropDownItems.Count - 1).Image = My.Resources.pc_icon

@@ -104,7 +104,7 @@ Partial Public Class MainWindow
                 Else
                     If My.Computer.FileSystem.FileExists(Viewer.FilesToOpen.Items(0).ToString) Then
                         imageEx = New System.IO.FileStream(Viewer.FilesToOpen.Items(0).ToString, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        imageItem = Image.FromStream(imageEx)
+                        imageItem = New Bitmap(Image.FromStream(imageEx))
                         imageEx.Dispose()
                         Viewer.PictureViewer.Image = imageItem
                     Else

@@ -71,7 +71,7 @@ Partial Public Class MainWindow
     Private Function LeftPanelImage(ByVal RelativeFile As String) As Image
         If Not My.Computer.FileSystem.FileExists(ES.RealDirectoryPath & RelativeFile) Then RelativeFile = "Contests\Logos\1957.jpg"
         Dim ImageStream As New FileStream(ES.RealDirectoryPath & RelativeFile, FileMode.Open, FileAccess.Read)
-        Dim Img As Image = Image.FromStream(ImageStream)
+        Dim Img As Image = New Bitmap(Image.FromStream(ImageStream))
         ImageStream.Dispose()
         Return Img
     End Function

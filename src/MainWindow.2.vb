@@ -118,7 +118,7 @@ Partial Public Class MainWindow
 
                     Viewer.FilesToOpen.SelectedIndex = 0
                     Dim picStream As New System.IO.FileStream(Viewer.FilesToOpen.Items.Item(0).ToString, IO.FileMode.Open, IO.FileAccess.Read)
-                    Dim pic As Image = Bitmap.FromStream(picStream)
+                    Dim pic As Image = New Bitmap(Bitmap.FromStream(picStream))
                     picStream.Dispose()
                     Viewer.PictureViewer.Image = pic
 
@@ -240,7 +240,7 @@ Partial Public Class MainWindow
 
                     Viewer.FilesToOpen.SelectedIndex = 0
                     Dim picStream As New System.IO.FileStream(Viewer.FilesToOpen.Items.Item(0).ToString, IO.FileMode.Open, IO.FileAccess.Read)
-                    Dim pic As Image = Bitmap.FromStream(picStream)
+                    Dim pic As Image = New Bitmap(Bitmap.FromStream(picStream))
                     picStream.Dispose()
                     Viewer.PictureViewer.Image = pic
 

@@ -71,6 +71,8 @@ Partial Public Class MainWindow
 		Dim thumbBitmap = New Bitmap(Pict.ClientSize.Width, Pict.ClientSize.Height)
 		Pict.DrawToBitmap(thumbBitmap, Pict.ClientRectangle)
 		PicturesImageList.Images.Add(CStr(Imagenumber), thumbBitmap)
+		Screenshot.Dispose()
+		Pict.Dispose()
 		provImage.Dispose()
 		PictureStream.Dispose()
 	End Sub

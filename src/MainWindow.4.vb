@@ -78,7 +78,7 @@ Partial Public Class MainWindow
             ' Dir returns an empty string when the file is missing, leaving the logo box empty.
             If Dir(ES.RealDirectoryPath & "Contests\Logos\" & WhatYear & ".jpg") <> "" Then
                 Dim imagestream As New FileStream(ES.RealDirectoryPath & "Contests\Logos\" & WhatYear & ".jpg", FileMode.Open, FileAccess.Read)
-                Dim img As System.Drawing.Image = Drawing.Image.FromStream(imagestream)
+                Dim img As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream))
                 imagestream.Dispose()
                 .Image = img
             End If
@@ -100,8 +100,9 @@ Partial Public Class MainWindow
             .BackColor = ES.WhatBackColor
             .ForeColor = ES.WhatHeaderColor
             .TextAlign = ContentAlignment.TopCenter
-            ' WhatYear is coerced to a number here, e.g. "2008" - 1955 gives 53.
-            .Text = WhatYear - 1955 & "th Eurovision Song Contest: " & WhatYear
+            ' WhatYear is coerced to a number here, e.g. "2008" - 1955 gives 53, shown as "53rd".
+            Dim Edition As Integer = WhatYear - 1955
+            .Text = Edition & If(Edition Mod 10 >= 1 And Edition Mod 10 <= 3 And Edition Mod 100 \ 10 <> 1, Choose(Edition Mod 10, "st", "nd", "rd"), "th") & " Eurovision Song Contest: " & WhatYear
             .TextAlign = ContentAlignment.MiddleCenter
         End With
 
@@ -316,7 +317,7 @@ Partial Public Class MainWindow
                 ' across them.
                 If Dir(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif") <> "" Then
                     Dim imagestream As New FileStream(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif", FileMode.Open, FileAccess.Read)
-                    Dim img As System.Drawing.Image = Drawing.Image.FromStream(imagestream)
+                    Dim img As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream))
                     imagestream.Dispose()
                     SmallFlags.Images.Add(img)
                 Else
@@ -324,7 +325,7 @@ Partial Public Class MainWindow
                     ' When no flag file exists, Contests\Logos\1957.jpg is added instead so the
                     ' image count never falls behind the row count.
                     Dim imagestream2 As New FileStream(ES.RealDirectoryPath & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                    Dim img2 As System.Drawing.Image = Drawing.Image.FromStream(imagestream2)
+                    Dim img2 As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream2))
                     imagestream2.Dispose()
                     SmallFlags.Images.Add(img2)
 
@@ -346,7 +347,7 @@ Partial Public Class MainWindow
                     For SongArtistsnumber As Byte = 0 To SongArtists.Count - 1
                         MyArtist = ContestsDataSet.Artists.FindByID(SongArtists(SongArtistsnumber))
                         If MyArtist Is Nothing Then
-                            ArtistName = "Not Available"
+                            ArtistName = ArtistName & If(SongArtistsnumber > 0, ", ", "") & "Not Available"
                         Else
                             If MyArtist.IsFirst_NameNull Then
                                 If SongArtistsnumber > 0 Then
@@ -372,16 +373,16 @@ Partial Public Class MainWindow
 
                 ' One DataView is reused; each new RowFilter replaces the previous one, giving
                 ' separate picture, music and video counts per country and year.
-                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
+                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
                 If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
-                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
+                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
                 If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
-                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
+                MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
                 If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                YouWhere.EndUpdate()
             Next
-            YouWhere.EndUpdate()
         End If
 
         'verifica maggiore di zero su stringa posizione
@@ -392,13 +393,13 @@ Partial Public Class MainWindow
 
             If Dir(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif") <> "" Then
                 Dim LargeImageStream As New FileStream(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif", FileMode.Open, FileAccess.Read)
-                Dim LargeImage As System.Drawing.Image = Drawing.Image.FromStream(LargeImageStream)
+                Dim LargeImage As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(LargeImageStream))
                 LargeImageStream.Dispose()
                 LargeFlags.Images.Add(LargeImage)
             Else
 
                 Dim imagestream2 As New FileStream(ES.RealDirectoryPath & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                Dim img2 As System.Drawing.Image = Drawing.Image.FromStream(imagestream2)
+                Dim img2 As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream2))
                 imagestream2.Dispose()
                 LargeFlags.Images.Add(img2)
             End If
@@ -418,7 +419,7 @@ Partial Public Class MainWindow
                 For SongArtistsnumber As Byte = 0 To SongArtists.Count - 1
                     MyArtist = ContestsDataSet.Artists.FindByID(SongArtists(SongArtistsnumber))
                     If MyArtist Is Nothing Then
-                        ArtistName = "Not Available"
+                        ArtistName = ArtistName & If(SongArtistsnumber > 0, ", ", "") & "Not Available"
                     Else
                         If MyArtist.IsFirst_NameNull Then
                             If SongArtistsnumber > 0 Then
@@ -440,13 +441,13 @@ Partial Public Class MainWindow
             ListOfEntriesFinal.Items(i).SubItems.Add(ArtistName)
             ListOfEntriesFinal.Items(i).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(5).ToString, 3))
             ListOfEntriesFinal.Items(i).SubItems.Add(MainEntriesFiltered(i).Item(0).ToString)
-            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
+            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
             If MultimediaFiltered.Count > 0 Then ListOfEntriesFinal.Items(i).SubItems.Add(MultimediaFiltered.Count & "x") Else ListOfEntriesFinal.Items(i).SubItems.Add(TranslateLine("TextNo"))
 
-            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
+            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
             If MultimediaFiltered.Count > 0 Then ListOfEntriesFinal.Items(i).SubItems.Add(MultimediaFiltered.Count & "x") Else ListOfEntriesFinal.Items(i).SubItems.Add(TranslateLine("TextNo"))
 
-            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
+            MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
             If MultimediaFiltered.Count > 0 Then ListOfEntriesFinal.Items(i).SubItems.Add(MultimediaFiltered.Count & "x") Else ListOfEntriesFinal.Items(i).SubItems.Add(TranslateLine("TextNo"))
 
         Next
@@ -582,7 +583,7 @@ Partial Public Class MainWindow
                     End If
                     ' DropDownItems(i) is the item just added, because the dropdown starts empty
                     ' and gets one item per row.
-                    MultimediaButtonsSound.DropDownItems(i).Tag = MultimediaFiltered(i).Item(3)
+                    MultimediaButtonsSound.DropDownItems(i).Tag = ES.FilenameUnited(MultimediaFiltered(i).Item(3), "Music")
                 Else
 
                     MultimediaButtonsSound.DropDownItems.Add(TranslateLine("TextMusic") & " #" & i + 1)
@@ -754,9 +755,9 @@ Partial Public Class MainWindow
             AddHandler ListOfEntriesFinal.MouseUp, AddressOf ListOfEntries_MouseUp
             AddHandler ListOfEntriesFinal.ColumnClick, AddressOf ListOfEntriesFinal_ColumnClick
 
-            ' Years without semifinals wire the _1 variants of the edit and print handlers and add
-            ' no pictures button handler.
+            ' Years without semifinals wire the _1 variants of the edit and print handlers.
             AddHandler MultimediaButtonsEdit.Click, AddressOf EditEntryToolStripMenuItem_Click_1
+            AddHandler MultimediaButtonsPics.Click, AddressOf ViewPicturesToolStripMenuItem_Click
             AddHandler MultimediaButtonsSound.DropDownItemClicked, AddressOf MultimediaSound_DropDownItemClicked
             AddHandler MultimediaButtonsVideo.DropDownItemClicked, AddressOf MultimediaVideo_DropDownItemClicked
             AddHandler MultimediaButtonsPrint.Click, AddressOf PrintEntryToolStripMenuItem_Click_1

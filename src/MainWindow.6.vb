@@ -31,10 +31,12 @@ Partial Public Class MainWindow
         PointsTable.PointsList.Items.Clear()
         PointsTable.FlagsImages.Images.Clear()
         PointsTable.PointsList.Sorting = SortOrder.None
+        PointsTable.PointsList.ListViewItemSorter = Nothing
         PointsTable.StatusStrip1.Visible = True
         PointsTable.PointsJList.Items.Clear()
         PointsTable.FlagsJImages.Images.Clear()
         PointsTable.PointsJList.Sorting = SortOrder.None
+        PointsTable.PointsJList.ListViewItemSorter = Nothing
         ' Semi-finalists are listed first; finalists are merged in below, so the columns cover
         ' every country that took part in that year.
         DataViewAll.RowFilter = "Year = '" & EntryButtonsPointsR.Tag & "' and PositionSemiFinal > '0'"
@@ -119,7 +121,7 @@ Partial Public Class MainWindow
         End Try
         If Dir(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif") <> "" Then
             Dim FileStreamGStream As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read)
-            Dim FlagImage As Image = Image.FromStream(FileStreamGStream)
+            Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamGStream))
             FileStreamGStream.Dispose()
             PointsTable.PictureBox1.Image = FlagImage
         End If
@@ -132,12 +134,12 @@ Partial Public Class MainWindow
             If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
                     Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = Image.FromStream(FileStreamStream)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
                     FileStreamStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 Else
                     Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = Image.FromStream(FileStreamStream)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
                     FileStreamStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 End If
@@ -166,10 +168,10 @@ Partial Public Class MainWindow
                     Try
                         CurrentRowJ = ReadTextFileJ.ReadFields()
                         For Each CurrentFieldJ In CurrentRowJ
-                            ' The jury file is written over the same cells, and any cell it does
-                            ' not reach keeps its televoting value. Country is found again from
-                            ' this file.
-                            Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentFieldJ
+                            ' The jury file is written over the same cells, an empty field as no
+                            ' points, and any cell it does not reach keeps its televoting value.
+                            ' Country is found again from this file.
+                            Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = If(CurrentFieldJ = "", Nothing, CurrentFieldJ)
                             If UCase(CurrentFieldJ) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
                             CountriesRow = CountriesRow + 1
                         Next CurrentFieldJ
@@ -190,12 +192,12 @@ Partial Public Class MainWindow
                 If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
                         Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = Image.FromStream(FileStreamStream)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
                         FileStreamStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     Else
                         Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = Image.FromStream(FileStreamStream)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
                         FileStreamStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     End If

@@ -28,12 +28,15 @@ Partial Public Class MainWindow
         Scoresheet.AllCountriesList.Sorted = False
         PointsTable.PointsList.Items.Clear()
         PointsTable.FlagsImages.Images.Clear()
-        ' Sorting stays off while filling, so Items(WP) still refers to the item just added.
+        ' Sorting and the sorter of the last call stay off while filling, so Items(WP) still
+        ' refers to the item just added.
         PointsTable.PointsList.Sorting = SortOrder.None
+        PointsTable.PointsList.ListViewItemSorter = Nothing
         PointsTable.StatusStrip1.Visible = True
         PointsTable.PointsJList.Items.Clear()
         PointsTable.FlagsJImages.Images.Clear()
         PointsTable.PointsJList.Sorting = SortOrder.None
+        PointsTable.PointsJList.ListViewItemSorter = Nothing
         PointsTable.StatusStrip1.Visible = False
 
         ' Year is compared as text against the tag of the red button. Semifinal countries are
@@ -128,7 +131,7 @@ Partial Public Class MainWindow
 
         If Dir(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileAttribute.Normal) <> "" Then
             Dim fs As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read) 'Load the current image into a filestream
-            Dim I As Image = Image.FromStream(fs)      'Create a new image from the filestream
+            Dim I As Image = New Bitmap(Image.FromStream(fs))      'Create a new image from the filestream
             fs.Dispose()                                    'Clear the filestream from memory
             PointsTable.PictureBox1.Image = I
         End If
@@ -142,14 +145,14 @@ Partial Public Class MainWindow
 
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileAttribute.Normal) <> "" Then
                     Dim fs As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileMode.Open, FileAccess.Read) 'Load the current image into a filestream
-                    Dim I As Image = Image.FromStream(fs)      'Create a new image from the filestream
+                    Dim I As Image = New Bitmap(Image.FromStream(fs))      'Create a new image from the filestream
                     fs.Dispose()                                    'Clear the filestream from memory
                     PointsTable.FlagsImages.Images.Add(I)
                 Else
                     ' A fallback image is added when no flag exists, so image indices never fall
                     ' behind item indices.
                     Dim fs As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                    Dim I As Image = Image.FromStream(fs)
+                    Dim I As Image = New Bitmap(Image.FromStream(fs))
                     fs.Dispose()
                     PointsTable.FlagsImages.Images.Add(I)
                 End If
@@ -181,7 +184,7 @@ Partial Public Class MainWindow
                         CurrentRowJ = TFPj.ReadFields()
 
                         For Each CurrentFieldJ In CurrentRowJ
-                            Scoresheet.ScoresheetDataGrid(FieldIndexJ, RowIndexJ).Value = CurrentFieldJ
+                            Scoresheet.ScoresheetDataGrid(FieldIndexJ, RowIndexJ).Value = If(CurrentFieldJ = "", Nothing, CurrentFieldJ)
                             FieldIndexJ = FieldIndexJ + 1
                         Next
                         FieldIndexJ = 0
@@ -203,12 +206,12 @@ Partial Public Class MainWindow
 
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileAttribute.Normal) <> "" Then
                         Dim fs As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileMode.Open, FileAccess.Read) 'Load the current image into a filestream
-                        Dim I As Image = Image.FromStream(fs)      'Create a new image from the filestream
+                        Dim I As Image = New Bitmap(Image.FromStream(fs))      'Create a new image from the filestream
                         fs.Dispose()                                    'Clear the filestream from memory
                         PointsTable.FlagsJImages.Images.Add(I)
                     Else
                         Dim fs As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                        Dim I As Image = Image.FromStream(fs)
+                        Dim I As Image = New Bitmap(Image.FromStream(fs))
                         fs.Dispose()
                         PointsTable.FlagsJImages.Images.Add(I)
                     End If

@@ -140,7 +140,7 @@ Partial Public Class MainWindow
                     ' of CountryYear. For example, "Sweden1974" gives "Sweden" and "1974".
                     EntryCountryYear = Strings.Left(XmlReader.Value, Len(XmlReader.Value) - 4)
                     EntryYear = Strings.Right(XmlReader.Value, 4)
-                    FoundedEntry = ContestsDataSet.Tables("MainEntries").Select("Country = '" & EntryCountryYear & "' and Year = '" & EntryYear & "'")
+                    FoundedEntry = ContestsDataSet.Tables("MainEntries").Select("Country = '" & EntryCountryYear.Replace("'", "''") & "' and Year = '" & EntryYear & "'")
                     ' An entry with no matching Country and Year in MainEntries is skipped
                     ' entirely, including its notes.
                     If FoundedEntry.GetLength(0) > 0 Then
@@ -149,7 +149,7 @@ Partial Public Class MainWindow
                             ' This filter searches the whole Multimedia table, not just this
                             ' entry. A link already stored for any entry is not added a second
                             ' time.
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -161,7 +161,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Pic2")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -173,7 +173,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Pic3")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -185,7 +185,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Pic4")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -197,7 +197,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Pic5")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -209,7 +209,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Sound")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value & "'"
+                            DVMultimedia.RowFilter = "Link = '" & XmlReader.Value.Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
@@ -221,7 +221,7 @@ Partial Public Class MainWindow
                         End If
                         XmlReader.MoveToAttribute("Video")
                         If XmlReader.Value <> "" Then
-                            DVMultimedia.RowFilter = "Link = '" & Strings.Split(XmlReader.Value, "@")(0) & "'"
+                            DVMultimedia.RowFilter = "Link = '" & Strings.Split(XmlReader.Value, "@")(0).Replace("'", "''") & "'"
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 ' The stored value is "link@start@duration", and the start and
@@ -364,9 +364,8 @@ Partial Public Class MainWindow
         ' SortAsc is shared by every list and column, so each click reverses the direction of the
         ' previous click anywhere. It starts False, which means the first click sorts ascending.
         SortAsc = Not SortAsc
-        ' When the first semifinal list does not have focus, the click is applied to the second
-        ' one.
-        If ListOfEntriesSemifinal.Focused Then
+        ' The click sorts the semifinal list whose header was clicked.
+        If sender Is ListOfEntriesSemifinal Then
             tempListView = ListOfEntriesSemifinal
         Else
             tempListView = ListOfEntriesSemifinal2

@@ -25,6 +25,7 @@ Partial Public Class MainWindow
         Try
             My.Computer.Network.DownloadFile("http://data-feed.example/data/" & year & ".esx", RealDirectoryPath() & "mf.xml", "", "", False, 10000, True)
         Catch ex As Exception
+            MsgBox(TranslateLine("TextDownloadFileError"), MsgBoxStyle.Critical, "Error downloading")
         End Try
         ' and then parse it here.
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "mf.xml") Then
@@ -117,6 +118,8 @@ Partial Public Class MainWindow
         ElseIf ListOfEntriesSemifinal2.Focused Then
             ctrl = ListOfEntriesSemifinal2
         End If
+        ' With none of the lists focused there is no chosen entry to delete.
+        If ctrl Is Nothing Then Exit Sub
 
         For Each j As Integer In ctrl.SelectedIndices
 

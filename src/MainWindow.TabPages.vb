@@ -86,14 +86,14 @@ Partial Public Class MainWindow
                     ' was.
                     If My.Forms.EditEntry.DialogResult = Windows.Forms.DialogResult.OK Then
                         ' More than ten columns is taken to mean the list shows a country's
-                        ' entries, and fewer a contest's. The page is rebuilt from the item
-                        ' selected in that side list, so that list must still have a selection.
+                        ' entries, and fewer a contest's. The page is rebuilt for the country or
+                        ' year in its tab's name, whatever the side lists have selected.
                         If ListOfEntriesFinal.Columns.Count > 10 Then
                             ' Country
-                            CreateCountryPage(CountriesListView.SelectedItems(0).Text, False)
+                            CreateCountryPage(Mid(TabPanel2.SelectedTab.Name, 2), False)
                         Else
                             ' Contest
-                            CreateContestPage(ContestsListView.SelectedItems(0).Text)
+                            CreateContestPage(Mid(TabPanel2.SelectedTab.Name, 2))
                         End If
                     End If
             End Select

@@ -11,8 +11,8 @@ Public Class Package
         ' "hiddenFilename" is the label's designer text; any other text is treated as the package
         ' path to select.
         If FilenameLabel.Text <> "hiddenFilename" Then
-            Shell("explorer.exe /select," &
-                  FilenameLabel.Text, AppWinStyle.NormalFocus)
+            Shell("explorer.exe /select,""" &
+                  FilenameLabel.Text & """", AppWinStyle.NormalFocus)
         End If
         Me.Close()
     End Sub

@@ -35,7 +35,7 @@ Public Class Viewer
             PictureViewer.Image = RemoteImageToPicture(FilesToOpen.SelectedItem.ToString, False)
         ElseIf My.Computer.FileSystem.FileExists(FilesToOpen.SelectedItem.ToString) Then
             imageEx = New System.IO.FileStream(FilesToOpen.SelectedItem.ToString, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            imageItem = Image.FromStream(imageEx)
+            imageItem = New Bitmap(Image.FromStream(imageEx))
             imageEx.Dispose()
             PictureViewer.Image = imageItem
         Else

@@ -17,7 +17,7 @@ Partial Public Class MainWindow
         Dim CheckType As Byte = Nothing
         Dim i As Integer
 
-        If ListOfEntriesSemifinal.Items.Count > 0 Then
+        If ListOfEntriesSemifinal.Items.Count > 1 Then
             ' The wrong order is recognised only by the second row showing "03". Any other value
             ' leaves the data and the page untouched.
             If ListOfEntriesSemifinal.Items(1).Text = "03" Then
@@ -357,7 +357,7 @@ Partial Public Class MainWindow
 
             ' Multimedia is matched to an entry by contest year and country, columns 1 and 3 of
             ' the entry view, not by entry ID.
-            MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString & "' and Type = 'Picture'"
+            MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString.Replace("'", "''") & "' and Type = 'Picture'"
             ' For each media type, 1 drops entries that have such media and 2 drops entries that
             ' lack it. Any other value leaves that type unchecked. An entry is listed only if no
             ' check drops it.
@@ -373,7 +373,7 @@ Partial Public Class MainWindow
                     End If
             End Select
             If Not Suitable Then
-                MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString & "' and Type = 'Music'"
+                MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString.Replace("'", "''") & "' and Type = 'Music'"
                 Select Case sounds
                     Case 1
                         If MultimediaView.Count > 0 Then
@@ -387,7 +387,7 @@ Partial Public Class MainWindow
                 End Select
             End If
             If Not Suitable Then
-                MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString & "' and Type = 'Video'"
+                MultimediaView.RowFilter = "ContestYear = '" & EntryView.Item(i)(1).ToString & "' and Country = '" & EntryView.Item(i)(3).ToString.Replace("'", "''") & "' and Type = 'Video'"
                 Select Case videos
                     Case 1
                         If MultimediaView.Count > 0 Then
@@ -409,29 +409,31 @@ Partial Public Class MainWindow
                 ListOfResults.Items(ListOfResults.Items.Count - 1).SubItems.Add(EntryView.Item(i)(3).ToString)
                 ListOfResults.Items(ListOfResults.Items.Count - 1).SubItems.Add(EntryView.Item(i)(4).ToString)
                 ArtistString = ""
-                ' A missing Artists row here shows "Not Available" in place of the names gathered
-                ' so far.
-                Dim ArtistStrings() As String = Split(CStr(EntryView.Item(i)(7)), ",")
-                For j As Byte = 0 To ArtistStrings.Count - 1
-                    Dim Artist As ContestsDataSet.ArtistsRow = Me.ContestsDataSet.Artists.FindByID(CInt(ArtistStrings(j)))
-                    If Artist Is Nothing Then
-                        ArtistString = "Not Available"
-                    Else
-                        If Artist.IsFirst_NameNull Then
-                            If j > 0 Then
-                                ArtistString += ", " & Artist.Last_Name
-                            Else
-                                ArtistString += Artist.Last_Name
-                            End If
+                ' A missing Artists row shows "Not Available" in its place among the names;
+                ' an entry with no artists shows none.
+                If EntryView.Item(i)(7).ToString <> "" Then
+                    Dim ArtistStrings() As String = Split(CStr(EntryView.Item(i)(7)), ",")
+                    For j As Byte = 0 To ArtistStrings.Count - 1
+                        Dim Artist As ContestsDataSet.ArtistsRow = Me.ContestsDataSet.Artists.FindByID(CInt(ArtistStrings(j)))
+                        If Artist Is Nothing Then
+                            ArtistString += If(j > 0, ", ", "") & "Not Available"
                         Else
-                            If j > 0 Then
-                                ArtistString += ", " & Artist.First_Name & " " & Artist.Last_Name
+                            If Artist.IsFirst_NameNull Then
+                                If j > 0 Then
+                                    ArtistString += ", " & Artist.Last_Name
+                                Else
+                                    ArtistString += Artist.Last_Name
+                                End If
                             Else
-                                ArtistString += Artist.First_Name & " " & Artist.Last_Name
+                                If j > 0 Then
+                                    ArtistString += ", " & Artist.First_Name & " " & Artist.Last_Name
+                                Else
+                                    ArtistString += Artist.First_Name & " " & Artist.Last_Name
+                                End If
                             End If
                         End If
-                    End If
-                Next
+                    Next
+                End If
                 ListOfResults.Items(ListOfResults.Items.Count - 1).SubItems.Add(ArtistString)
             End If
         Next

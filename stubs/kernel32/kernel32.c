@@ -166,9 +166,9 @@ int WritePrivateProfileStringA(const char *section, const char *key, const char 
     return f != NULL;
 }
 
-long long GetTickCount(void)
+unsigned int GetTickCount(void)
 {
     struct timespec now;
     clock_gettime(CLOCK_MONOTONIC, &now);
-    return (long long)now.tv_sec * 1000 + now.tv_nsec / 1000000;
+    return (unsigned int)((unsigned long long)now.tv_sec * 1000 + now.tv_nsec / 1000000);
 }
