@@ -70,15 +70,25 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub SearchByCriteriaAndTheFiltersListTheEntriesThatPass()
-        TestProgram.Driving(Sub() Main.SearchToolStripMenuItem2.PerformClick(), OnForm:=Function(Window)
-                                                                                         Dim Search = TryCast(Window, Searching)
-                                                                                         If Search Is Nothing Then Return False
-                                                                                         Search.CountryComboBox.SelectedItem = "Sweden"
-                                                                                         Search.OK_Button.PerformClick()
-                                                                                         Return True
-                                                                                     End Function)
+        TestDatabase.AddEntry(2001, "Denmark", "Song D", Nothing, 3, 13)
+        Main.ContestsDataSet.Countries.AddCountriesRow("Denmark")
+        Main.CountriesTableAdapter.Update(Main.ContestsDataSet.Countries)
+        Main.MainEntriesTableAdapter.Fill(Main.ContestsDataSet.MainEntries)
+        Dim Search = Sub(Country As String) TestProgram.Driving(Sub() Main.SearchToolStripMenuItem2.PerformClick(), OnForm:=Function(Window)
+                                                                                                                        Dim Searching = TryCast(Window, Searching)
+                                                                                                                        If Searching Is Nothing Then Return False
+                                                                                                                        Searching.CountryComboBox.SelectedItem = Country
+                                                                                                                        Searching.OK_Button.PerformClick()
+                                                                                                                        Return True
+                                                                                                                    End Function)
+        Search("Sweden")
         Assert.Equal({"1999", "2001"}, Texts(Main.ListOfResults, 1))
         Assert.All(Texts(Main.ListOfResults, 2), Sub(c) Assert.Equal("Sweden", c))
+        ' An entry with no artists is listed with none.
+        Search("Denmark")
+        Assert.Equal({"Song D"}, Texts(Main.ListOfResults, 3))
+        Assert.Equal({""}, Texts(Main.ListOfResults, 4))
+        Search("Sweden")
         ' The winners filter.
         Main.FiltersToolStripMenuItem.DropDownItems(0).PerformClick()
         Application.DoEvents()
@@ -131,6 +141,10 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub TheEntryMenuDeletesTheChosenEntry()
+        ' With none of the entry lists focused no entry is chosen, and none is deleted.
+        Main.CountriesListView.Focus()
+        Assert.Empty(TestProgram.Driving(Sub() Main.EntryMenuDelete.PerformClick(), DialogResult.Yes))
+        Assert.Equal(3, Database().MainEntries.Count)
         SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
         TestProgram.Driving(Sub() Main.EntryMenuDelete.PerformClick(), DialogResult.Yes)
         Assert.DoesNotContain(Database().MainEntries, Function(r) r.Country = "Norway")
@@ -149,7 +163,7 @@ Public Class MainWindowTests
         Row.ID = 1
         Row.Year = 1999
         Row.Country = "Sweden"
-        Row.Picture_1 = "sweden99.jpg"
+        Row.Picture_1 = "sweden's 99.jpg"
         Row.Video = "clip.avi@30@120"
         Row.Notes = "Winner"
         Old.MainEntries.AddMainEntriesRow(Row)
@@ -167,7 +181,7 @@ Public Class MainWindowTests
         Assert.Equal("Winner", Read.MainEntries.Single(Function(r) r.Year = 1999).Notes)
         Dim Video = Read.Multimedia.Single(Function(r) r.Type = "Video")
         Assert.Equal({"clip.avi", "30", "120"}, {Video.Link, Video.StartTime, Video.Duration})
-        Assert.Equal("sweden99.jpg", Read.Multimedia.Single(Function(r) r.Type = "Picture").Link)
+        Assert.Equal("sweden's 99.jpg", Read.Multimedia.Single(Function(r) r.Type = "Picture").Link)
     End Sub
 
     <Fact>
@@ -203,22 +217,40 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub PointsReceivedReadAnEmptyScoresheetCellAsNoPoints()
-        Dim Sheet As String = LanveLin.ES.RealDirectoryPath() & "Contests\Scoresheets\2001.txt"
-        File.WriteAllText(Sheet, "Norway,,12,12" & vbLf & "Sweden,10,,10")
+    Public Sub ThePointsWindowsReadEmptyScoresheetCellsAsNoPointsEachTimeTheyOpen()
+        TestDatabase.AddEntry(2001, "Denmark", "Song D", "2", 3, 13)
+        Main.MainEntriesTableAdapter.Fill(Main.ContestsDataSet.MainEntries)
+        Dim Sheets As String = LanveLin.ES.RealDirectoryPath() & "Contests\Scoresheets\2001"
+        File.WriteAllText(Sheets & ".txt", "Denmark,,5,8,13" & vbLf & "Norway,12,,10,22" & vbLf & "Sweden,8,12,,20")
+        File.WriteAllText(Sheets & "j.txt", "Denmark,,3,,3" & vbLf & "Norway,6,,7,13" & vbLf & "Sweden,,9,,9")
         SelectItem(Main.ListOfEntriesFinal, "Sweden", 2)
         Main.EntryMenuOpen.PerformClick()
-        Dim Received As String() = Nothing
-        TestProgram.Driving(Sub() Main.EntryButtonsPointsR.PerformClick(), OnForm:=Function(Window)
-                                                                                 Dim Points = TryCast(Window, PointsTable)
-                                                                                 If Points Is Nothing Then Return False
-                                                                                 Received = Points.PointsList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & i.SubItems(1).Text).ToArray()
-                                                                                 Points.Close()
-                                                                                 Return True
-                                                                             End Function)
-        File.Delete(Sheet)
-        Assert.Equal({"Norway 10"}, Received)
+        Try
+            Assert.Equal({({"Norway 12", "Denmark  8"}), ({"Norway  9"})}, PointsTwice(Main.EntryButtonsPointsR))
+            Assert.Equal({({"Norway 10", "Denmark  8"}), ({"Norway  7"})}, PointsTwice(Main.EntryButtonsPointsG))
+        Finally
+            File.Delete(Sheets & ".txt")
+            File.Delete(Sheets & "j.txt")
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Opens a points window twice, as the user may, and gives back its televoting and jury lists of
+    ''' the second time, each item as country and points.
+    ''' </summary>
+    Private Function PointsTwice(ByVal Button As ToolStripItem) As String()()
+        Dim Lists As String()() = Nothing
+        For Each Time As Integer In {1, 2}
+            TestProgram.Driving(Sub() Button.PerformClick(), OnForm:=Function(Window)
+                                                                   Dim Points = TryCast(Window, PointsTable)
+                                                                   If Points Is Nothing Then Return False
+                                                                   Lists = {Points.PointsList, Points.PointsJList}.Select(Function(List) List.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & i.SubItems(1).Text).ToArray()).ToArray()
+                                                                   Points.Close()
+                                                                   Return True
+                                                               End Function)
+        Next
+        Return Lists
+    End Function
 
     <Fact>
     Public Sub ALocalPictureOfThePicturesFolderShowsOnTheEntryAndContestPages()
@@ -230,12 +262,29 @@ Public Class MainWindowTests
         LanveLin.ES.DirForPic = Folder
         Main.AddMultimediaToDatabase("", "Sweden", "2001", "Picture", "sweden.png")
         Main.AddMultimediaToDatabase("", "Contest", "2001", "Picture", "stage.png")
+        LanveLin.ES.DirForMusic = Folder
+        Main.AddMultimediaToDatabase("", "Contest", "2001", "Music", "anthem.mp3", , , "Anthem")
         Dim Red = Function(Pictures As ImageList) CType(Pictures.Images(0), Drawing.Bitmap).GetPixel(80, 80).ToArgb() = Drawing.Color.Red.ToArgb()
         ' The contest page, drawn once from the picture and again from its cached thumbnail.
-        For Each Draw As Integer In {1, 2}
-            Main.RefreshSelectedTab()
-            Assert.True(Red(Main.MultimediaPicturesImageList))
-        Next
+        LanveLin.ES.ShowViewer = True
+        Try
+            For Each Draw As Integer In {1, 2}
+                Main.RefreshSelectedTab()
+                Assert.True(Red(Main.MultimediaPicturesImageList))
+            Next
+            ' Its pictures button shows them in the viewer; its titled music keeps the whole path.
+            Dim Shown As New List(Of String)
+            TestProgram.Driving(Sub() Main.MultimediaButtonsPics.PerformClick(), OnForm:=Function(Window)
+                                                                                        If Not TypeOf Window Is Viewer Then Return False
+                                                                                        Shown.AddRange(Forms.Viewer.FilesToOpen.Items.Cast(Of String))
+                                                                                        Window.Close()
+                                                                                        Return True
+                                                                                    End Function)
+            Assert.Equal({LanveLin.ES.FilenameUnited("stage.png", "Picture")}, Shown.ToArray())
+            Assert.Equal(LanveLin.ES.FilenameUnited("anthem.mp3", "Music"), Main.MultimediaButtonsSound.DropDownItems(0).Tag)
+        Finally
+            LanveLin.ES.ShowViewer = False
+        End Try
         SelectItem(Main.ListOfEntriesFinal, "Sweden", 2)
         Main.EntryMenuOpen.PerformClick()
         Assert.True(Red(Main.PicturesImageList))
@@ -250,6 +299,10 @@ Public Class MainWindowTests
         Assert.True(File.Exists(Backup))
 
         TestDatabase.Reset()
+        ' An empty file is refused, and a restore after it still reads its own file.
+        Dim Empty As String = Path.Combine(TestDatabase.Folder, "empty.esb")
+        File.WriteAllText(Empty, "")
+        Assert.Single(TestProgram.Driving(Sub() Main.BackupToolStripMenuItem.PerformClick(), FileName:=Empty, OnForm:=Function(Window) Press(Window, Forms.BackupData.RestoreButton)))
         ' The restore ends in Application.Restart, which a test runner cannot do: its message is
         ' the second one.
         Dim Restored = TestProgram.Driving(Sub() Main.BackupToolStripMenuItem.PerformClick(), FileName:=Backup, OnForm:=Function(Window) Press(Window, Forms.BackupData.RestoreButton))
@@ -328,6 +381,41 @@ Public Class MainWindowTests
         Dim Read = Database()
         Assert.Null(Read.Artists.FindByID(1))
         Assert.Equal({"11", "2", "2", "2"}, Read.MainEntries.Select(Function(r) r.ArtistID).OrderBy(Function(a) a).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AnEntryEditedByDoubleClickRebuildsItsPageWithNothingChosenInTheSideList()
+        LanveLin.ES.DoubleClickAction = 1
+        Try
+            Main.ContestsListView.SelectedItems.Clear()
+            SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
+            TestProgram.Driving(Sub() TestProgram.Raise(Main.ListOfEntriesFinal, "OnDoubleClick", EventArgs.Empty), OnForm:=Function(Window)
+                                                                                                                           Dim Dialog = TryCast(Window, EditEntry)
+                                                                                                                           If Dialog Is Nothing Then Return False
+                                                                                                                           TestProgram.Later(Dialog, Sub()
+                                                                                                                                                     Dialog.SongTitleText.Text = "Song Z"
+                                                                                                                                                     Dialog.OK_Button.PerformClick()
+                                                                                                                                                 End Sub)
+                                                                                                                           Return True
+                                                                                                                       End Function)
+        Finally
+            LanveLin.ES.DoubleClickAction = 0
+        End Try
+        Assert.Equal("C2001", Main.TabPanel2.SelectedTab.Name)
+        Assert.Contains("Song Z", Texts(Main.ListOfEntriesFinal, 3))
+    End Sub
+
+    <Fact>
+    Public Sub AColumnClickSortsTheSemifinalListClickedWhereverTheFocusIs()
+        TestProgram.Driving(Sub() Main.ImportToolStripMenuItem.PerformClick(), FileName:=Path.Combine(TestDatabase.Folder, "sample", "esc2013.es4"))
+        Main.ContestToolStripMenuItem1.PerformClick()
+        SelectItem(Main.ContestsListView, "2013")
+        Dim Orders As New List(Of String)
+        For Each Click As Integer In {1, 2}
+            TestProgram.Raise(Main.ListOfEntriesSemifinal, "OnColumnClick", New ColumnClickEventArgs(2))
+            Orders.Add(String.Join(",", Texts(Main.ListOfEntriesSemifinal, 2)))
+        Next
+        Assert.Equal({"Norway,Sweden", "Sweden,Norway"}, Orders.OrderBy(Function(o) o).ToArray())
     End Sub
 
     <Fact>

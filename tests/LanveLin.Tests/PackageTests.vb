@@ -28,11 +28,17 @@ Public Class PackageTests
         TestDatabase.AddEntry(2001, "Sweden", "Song A", "1", 1, 180, "2,3")
         TestDatabase.AddEntry(2001, "Norway", "Song B", "2", 2, 150, Nothing, "3")
 
-        ' Contest menu > Create package.
+        ' Contest menu > Create package, on a system whose dates are written with dots.
         Dim Main As MainWindow = TestProgram.Start()
         Main.ContestToolStripMenuItem1.PerformClick()
         Main.ContestsListView.Items(0).Selected = True
-        Main.PackageToolStripMenuItem.PerformClick()
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Main.PackageToolStripMenuItem.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
         Dim PackageFile As String = LanveLin.ES.RealDirectoryPath() & "esc2001.es4"
         Assert.Equal(PackageFile, Forms.Package.FilenameLabel.Text)
         Assert.True(Forms.Package.Button2.Enabled)
@@ -69,5 +75,19 @@ Public Class PackageTests
         Assert.Equal("Holm", Names(Norway.LyricistID))
         Assert.Equal(CShort(180), Sweden.Points)
         Assert.Equal(4, Read.Artists.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AnImportedListOfArtistsLeavesOutAnArtistThePackageDoesNotHold()
+        Dim PackageFile As String = Path.Combine(TestDatabase.Folder, "composers.es4")
+        File.WriteAllText(PackageFile, File.ReadAllText(Path.Combine(TestDatabase.Folder, "sample", "esc2013.es4")).Replace("ComposerID=""2""", "ComposerID=""9,2"""))
+        Dim Main As MainWindow = TestProgram.Start()
+        Assert.Single(TestProgram.Driving(Sub() Main.ImportToolStripMenuItem.PerformClick(), FileName:=PackageFile))
+
+        Dim Read As New ContestsDataSet()
+        Call New ArtistsTableAdapter().Fill(Read.Artists)
+        Call New MainEntriesTableAdapter().Fill(Read.MainEntries)
+        Dim Sweden = Read.MainEntries.Single(Function(r) r.Country = "Sweden")
+        Assert.Equal("Sample", Read.Artists.FindByID(CInt(Sweden.ComposerID)).Last_Name)
     End Sub
 End Class

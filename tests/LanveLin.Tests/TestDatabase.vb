@@ -57,7 +57,7 @@ Public Module TestDatabase
         Entry.Year = Year
         Entry.Country = Country
         Entry.SongTitle = Title
-        Entry.ArtistID = Artists
+        If Artists IsNot Nothing Then Entry.ArtistID = Artists
         If Composers IsNot Nothing Then Entry.ComposerID = Composers
         If Lyricists IsNot Nothing Then Entry.LyricistID = Lyricists
         Entry.Position = Position
