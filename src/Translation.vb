@@ -156,7 +156,7 @@ Public Class Translation
             LanguageComboBox.Items.Clear()
             For Each file In Files
                 ' Drops the four characters of ".esl", so "German.esl" is listed as "German".
-                LanguageComboBox.Items.Add(Microsoft.VisualBasic.Left(file.ToString(), Len(file.ToString()) - 4))
+                LanguageComboBox.Items.Add(Microsoft.VisualBasic.Left(file.Name, Len(file.Name) - 4))
             Next file
         End If
     End Sub
@@ -338,7 +338,8 @@ Public Class Translation
 
     Private Sub LanguageComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageComboBox.SelectedIndexChanged
         ' Picking a language replaces all translated text with that file's contents, and unsaved
-        ' edits are lost.
+        ' edits are lost. A cleared choice (index -1, no item) reads nothing.
+        If LanguageComboBox.SelectedIndex = -1 Then Exit Sub
         ReadLanguageFile(LanguageComboBox.SelectedItem.ToString)
     End Sub
 

@@ -1,0 +1,37 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The translation editor and the lyrics window, driven as the main window opens them.
+''' </summary>
+Public Class TranslationTests
+    Inherits TwoContestsProgram
+
+    <Fact>
+    Public Sub TheEditorListsTheLanguagesAndReadsTheOneChosen()
+        Dim Langs As String = LanveLin.ES.RealDirectoryPath() & "langs\"
+        File.WriteAllText(Langs & "Test.esl", File.ReadAllText(Langs & "English.esl").Replace("ID=""TextFile"" Text=""File""", "ID=""TextFile"" Text=""Datei"""), Text.Encoding.Unicode)
+        Dim Listed As String() = Nothing
+        Dim Read As New List(Of String)
+        Dim Shown = TestProgram.Driving(Sub() Main.TranslationToolStripMenuItem.DropDownItems(0).PerformClick(), OnForm:=Function(Window)
+                                                                                                                     Dim Editor = TryCast(Window, Translation)
+                                                                                                                     If Editor Is Nothing Then Return False
+                                                                                                                     TestProgram.Later(Editor, Sub()
+                                                                                                                                                Dim Datei = Function() CStr(Editor.TranslationDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "TextFile").Cells(2).Value)
+                                                                                                                                                Listed = Editor.LanguageComboBox.Items.Cast(Of String).ToArray()
+                                                                                                                                                Editor.LanguageComboBox.SelectedItem = "Test"
+                                                                                                                                                Read.Add(Datei())
+                                                                                                                                                ' A cleared choice leaves the language read.
+                                                                                                                                                Editor.LanguageComboBox.SelectedIndex = -1
+                                                                                                                                                Read.Add(Datei())
+                                                                                                                                                Editor.Close()
+                                                                                                                                            End Sub)
+                                                                                                                     Return True
+                                                                                                                 End Function)
+        File.Delete(Langs & "Test.esl")
+        Assert.Empty(Shown)
+        Assert.Equal({"English", "Test"}, Listed.OrderBy(Function(l) l).ToArray())
+        Assert.Equal({"Datei", "Datei"}, Read)
+    End Sub
+End Class
