@@ -63,7 +63,9 @@ Public Class LyricsDisplay
                     .Height = CInt(.Height + (.PreferredSize.Height * 0.75))
                     textW = textW - 100
                 Loop
-                .Height = .Height + 5 - Me.Height
+                ' The box keeps the height estimated for its text, so scrolling ends with the last
+                ' line at the panel's bottom.
+                .Height = .Height + 5
             End If
         End With
     End Sub

@@ -34,4 +34,16 @@ Public Class TranslationTests
         Assert.Equal({"English", "Test"}, Listed.OrderBy(Function(l) l).ToArray())
         Assert.Equal({"Datei", "Datei"}, Read)
     End Sub
+
+    <Fact>
+    Public Sub TheLyricsWindowHoldsEveryLineItScrolls()
+        Dim Lyrics As String = LanveLin.ES.RealDirectoryPath() & "Countries\Norway\2001.txt"
+        Directory.CreateDirectory(Path.GetDirectoryName(Lyrics))
+        File.WriteAllText(Lyrics, String.Join(vbCrLf, Enumerable.Repeat("La la la, we sing the song", 10)))
+        Main.DisplayScrolledLyrics("2001", "Norway")
+        File.Delete(Lyrics)
+        Dim Window = TestProgram.Forms.LyricsDisplay
+        Assert.True(Window.Visible)
+        Assert.True(Window.LyricsTextBox.Height >= 10 * Window.LyricsTextBox.Font.Height, "Box of " & Window.LyricsTextBox.Height & " px")
+    End Sub
 End Class
