@@ -52,8 +52,13 @@ Public Class Translation
         If ES.ThemeFile = "" Then
             ActionsToolStrip.BackgroundImage = Nothing
         ElseIf (Dir(ES.RealDirectoryPath() & "Themes\" & ES.ThemeFile)) <> "" Then
-            ActionsToolStrip.BackgroundImage = System.Drawing.Image.FromFile(ES.RealDirectoryPath() & "Themes\" & ES.ThemeFile)
-            StatusStrip1.BackgroundImage = System.Drawing.Image.FromFile(ES.RealDirectoryPath() & "Themes\" & ES.ThemeFile)
+            ' One copy serves both strips; it is read through a FileStream and keeps no file open,
+            ' and the copy of an earlier call is let go.
+            If ActionsToolStrip.BackgroundImage IsNot Nothing Then ActionsToolStrip.BackgroundImage.Dispose()
+            Using ThemeStream As New FileStream(ES.RealDirectoryPath() & "Themes\" & ES.ThemeFile, FileMode.Open, FileAccess.Read), Theme As System.Drawing.Image = System.Drawing.Image.FromStream(ThemeStream)
+                ActionsToolStrip.BackgroundImage = New System.Drawing.Bitmap(Theme)
+            End Using
+            StatusStrip1.BackgroundImage = ActionsToolStrip.BackgroundImage
         End If
         ToolStripLabel1.ForeColor = ES.ThemeColor
         TotalToolStripStatusLabel.ForeColor = ES.ThemeColor
@@ -167,8 +172,9 @@ Public Class Translation
         LanguageComboBox.Text = ""
         CreatorTextBox.Text = ""
         TranslationDataGridView.Rows.Clear()
+        Dim reader As XmlTextReader = Nothing
         Try ' Try to open not presented XML file
-            Dim reader As XmlTextReader = New XmlTextReader(ES.RealDirectoryPath() & "langs\English.esl")
+            reader = New XmlTextReader(ES.RealDirectoryPath() & "langs\English.esl")
             ' With no resolver, DTDs and external entities are not fetched.
             reader.XmlResolver = Nothing
 
@@ -215,6 +221,8 @@ Public Class Translation
             reader.Close()
 
         Catch ex As Exception
+            ' A file that fails partway is closed too, so that it stays free.
+            If reader IsNot Nothing Then reader.Close()
             MsgBox("Error reading the engish language file" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -228,8 +236,9 @@ Public Class Translation
         ' We erase the file and write the code
         EraseLines()
 
+        Dim reader As XmlTextReader = Nothing
         Try 'Try to open not presented XML file
-            Dim reader As XmlTextReader = New XmlTextReader(ES.RealDirectoryPath() & "langs\" & Whatlanguage & ".esl")
+            reader = New XmlTextReader(ES.RealDirectoryPath() & "langs\" & Whatlanguage & ".esl")
             reader.XmlResolver = Nothing
 
             ' EraseLines has just cleared the creator, so this loop runs. It stops at the first
@@ -244,10 +253,11 @@ Public Class Translation
                     If reader.AttributeCount > 0 Then
                         ' Get the attribute which is at postion 0 = "LanguageVersion" (attributes count from 0)
                         reader.MoveToNextAttribute()
-                        ' Stored versions of "400" and "4.00" both show as "4.00": the first
-                        ' character, a dot, then the last two characters. The save writes this
-                        ' text back unchanged, so the value round-trips.
-                        VersionTextBox.Text = Microsoft.VisualBasic.Left(reader.Value, 1) & "." & Microsoft.VisualBasic.Right(reader.Value, 2)
+                        ' Stored versions of "400" and "4.00" both show as "4.00": a version with
+                        ' a dot stays as it is, one without gets a dot before its last two
+                        ' characters. The save writes this text back unchanged, so the value
+                        ' round-trips.
+                        VersionTextBox.Text = If(reader.Value.Contains("."), reader.Value, reader.Value.Insert(Math.Max(0, reader.Value.Length - 2), "."))
                         ' Get the attribute which is at postion 1 = "Creator" (attributes count from 0)
                         reader.MoveToNextAttribute()
                         ' Show the attribute value
@@ -285,6 +295,8 @@ Public Class Translation
             reader.Close()
 
         Catch ex As Exception
+            ' A file that fails partway is closed too, so that it stays free.
+            If reader IsNot Nothing Then reader.Close()
             MsgBox(ex.Message)
         End Try
         SumOfLines()
@@ -292,7 +304,8 @@ Public Class Translation
 
     Private Sub SumOfLines()
         Dim tot As Integer = 0
-        TotalToolStripStatusLabel.Text = CStr(TranslationDataGridView.RowCount - 1) & " " & MainWindow.TranslateLine("TextLines")
+        ' The empty row for new entries, there only in moderation mode, is not a line.
+        TotalToolStripStatusLabel.Text = CStr(TranslationDataGridView.RowCount - If(TranslationDataGridView.AllowUserToAddRows, 1, 0)) & " " & MainWindow.TranslateLine("TextLines")
         Dim i As Integer
         For i = 0 To TranslationDataGridView.RowCount - 1
             ' Unset cells count as untranslated, the same as empty text, because VB compares
