@@ -53,16 +53,15 @@ Public Class Update5
             newxmlFile.WriteAttributeString("Year", Me.ContestsDataSet.Contests.Rows(ic2).Item(0).ToString)
             newxmlFile.WriteAttributeString("City", Me.ContestsDataSet.Contests.Rows(ic2).Item(1).ToString)
             If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ic2).Item(2)) Then
-                ' The slash in the pattern becomes the current culture's date separator, so 19 May
-                ' 2009 gives 05/19/2009 under a culture that uses a slash.
-                newxmlFile.WriteAttributeString("SemifinalDate", Format(CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(2)), "MM/dd/yyyy"))
+                ' Dates are written with a slash in any culture, so 19 May 2009 gives 05/19/2009.
+                newxmlFile.WriteAttributeString("SemifinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(2)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
             Else
                 ' The attribute is always written, and is empty when the date is null, so every
                 ' Contest element has the same attributes.
                 newxmlFile.WriteAttributeString("SemifinalDate", "")
             End If
             If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ic2).Item(3)) Then
-                newxmlFile.WriteAttributeString("FinalDate", Format(CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(3)), "MM/dd/yyyy"))
+                newxmlFile.WriteAttributeString("FinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(3)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
             Else
                 newxmlFile.WriteAttributeString("FinalDate", "")
             End If
