@@ -160,7 +160,7 @@ Public Class EditLists
                 For counter = 0 To MainWindow.ContestsDataSet.Countries.Rows.Count - 1
 
                     ListViewType.Items.Add(MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString, counter)
-                    myView.RowFilter = "Country = '" & MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString & "'"
+                    myView.RowFilter = "Country = '" & MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString.Replace("'", "''") & "'"
                     ' Counts are right-aligned to four characters, for example 7 becomes "   7",
                     ' so text sorting orders them by value up to 9999; the "   0" tests in
                     ' select-unused and delete depend on this padding.
