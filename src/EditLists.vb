@@ -60,16 +60,21 @@ Public Class EditLists
     End Sub
 
     ''' <summary>
-    ''' Only the first selected row is edited, and only in the artists list; on OK the row shows the
-    ''' dialog's new names.
+    ''' Only the first selected row is edited, and only in the artists list; on OK the row the dialog
+    ''' shows then (its Previous and Next move along the list) takes the new names.
     ''' </summary>
     Private Sub ListViewType_DoubleClick(sender As Object, e As EventArgs) Handles ListViewType.DoubleClick
         Me.Cursor = Cursors.WaitCursor
-        If ListTypeHide.Text = "Artists" Then
+        If ListTypeHide.Text = "Artists" And ListViewType.SelectedItems.Count > 0 Then
             EditOnlyNames.DisplayOnlyNames(ListViewType.SelectedItems(0).Index, False, "")
             If EditOnlyNames.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).Text = EditOnlyNames.LastNameText.Text
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).Text = EditOnlyNames.LastNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ' ES.Persons, which the search lists from, takes the new names too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(EditOnlyNames.IDText.Text))
+                    .Surname = EditOnlyNames.LastNameText.Text
+                    .FirstName = EditOnlyNames.FirstNameText.Text
+                End With
             End If
         End If
         Me.Cursor = Cursors.Default
@@ -332,11 +337,16 @@ Public Class EditLists
 #Region "buttons"
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Me.Cursor = Cursors.WaitCursor
-        If ListTypeHide.Text = "Artists" Then
+        If ListTypeHide.Text = "Artists" And ListViewType.SelectedItems.Count > 0 Then
             EditOnlyNames.DisplayOnlyNames(ListViewType.SelectedItems(0).Index, False, "")
             If EditOnlyNames.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).Text = EditOnlyNames.LastNameText.Text
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).Text = EditOnlyNames.LastNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ' ES.Persons, which the search lists from, takes the new names too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(EditOnlyNames.IDText.Text))
+                    .Surname = EditOnlyNames.LastNameText.Text
+                    .FirstName = EditOnlyNames.FirstNameText.Text
+                End With
             End If
         End If
         Me.Cursor = Cursors.Default

@@ -1,6 +1,6 @@
 Public Class EditOnlyNames
     Dim IDNo As Integer
-    Dim IndexNo As Integer
+    Friend IndexNo As Integer
 
     Friend Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' The mode is decided only by which panel is visible, so every Display or Create method

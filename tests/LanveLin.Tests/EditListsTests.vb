@@ -65,4 +65,26 @@ Public Class EditListsTests
         InList(Main.CountriesToolStripMenuItem, Sub(Lists) Counts = Rows(Lists, 0).Zip(Rows(Lists, 1), Function(c, n) c & n).ToArray())
         Assert.Equal({"Cote d'Ivoire   1", "Norway   1", "Sweden   2"}, Counts)
     End Sub
+
+    <Fact>
+    Public Sub EditingAnArtistRenamesTheRowTheEditorSaved()
+        Dim Names As String() = Nothing, Searched As String() = Nothing
+        InList(Main.ArtistsToolStripMenuItem1, Sub(Lists)
+                                                  ' Edit with no artist selected does nothing.
+                                                  Lists.ToolStripButton1.PerformClick()
+                                                  SelectRows(Lists, "Berg")
+                                                  Lists.ToolStripButton1.PerformClick()
+                                                  Names = Rows(Lists, 0)
+                                                  SearchAll(Lists)
+                                                  Searched = Rows(Lists, 0)
+                                              End Sub,
+               Editing:=Sub(Editor)
+                            Editor.Next_Button.PerformClick()
+                            Editor.LastNameText.Text = "Lindqvist"
+                            Editor.OK_Button.PerformClick()
+                        End Sub)
+        Assert.Equal({"Berg", "Lindqvist"}, Names)
+        Assert.Equal({"Berg", "Lindqvist"}, Searched)
+        Assert.Equal("Lindqvist", Artists().FindByID(1).Last_Name)
+    End Sub
 End Class
