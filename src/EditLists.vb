@@ -448,8 +448,16 @@ Public Class EditLists
                     ' The row is only marked deleted in the data set; the database changes when
                     ' the table adapter updates.
                     artistrow = MainWindow.ContestsDataSet.Artists.FindByID(CInt(ListViewType.SelectedItems(a).SubItems(5).Text))
+                    ' ES.Persons, which the search lists from, loses the merged artist too.
+                    ES.Persons.RemoveAll(Function(p) p.ID = artistrow.ID)
                     artistrow.Delete()
                 Next
+                ' ES.Persons takes the kept artist's new counts too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(ListViewType.SelectedItems(0).SubItems(5).Text))
+                    .AsArtist = CInt(ListViewType.SelectedItems(0).SubItems(2).Text)
+                    .AsComposer = CInt(ListViewType.SelectedItems(0).SubItems(3).Text)
+                    .AsLyricist = CInt(ListViewType.SelectedItems(0).SubItems(4).Text)
+                End With
                 ' Rows are removed from last to second so that the selected indexes not yet
                 ' visited stay valid; index 0, the kept artist, is never removed.
                 For a = ListViewType.SelectedItems.Count - 1 To 1 Step -1
@@ -490,13 +498,15 @@ Public Class EditLists
                         MsgBox(Replace(MainWindow.TranslateLine("TextIUnableToDeleteEntriesExist"), "%%", ListViewType.Items(i).Text & " " & ListViewType.Items(i).SubItems(1).Text), MsgBoxStyle.Critical, "Error")
                     Else
                         artistrow = MainWindow.ContestsDataSet.Artists.FindByID(CInt(ListViewType.Items(i).SubItems(5).Text))
+                        ' ES.Persons, which the search lists from, loses the artist too.
+                        ES.Persons.RemoveAll(Function(p) p.ID = artistrow.ID)
                         artistrow.Delete()
                     End If
                 Next
                 ' Walking backwards keeps the indexes of rows not yet visited unchanged while rows
-                ' are removed.
+                ' are removed; artists that still have entries stay in the list, as in the data set.
                 For a = ListViewType.Items.Count - 1 To 0 Step -1
-                    If ListViewType.Items(a).Selected Then
+                    If ListViewType.Items(a).Selected And ListViewType.Items(a).SubItems(2).Text = "   0" And ListViewType.Items(a).SubItems(3).Text = "   0" And ListViewType.Items(a).SubItems(4).Text = "   0" Then
                         ListViewType.Items(a).Remove()
                     End If
                 Next

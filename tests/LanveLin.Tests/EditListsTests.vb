@@ -87,4 +87,37 @@ Public Class EditListsTests
         Assert.Equal({"Berg", "Lindqvist"}, Searched)
         Assert.Equal("Lindqvist", Artists().FindByID(1).Last_Name)
     End Sub
+
+    <Fact>
+    Public Sub DeletingKeepsTheArtistsThatHaveEntries()
+        Dim More As New ContestsDataSet()
+        More.Artists.AddArtistsRow("Dahl", Nothing)
+        Call New ArtistsTableAdapter().Update(More.Artists)
+        Main.ArtistsTableAdapter.Fill(Main.ContestsDataSet.Artists)
+
+        Dim Names As String() = Nothing, Searched As String() = Nothing
+        Dim Asked = InList(Main.ArtistsToolStripMenuItem1, Sub(Lists)
+                                                              SelectRows(Lists, "Dahl", "Lind")
+                                                              Lists.ToolStripButton6.PerformClick()
+                                                              Names = Rows(Lists, 0)
+                                                              SearchAll(Lists)
+                                                              Searched = Rows(Lists, 0)
+                                                          End Sub)
+        Assert.Equal(2, Asked.Count)
+        Assert.Equal({"Berg", "Lind"}, Names)
+        Assert.Equal({"Berg", "Lind"}, Searched)
+        Assert.Equal({"Berg", "Lind"}, Artists().Select(Function(a) a.Last_Name).OrderBy(Function(n) n).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchListsTheArtistsAsMerged()
+        Dim Shown As String() = Nothing
+        InList(Main.ArtistsToolStripMenuItem1, Sub(Lists)
+                                                  SelectRows(Lists, "Berg", "Lind")
+                                                  Lists.ToolStripButton5.PerformClick()
+                                                  SearchAll(Lists)
+                                                  Shown = Rows(Lists, 0).Zip(Rows(Lists, 2), Function(n, c) n & c).ToArray()
+                                              End Sub)
+        Assert.Equal({"Berg   3"}, Shown)
+    End Sub
 End Class
