@@ -475,7 +475,7 @@ Public Class EditLists
                     Me.Cursor = Cursors.WaitCursor
                     Me.Cursor = Cursors.Default
                 Catch ex As Exception
-
+                    MsgBox(MainWindow.TranslateLine("TextOperationFailed") & vbCr & ex.Message, MsgBoxStyle.Critical, "Merge failed")
                 End Try
             End If
         End If

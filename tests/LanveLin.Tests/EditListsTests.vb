@@ -120,4 +120,15 @@ Public Class EditListsTests
                                               End Sub)
         Assert.Equal({"Berg   3"}, Shown)
     End Sub
+
+    <Fact>
+    Public Sub AMergeTheDatabaseDidNotTakeIsReported()
+        ' The database file is gone when the merge writes to it: after the question comes the report.
+        Dim Asked = InList(Main.ArtistsToolStripMenuItem1, Sub(Lists)
+                                                              File.Delete(TestDatabase.DatabasePath)
+                                                              SelectRows(Lists, "Berg", "Lind")
+                                                              Lists.ToolStripButton5.PerformClick()
+                                                          End Sub)
+        Assert.Equal(2, Asked.Count)
+    End Sub
 End Class
