@@ -252,11 +252,18 @@ Public Class EditLists
 
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' Every print run starts at the first row: the preview's, and the one its print button
+        ' starts.
+        itm = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim line As String
         Dim w As Integer
         Dim charsfitted As Integer
         Dim linesfilled As Integer
+        Dim namelines As Integer
 
         Dim linecount As Integer = 0
         Dim linecounter As Single = 0
@@ -309,7 +316,11 @@ Public Class EditLists
                     Dim rectF4 As New RectangleF(X2 + 360, Y, W2, 80)
                     e.Graphics.DrawString(line, tableFont, Brushes.Black, rectF4)
                 End If
-                e.Graphics.MeasureString(line, tableFont, New SizeF(W2, 50), New StringFormat, charsfitted, linesfilled)
+                ' The row is as high as its longest wrapped text: the surname (or country) and the
+                ' first name are each drawn W2 wide and 80 high.
+                e.Graphics.MeasureString(ListViewType.Items(itm).Text, tableFont, New SizeF(W2, 80), New StringFormat, charsfitted, namelines)
+                e.Graphics.MeasureString(ListViewType.Items(itm).SubItems(1).Text, tableFont, New SizeF(W2, 80), New StringFormat, charsfitted, linesfilled)
+                linesfilled = Math.Max(linesfilled, namelines)
                 w = Y
                 ' The next row starts the measured line count times the font height plus 5 lower;
                 ' one line at height 16 moves it down 21.
