@@ -24,12 +24,14 @@ Public Class EditOnlyNames
             ' Save the database.
             Try
                 ' Validate and EndEdit commit pending edits before Update writes them; on failure
-                ' only a message is shown and the dialog still closes with OK.
+                ' the row gets back its saved names and the dialog stays open, not closing with OK.
                 Me.Validate()
                 MainWindow.ArtistsBindingSource.EndEdit()
                 MainWindow.ArtistsTableAdapter.Update(MainWindow.ContestsDataSet.Artists)
             Catch ex As Exception
                 MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                Rows(0).RejectChanges()
+                Return
             End Try
         Else ' User edits Contest
 
@@ -84,6 +86,8 @@ Public Class EditOnlyNames
                         MainWindow.ContestsTableAdapter.Update(MainWindow.ContestsDataSet.Contests)
                     Catch ex As Exception
                         MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                        Rows(0).RejectChanges()
+                        Return
                 End Try
             Else
 
@@ -108,6 +112,8 @@ Public Class EditOnlyNames
                             MainWindow.ContestsTableAdapter.Update(MainWindow.ContestsDataSet.Contests)
                         Catch ex As Exception
                             MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                            Rows(0).RejectChanges()
+                            Return
                         End Try
                     Else
                         Return
@@ -144,6 +150,9 @@ Public Class EditOnlyNames
                         MainWindow.ContestsBindingSource.EndEdit()
                     Catch ex As Exception
                         MsgBox(MainWindow.TranslateLine("TextContestCreationFailed") & vbCrLf & ex.Message)
+                        ' The row not saved leaves the table again, and the dialog stays open.
+                        newContestsRow.RejectChanges()
+                        Return
                     End Try
                 End If
             End If
