@@ -35,8 +35,8 @@ Public Class EditOnlyNames
             End Try
         Else ' User edits Contest
 
-            ' Check that all fields of contest are filled
-            If CityText.Text = "" Or VenueText.Text = "" Or PresentersText.Text = "" Then
+            ' Check that all fields of contest are filled, the year with a number
+            If CityText.Text = "" Or VenueText.Text = "" Or PresentersText.Text = "" Or Not IsNumeric(YearText.Text) Then
                 MsgBox(MainWindow.TranslateLine("TextRequiredFieldNotFilled"), MsgBoxStyle.Critical, "Fill all fields")
                 CityText.Focus()
                 Return
@@ -45,8 +45,7 @@ Public Class EditOnlyNames
             ' Check if semifinal year is correct
             If SemiFinalDatePicker.Visible = True Then
                 ' Both dates must fall in the contest year, e.g. year 2015 accepts a final dated
-                ' 23 May 2015 but rejects 1 January 2016. CDbl needs a numeric year, so an empty
-                ' or non-numeric year box throws here.
+                ' 23 May 2015 but rejects 1 January 2016. The year box holds a number here.
                 If DatePart(DateInterval.Year, SemiFinalDatePicker.Value) <> CDbl(YearText.Text) Then
                     MsgBox(MainWindow.TranslateLine("TextWrongSemiDate"), MsgBoxStyle.Critical, "Wrong Year")
                     SemiFinalDatePicker.Focus()
@@ -357,9 +356,13 @@ Public Class EditOnlyNames
 
 
     Private Sub MultimediaMaterialButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultimediaMaterialButton.Click
+        ' A new contest's year box may still be empty, before its year is typed.
+        If Not IsNumeric(YearText.Text) Then
+            MsgBox(MainWindow.TranslateLine("TextRequiredFieldNotFilled"), MsgBoxStyle.Critical, "Fill all fields")
+            YearText.Focus()
+            Return
+        End If
         ContestMultimedia.Tag = YearText.Text
-        ' CShort throws while the year box is empty, for example before a new contest's year is
-        ' typed.
         ContestMultimedia.DisplayEntry(CShort(YearText.Text))
         ContestMultimedia.ShowDialog()
 

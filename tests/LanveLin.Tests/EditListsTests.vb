@@ -131,4 +131,25 @@ Public Class EditListsTests
                                                           End Sub)
         Assert.Equal(2, Asked.Count)
     End Sub
+
+    <Fact>
+    Public Sub ANewContestWithoutAYearIsNotSaved()
+        ' The multimedia button and OK each ask for the year first.
+        Main.ContestToolStripMenuItem1.PerformClick()
+        Dim Asked = TestProgram.Driving(Sub() Main.AddToolStripMenuItem.PerformClick(), OnForm:=Function(Window)
+                                                                                                   Dim Editor = TryCast(Window, EditOnlyNames)
+                                                                                                   If Editor Is Nothing Then Return False
+                                                                                                   TestProgram.Later(Editor, Sub()
+                                                                                                                                 Editor.CityText.Text = "Riga"
+                                                                                                                                 Editor.VenueText.Text = "Skonto"
+                                                                                                                                 Editor.PresentersText.Text = "Two"
+                                                                                                                                 Editor.MultimediaMaterialButton.PerformClick()
+                                                                                                                                 Editor.OK_Button.PerformClick()
+                                                                                                                                 Editor.Cancel_Button.PerformClick()
+                                                                                                                             End Sub)
+                                                                                                   Return True
+                                                                                               End Function)
+        Assert.Equal(2, Asked.Count)
+        Assert.Equal(2, Main.ContestsDataSet.Contests.Count)
+    End Sub
 End Class
