@@ -60,16 +60,21 @@ Public Class EditLists
     End Sub
 
     ''' <summary>
-    ''' Only the first selected row is edited, and only in the artists list; on OK the row shows the
-    ''' dialog's new names.
+    ''' Only the first selected row is edited, and only in the artists list; on OK the row the dialog
+    ''' shows then (its Previous and Next move along the list) takes the new names.
     ''' </summary>
     Private Sub ListViewType_DoubleClick(sender As Object, e As EventArgs) Handles ListViewType.DoubleClick
         Me.Cursor = Cursors.WaitCursor
-        If ListTypeHide.Text = "Artists" Then
+        If ListTypeHide.Text = "Artists" And ListViewType.SelectedItems.Count > 0 Then
             EditOnlyNames.DisplayOnlyNames(ListViewType.SelectedItems(0).Index, False, "")
             If EditOnlyNames.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).Text = EditOnlyNames.LastNameText.Text
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).Text = EditOnlyNames.LastNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ' ES.Persons, which the search lists from, takes the new names too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(EditOnlyNames.IDText.Text))
+                    .Surname = EditOnlyNames.LastNameText.Text
+                    .FirstName = EditOnlyNames.FirstNameText.Text
+                End With
             End If
         End If
         Me.Cursor = Cursors.Default
@@ -160,7 +165,7 @@ Public Class EditLists
                 For counter = 0 To MainWindow.ContestsDataSet.Countries.Rows.Count - 1
 
                     ListViewType.Items.Add(MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString, counter)
-                    myView.RowFilter = "Country = '" & MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString & "'"
+                    myView.RowFilter = "Country = '" & MainWindow.ContestsDataSet.Countries.Rows(counter).Item(0).ToString.Replace("'", "''") & "'"
                     ' Counts are right-aligned to four characters, for example 7 becomes "   7",
                     ' so text sorting orders them by value up to 9999; the "   0" tests in
                     ' select-unused and delete depend on this padding.
@@ -247,11 +252,18 @@ Public Class EditLists
 
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' Every print run starts at the first row: the preview's, and the one its print button
+        ' starts.
+        itm = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim line As String
         Dim w As Integer
         Dim charsfitted As Integer
         Dim linesfilled As Integer
+        Dim namelines As Integer
 
         Dim linecount As Integer = 0
         Dim linecounter As Single = 0
@@ -304,7 +316,11 @@ Public Class EditLists
                     Dim rectF4 As New RectangleF(X2 + 360, Y, W2, 80)
                     e.Graphics.DrawString(line, tableFont, Brushes.Black, rectF4)
                 End If
-                e.Graphics.MeasureString(line, tableFont, New SizeF(W2, 50), New StringFormat, charsfitted, linesfilled)
+                ' The row is as high as its longest wrapped text: the surname (or country) and the
+                ' first name are each drawn W2 wide and 80 high.
+                e.Graphics.MeasureString(ListViewType.Items(itm).Text, tableFont, New SizeF(W2, 80), New StringFormat, charsfitted, namelines)
+                e.Graphics.MeasureString(ListViewType.Items(itm).SubItems(1).Text, tableFont, New SizeF(W2, 80), New StringFormat, charsfitted, linesfilled)
+                linesfilled = Math.Max(linesfilled, namelines)
                 w = Y
                 ' The next row starts the measured line count times the font height plus 5 lower;
                 ' one line at height 16 moves it down 21.
@@ -332,11 +348,16 @@ Public Class EditLists
 #Region "buttons"
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Me.Cursor = Cursors.WaitCursor
-        If ListTypeHide.Text = "Artists" Then
+        If ListTypeHide.Text = "Artists" And ListViewType.SelectedItems.Count > 0 Then
             EditOnlyNames.DisplayOnlyNames(ListViewType.SelectedItems(0).Index, False, "")
             If EditOnlyNames.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).Text = EditOnlyNames.LastNameText.Text
-                ListViewType.Items(ListViewType.SelectedItems(0).Index).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).Text = EditOnlyNames.LastNameText.Text
+                ListViewType.Items(EditOnlyNames.IndexNo).SubItems(1).Text = EditOnlyNames.FirstNameText.Text
+                ' ES.Persons, which the search lists from, takes the new names too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(EditOnlyNames.IDText.Text))
+                    .Surname = EditOnlyNames.LastNameText.Text
+                    .FirstName = EditOnlyNames.FirstNameText.Text
+                End With
             End If
         End If
         Me.Cursor = Cursors.Default
@@ -438,8 +459,16 @@ Public Class EditLists
                     ' The row is only marked deleted in the data set; the database changes when
                     ' the table adapter updates.
                     artistrow = MainWindow.ContestsDataSet.Artists.FindByID(CInt(ListViewType.SelectedItems(a).SubItems(5).Text))
+                    ' ES.Persons, which the search lists from, loses the merged artist too.
+                    ES.Persons.RemoveAll(Function(p) p.ID = artistrow.ID)
                     artistrow.Delete()
                 Next
+                ' ES.Persons takes the kept artist's new counts too.
+                With ES.Persons.Find(Function(p) p.ID = CInt(ListViewType.SelectedItems(0).SubItems(5).Text))
+                    .AsArtist = CInt(ListViewType.SelectedItems(0).SubItems(2).Text)
+                    .AsComposer = CInt(ListViewType.SelectedItems(0).SubItems(3).Text)
+                    .AsLyricist = CInt(ListViewType.SelectedItems(0).SubItems(4).Text)
+                End With
                 ' Rows are removed from last to second so that the selected indexes not yet
                 ' visited stay valid; index 0, the kept artist, is never removed.
                 For a = ListViewType.SelectedItems.Count - 1 To 1 Step -1
@@ -457,7 +486,7 @@ Public Class EditLists
                     Me.Cursor = Cursors.WaitCursor
                     Me.Cursor = Cursors.Default
                 Catch ex As Exception
-
+                    MsgBox(MainWindow.TranslateLine("TextOperationFailed") & vbCr & ex.Message, MsgBoxStyle.Critical, "Merge failed")
                 End Try
             End If
         End If
@@ -480,13 +509,15 @@ Public Class EditLists
                         MsgBox(Replace(MainWindow.TranslateLine("TextIUnableToDeleteEntriesExist"), "%%", ListViewType.Items(i).Text & " " & ListViewType.Items(i).SubItems(1).Text), MsgBoxStyle.Critical, "Error")
                     Else
                         artistrow = MainWindow.ContestsDataSet.Artists.FindByID(CInt(ListViewType.Items(i).SubItems(5).Text))
+                        ' ES.Persons, which the search lists from, loses the artist too.
+                        ES.Persons.RemoveAll(Function(p) p.ID = artistrow.ID)
                         artistrow.Delete()
                     End If
                 Next
                 ' Walking backwards keeps the indexes of rows not yet visited unchanged while rows
-                ' are removed.
+                ' are removed; artists that still have entries stay in the list, as in the data set.
                 For a = ListViewType.Items.Count - 1 To 0 Step -1
-                    If ListViewType.Items(a).Selected Then
+                    If ListViewType.Items(a).Selected And ListViewType.Items(a).SubItems(2).Text = "   0" And ListViewType.Items(a).SubItems(3).Text = "   0" And ListViewType.Items(a).SubItems(4).Text = "   0" Then
                         ListViewType.Items(a).Remove()
                     End If
                 Next

@@ -1,6 +1,6 @@
 Public Class EditOnlyNames
     Dim IDNo As Integer
-    Dim IndexNo As Integer
+    Friend IndexNo As Integer
 
     Friend Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' The mode is decided only by which panel is visible, so every Display or Create method
@@ -24,17 +24,19 @@ Public Class EditOnlyNames
             ' Save the database.
             Try
                 ' Validate and EndEdit commit pending edits before Update writes them; on failure
-                ' only a message is shown and the dialog still closes with OK.
+                ' the row gets back its saved names and the dialog stays open, not closing with OK.
                 Me.Validate()
                 MainWindow.ArtistsBindingSource.EndEdit()
                 MainWindow.ArtistsTableAdapter.Update(MainWindow.ContestsDataSet.Artists)
             Catch ex As Exception
                 MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                Rows(0).RejectChanges()
+                Return
             End Try
         Else ' User edits Contest
 
-            ' Check that all fields of contest are filled
-            If CityText.Text = "" Or VenueText.Text = "" Or PresentersText.Text = "" Then
+            ' Check that all fields of contest are filled, the year with a number
+            If CityText.Text = "" Or VenueText.Text = "" Or PresentersText.Text = "" Or Not IsNumeric(YearText.Text) Then
                 MsgBox(MainWindow.TranslateLine("TextRequiredFieldNotFilled"), MsgBoxStyle.Critical, "Fill all fields")
                 CityText.Focus()
                 Return
@@ -43,8 +45,7 @@ Public Class EditOnlyNames
             ' Check if semifinal year is correct
             If SemiFinalDatePicker.Visible = True Then
                 ' Both dates must fall in the contest year, e.g. year 2015 accepts a final dated
-                ' 23 May 2015 but rejects 1 January 2016. CDbl needs a numeric year, so an empty
-                ' or non-numeric year box throws here.
+                ' 23 May 2015 but rejects 1 January 2016. The year box holds a number here.
                 If DatePart(DateInterval.Year, SemiFinalDatePicker.Value) <> CDbl(YearText.Text) Then
                     MsgBox(MainWindow.TranslateLine("TextWrongSemiDate"), MsgBoxStyle.Critical, "Wrong Year")
                     SemiFinalDatePicker.Focus()
@@ -84,6 +85,8 @@ Public Class EditOnlyNames
                         MainWindow.ContestsTableAdapter.Update(MainWindow.ContestsDataSet.Contests)
                     Catch ex As Exception
                         MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                        Rows(0).RejectChanges()
+                        Return
                 End Try
             Else
 
@@ -108,6 +111,8 @@ Public Class EditOnlyNames
                             MainWindow.ContestsTableAdapter.Update(MainWindow.ContestsDataSet.Contests)
                         Catch ex As Exception
                             MsgBox(MainWindow.TranslateLine("TextUpdateFailed"))
+                            Rows(0).RejectChanges()
+                            Return
                         End Try
                     Else
                         Return
@@ -144,6 +149,9 @@ Public Class EditOnlyNames
                         MainWindow.ContestsBindingSource.EndEdit()
                     Catch ex As Exception
                         MsgBox(MainWindow.TranslateLine("TextContestCreationFailed") & vbCrLf & ex.Message)
+                        ' The row not saved leaves the table again, and the dialog stays open.
+                        newContestsRow.RejectChanges()
+                        Return
                     End Try
                 End If
             End If
@@ -348,9 +356,13 @@ Public Class EditOnlyNames
 
 
     Private Sub MultimediaMaterialButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultimediaMaterialButton.Click
+        ' A new contest's year box may still be empty, before its year is typed.
+        If Not IsNumeric(YearText.Text) Then
+            MsgBox(MainWindow.TranslateLine("TextRequiredFieldNotFilled"), MsgBoxStyle.Critical, "Fill all fields")
+            YearText.Focus()
+            Return
+        End If
         ContestMultimedia.Tag = YearText.Text
-        ' CShort throws while the year box is empty, for example before a new contest's year is
-        ' typed.
         ContestMultimedia.DisplayEntry(CShort(YearText.Text))
         ContestMultimedia.ShowDialog()
 
