@@ -510,7 +510,9 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub ContestInfoToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContestInfoToolStripMenuItem1.Click, ToolStripEditContest.Click
-        EditOnlyNames.DisplayContests(1956)
+        ' The editor opens on the first contest of the database, which need not hold 1956.
+        If ContestsDataSet.Contests.Count = 0 Then Exit Sub
+        EditOnlyNames.DisplayContests(ContestsDataSet.Contests(0).Year)
         If EditOnlyNames.ShowDialog() = DialogResult.OK Then
             RefreshSelectedTab()
         End If

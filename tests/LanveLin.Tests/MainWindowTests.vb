@@ -140,6 +140,19 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TheContestEditorOpensOnTheFirstContestOfTheDatabase()
+        Dim Shown As String = ""
+        TestProgram.Driving(Sub() Main.ContestInfoToolStripMenuItem1.PerformClick(), OnForm:=Function(Window)
+                                                                                           Dim Editor = TryCast(Window, EditOnlyNames)
+                                                                                           If Editor Is Nothing Then Return False
+                                                                                           Shown = Editor.YearText.Text & " " & Editor.CityText.Text
+                                                                                           Editor.Close()
+                                                                                           Return True
+                                                                                       End Function)
+        Assert.Equal("1999 Jerusalem", Shown)
+    End Sub
+
+    <Fact>
     Public Sub TheEntryMenuDeletesTheChosenEntry()
         ' With none of the entry lists focused no entry is chosen, and none is deleted.
         Main.CountriesListView.Focus()
