@@ -100,15 +100,12 @@ Partial Public Class EditEntry
                 Exit Sub
             End If
         End If
-        ' With no FileDrop data, GetData returns Nothing and indexing it throws. The Catch then
+        ' With no FileDrop data, GetData returns Nothing and All throws on it. The Catch then
         ' shows the same unsupported-format message.
         Try
-            ' Only the first dropped name is checked, by its last three characters. "photo.jpeg"
-            ' gives "PEG" and is refused, while the other dropped names are kept unchecked.
-            If UCase(Strings.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "BMP" Or _
-                UCase(Strings.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "GIF" Or _
-                UCase(Strings.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "JPG" Or _
-                UCase(Strings.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "PNG" Then
+            ' Every dropped name must have an extension of FilesSupportedPicLite, the formats the
+            ' open dialog offers; "photo.jpeg" is not one of them and is refused.
+            If CType(e.Data.GetData(DataFormats.FileDrop), String()).All(Function(Dropped) FilesSupportedPicLite.Split("|"c).Contains("*" & UCase(Path.GetExtension(Dropped)))) Then
 
                 DropWhat = 1
                 ' DropWhat and DropFilename hold the drop until an item is picked in the
@@ -125,8 +122,8 @@ Partial Public Class EditEntry
     End Sub
 
     Private Sub PicturesThumbnails_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PicturesThumbnails.DragEnter
-        ' Plain text alone gets no Copy effect here, even though DragDrop checks for text first.
-        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Then
+        ' Files, HTML and plain text get the Copy effect; DragDrop checks for a text link first.
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Or e.Data.GetDataPresent(DataFormats.Text) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None

@@ -19,13 +19,11 @@ Partial Public Class EditEntry
         End If
 
         ' FileDrop is read without a presence check, so non-URL text or an HTML-only drop fails
-        ' here and lands in the Catch, which shows the same warning. Only the first dropped file's
-        ' extension is tested, but every dropped path is kept.
+        ' here and lands in the Catch, which shows the same warning. Every dropped file's
+        ' extension must be one of FilesSupportedSoundLite.
         Try
             'Add the music.
-            If UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "MP3" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "WAV" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "WMA" Then
+            If CType(e.Data.GetData(DataFormats.FileDrop), String()).All(Function(Dropped) FilesSupportedSoundLite.Split("|"c).Contains("*" & UCase(Path.GetExtension(Dropped)))) Then
                 ' The kind (2 is music) and every dropped path are kept in fields so they outlive
                 ' this event while the DroppedOperation menu is open.
                 DropWhat = 2
@@ -41,8 +39,8 @@ Partial Public Class EditEntry
     End Sub
 
     Private Sub AddMusicText_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AddMusicText.DragEnter
-        ' Only file or HTML drags get the Copy effect; anything else shows the no-drop cursor.
-        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Then
+        ' File, HTML or text drags get the Copy effect; anything else shows the no-drop cursor.
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Or e.Data.GetDataPresent(DataFormats.Text) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None
@@ -62,17 +60,10 @@ Partial Public Class EditEntry
             End If
         End If
 
-        ' MPEG is compared on four characters and the other extensions on three.
+        ' Every dropped file's extension must be one of FilesSupportedVideosLite.
         Try
             'Add the videos.
-            If UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "AVI" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "WMV" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "MPG" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 4)) = "MPEG" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "MP4" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "MOV" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "MKV" _
-            Or UCase(Microsoft.VisualBasic.Right(e.Data.GetData("FileDrop")(0).ToString, 3)) = "FLV" Then
+            If CType(e.Data.GetData(DataFormats.FileDrop), String()).All(Function(Dropped) FilesSupportedVideosLite.Split("|"c).Contains("*" & UCase(Path.GetExtension(Dropped)))) Then
                 ' 3 marks a video drop; the paths are kept the same way as for music.
                 DropWhat = 3
                 DropFilename = e.Data.GetData(DataFormats.FileDrop)
@@ -87,7 +78,7 @@ Partial Public Class EditEntry
     End Sub
 
     Private Sub AddVideoText_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AddVideoText.DragEnter
-        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Or e.Data.GetDataPresent(DataFormats.Html) Or e.Data.GetDataPresent(DataFormats.Text) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None

@@ -18,20 +18,21 @@ Public Class EditEntryTests
 
     ''' <summary>
     ''' Opens the entry dialog from the entry menu (on the chosen entry of the page, or to add
-    ''' one), does the steps in it once it shows, and answers the dialogs they open.
+    ''' one), does the steps in it once it shows, and answers the dialogs they open. Returns the
+    ''' texts of the message boxes.
     ''' </summary>
-    Private Sub InEntryDialog(ByVal Item As ToolStripItem, ByVal Country As String, ByVal Steps As Action(Of EditEntry), Optional ByVal OnOther As Func(Of Form, Boolean) = Nothing, Optional ByVal FileName As String = Nothing)
+    Private Function InEntryDialog(ByVal Item As ToolStripItem, ByVal Country As String, ByVal Steps As Action(Of EditEntry), Optional ByVal OnOther As Func(Of Form, Boolean) = Nothing, Optional ByVal FileName As String = Nothing) As List(Of String)
         If Country IsNot Nothing Then
             Main.ListOfEntriesFinal.Focus()
             Main.ListOfEntriesFinal.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = Country).Selected = True
         End If
-        TestProgram.Driving(Sub() Item.PerformClick(), FileName:=FileName, OnForm:=Function(Window)
+        Return TestProgram.Driving(Sub() Item.PerformClick(), FileName:=FileName, OnForm:=Function(Window)
                                                                    Dim Dialog = TryCast(Window, EditEntry)
                                                                    If Dialog Is Nothing Then Return OnOther IsNot Nothing AndAlso OnOther(Window)
                                                                    TestProgram.Later(Dialog, Sub() Steps(Dialog))
                                                                    Return True
                                                                End Function)
-    End Sub
+    End Function
 
     <Fact>
     Public Sub AnEntryAddedThroughTheDialogIsSavedThenEditedAgain()
@@ -109,6 +110,25 @@ Public Class EditEntryTests
     Private Shared Sub OpenPicturesMenu(ByVal Dialog As EditEntry)
         GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Dialog.MultimediaOptionsContextMenuStrip, {Dialog.PicturesThumbnails})
         Dialog.MultimediaOptionsContextMenuStrip.Show(Dialog.PicturesThumbnails, New Drawing.Point(1, 1))
+    End Sub
+
+    <Fact>
+    Public Sub ADropIsTakenOnlyWhenEveryFileIsOfTheListsKind()
+        Dim Shown As New List(Of Boolean)
+        Dim Drop = Sub(Dialog As EditEntry, List As ListView, Files As String())
+                       TestProgram.Raise(List, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, Files), 0, 1, 1, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Shown.Add(Dialog.DroppedOperation.Visible)
+                       Dialog.DroppedOperation.Close()
+                   End Sub
+        Dim Texts = InEntryDialog(Main.EntryMenuEdit, "Sweden", Sub(Dialog)
+                                                                    Drop(Dialog, Dialog.PicturesThumbnails, {"red.png", "notes.txt"})
+                                                                    Drop(Dialog, Dialog.AddMusicText, {"song.mp3", "notes.txt"})
+                                                                    Drop(Dialog, Dialog.AddVideoText, {"clip.avi", "notes.txt"})
+                                                                    Drop(Dialog, Dialog.PicturesThumbnails, {"red.png", "blue.JPG"})
+                                                                    Dialog.Cancel_Button.PerformClick()
+                                                                End Sub)
+        Assert.Equal({False, False, False, True}, Shown.ToArray())
+        Assert.Equal(3, Texts.Count)
     End Sub
 
     <Fact>
