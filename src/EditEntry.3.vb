@@ -311,7 +311,7 @@ Partial Public Class EditEntry
 
         MyView = New DataView(MainWindow.ContestsDataSet.Multimedia)
         ' Column 3 is the displayed name and tooltip, column 6 the sub-item, and column 0 the Tag.
-        MyView.RowFilter = "Country = '" & Item.Country & "' and ContestYear = '" & Item.Year & "' and Type = 'Picture'"
+        MyView.RowFilter = "Country = '" & Item.Country.Replace("'", "''") & "' and ContestYear = '" & Item.Year & "' and Type = 'Picture'"
 
         If MyView.Count > 0 Then
 
@@ -328,7 +328,7 @@ Partial Public Class EditEntry
         End If
 
         ' The same view is reused; setting RowFilter again re-filters it for music.
-        MyView.RowFilter = "Country = '" & Item.Country & "' and ContestYear = '" & Item.Year & "' and Type = 'Music'"
+        MyView.RowFilter = "Country = '" & Item.Country.Replace("'", "''") & "' and ContestYear = '" & Item.Year & "' and Type = 'Music'"
         If MyView.Count > 0 Then
             For J = 0 To MyView.Count - 1
                 AddMusicText.Items.Add(MyView.Item(J)(3))
@@ -342,7 +342,7 @@ Partial Public Class EditEntry
             Next J
         End If
 
-        MyView.RowFilter = "Country = '" & Item.Country & "' and ContestYear = '" & Item.Year & "' and Type = 'Video'"
+        MyView.RowFilter = "Country = '" & Item.Country.Replace("'", "''") & "' and ContestYear = '" & Item.Year & "' and Type = 'Video'"
         If MyView.Count > 0 Then
             For J = 0 To MyView.Count - 1
                 AddVideoText.Items.Add(MyView.Item(J)(3))

@@ -132,6 +132,15 @@ Public Class EditEntryTests
     End Sub
 
     <Fact>
+    Public Sub AnEntryOfACountryWithAnApostropheFillsTheDialog()
+        Dim ID As Integer = TestDatabase.AddEntry(2001, "Cote d'Ivoire", "Song C", "2", 3, 90)
+        Main.MainEntriesTableAdapter.Fill(Main.ContestsDataSet.MainEntries)
+        ' As the Edit button of the entry's page fills the dialog before it shows.
+        TestProgram.Forms.EditEntry.DisplayEntry(ID)
+        Assert.Equal("Song C", TestProgram.Forms.EditEntry.SongTitleText.Text)
+    End Sub
+
+    <Fact>
     Public Sub ALocalPictureIsLinkedWholeWhenNoPicturesFolderIsSet()
         Dim Picture As String = Path.Combine(TestDatabase.Folder, "pictures", "whole.png")
         TestDatabase.RedPicture(Picture)
