@@ -191,7 +191,7 @@ Public Class EditLists
                 ListViewType.Items(iter).Selected = False
                 ' An artist is selected only when all three counts are zero; every other row is
                 ' deselected first.
-                If ListViewType.Items(iter).SubItems(2).Text = "   0" And ListViewType.Items(iter).SubItems(3).Text = "   0" And ListViewType.Items(iter).SubItems(4).Text = "   0" Then
+                If Unused(ListViewType.Items(iter)) Then
                     ListViewType.Items(iter).Selected = True
                 End If
             Next
@@ -505,7 +505,7 @@ Public Class EditLists
                 For Each i As Integer In selectedlistindexes
                     ' Artists that still have entries are reported and their data-set rows are not
                     ' deleted.
-                    If ListViewType.Items(i).SubItems(2).Text <> "   0" Or ListViewType.Items(i).SubItems(3).Text <> "   0" Or ListViewType.Items(i).SubItems(4).Text <> "   0" Then
+                    If Not Unused(ListViewType.Items(i)) Then
                         MsgBox(Replace(MainWindow.TranslateLine("TextIUnableToDeleteEntriesExist"), "%%", ListViewType.Items(i).Text & " " & ListViewType.Items(i).SubItems(1).Text), MsgBoxStyle.Critical, "Error")
                     Else
                         artistrow = MainWindow.ContestsDataSet.Artists.FindByID(CInt(ListViewType.Items(i).SubItems(5).Text))
@@ -517,7 +517,7 @@ Public Class EditLists
                 ' Walking backwards keeps the indexes of rows not yet visited unchanged while rows
                 ' are removed; artists that still have entries stay in the list, as in the data set.
                 For a = ListViewType.Items.Count - 1 To 0 Step -1
-                    If ListViewType.Items(a).Selected And ListViewType.Items(a).SubItems(2).Text = "   0" And ListViewType.Items(a).SubItems(3).Text = "   0" And ListViewType.Items(a).SubItems(4).Text = "   0" Then
+                    If ListViewType.Items(a).Selected And Unused(ListViewType.Items(a)) Then
                         ListViewType.Items(a).Remove()
                     End If
                 Next
@@ -536,6 +536,13 @@ Public Class EditLists
 #End Region
 
 #Region "functions"
+    ''' <summary>
+    ''' True for an artist row whose three counts (as artist, composer and lyricist) are all zero.
+    ''' </summary>
+    Private Function Unused(ByVal Row As ListViewItem) As Boolean
+        Return Row.SubItems(2).Text = "   0" And Row.SubItems(3).Text = "   0" And Row.SubItems(4).Text = "   0"
+    End Function
+
     ''' <summary>
     ''' A row filter for the entries whose comma-separated ID list in Column holds ID as one of its
     ''' items: the whole list, its first, a middle or its last item.
