@@ -713,22 +713,22 @@ Partial Public Class MainWindow
             ' Setting ListViewItemSorter re-sorts the list at once, so the saved sort column and
             ' direction replace the points order used while filling.
             If ES.ContestEntriesSortAsc = False Then
-                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc3(ES.ContestEntriesSortBy)
+                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesSemifinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
 
-                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc3(ES.ContestEntriesSortBy)
+                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesSemifinal2, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
 
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc3(ES.ContestEntriesSortBy)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesFinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             Else
-                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerAsc3(ES.ContestEntriesSortBy)
+                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerAsc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesSemifinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
 
-                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerAsc3(ES.ContestEntriesSortBy)
+                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerAsc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesSemifinal2, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
 
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc3(ES.ContestEntriesSortBy)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesFinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             End If
 
@@ -767,10 +767,10 @@ Partial Public Class MainWindow
 
 
             If ES.ContestEntriesSortAsc = False Then
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc3(ES.ContestEntriesSortBy)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesFinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             Else
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc3(ES.ContestEntriesSortBy)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc(ES.ContestEntriesSortBy)
                 SetColumnHeaderImage(ListOfEntriesFinal, ES.ContestEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             End If
 

@@ -90,10 +90,10 @@ Partial Public Class MainWindow
         ' The saved sort column and direction of the country pages apply, as the contest page
         ' applies its own.
         If ES.CountryEntriesSortAsc = False Then
-            ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc3(ES.CountryEntriesSortBy)
+            ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc(ES.CountryEntriesSortBy)
             SetColumnHeaderImage(ListOfEntriesFinal, ES.CountryEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
         Else
-            ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc3(ES.CountryEntriesSortBy)
+            ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc(ES.CountryEntriesSortBy)
             SetColumnHeaderImage(ListOfEntriesFinal, ES.CountryEntriesSortBy, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
         End If
 

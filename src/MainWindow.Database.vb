@@ -376,20 +376,20 @@ Partial Public Class MainWindow
         If tempListView.Columns.Count > 10 Then
             ' Descending shows the up arrow and ascending shows the down arrow.
             If Not SortAsc Then
-                tempListView.ListViewItemSorter = New ListViewItemComparerDesc3(e.Column)
+                tempListView.ListViewItemSorter = New ListViewItemComparerDesc(e.Column)
                 SetColumnHeaderImage(tempListView, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             Else
-                tempListView.ListViewItemSorter = New ListViewItemComparerAsc3(e.Column)
+                tempListView.ListViewItemSorter = New ListViewItemComparerAsc(e.Column)
                 SetColumnHeaderImage(tempListView, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             End If
             CountryEntriesSortBy = e.Column
             CountryEntriesSortAsc = SortAsc
         Else
             If Not SortAsc Then
-                tempListView.ListViewItemSorter = New ListViewItemComparerDesc3(e.Column)
+                tempListView.ListViewItemSorter = New ListViewItemComparerDesc(e.Column)
                 SetColumnHeaderImage(tempListView, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             Else
-                tempListView.ListViewItemSorter = New ListViewItemComparerAsc3(e.Column)
+                tempListView.ListViewItemSorter = New ListViewItemComparerAsc(e.Column)
                 SetColumnHeaderImage(tempListView, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             End If
             ContestEntriesSortBy = e.Column
@@ -401,20 +401,20 @@ Partial Public Class MainWindow
         EraseSortArrows(ListOfEntriesFinal)
         If ListOfEntriesFinal.Columns.Count > 10 Then
             If Not SortAsc Then
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc3(e.Column)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc(e.Column)
                 SetColumnHeaderImage(ListOfEntriesFinal, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             Else
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc3(e.Column)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc(e.Column)
                 SetColumnHeaderImage(ListOfEntriesFinal, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             End If
             CountryEntriesSortBy = e.Column
             CountryEntriesSortAsc = SortAsc
         Else
             If Not SortAsc Then
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc3(e.Column)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerDesc(e.Column)
                 SetColumnHeaderImage(ListOfEntriesFinal, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_UP)
             Else
-                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc3(e.Column)
+                ListOfEntriesFinal.ListViewItemSorter = New ListViewItemComparerAsc(e.Column)
                 SetColumnHeaderImage(ListOfEntriesFinal, e.Column, HorizontalImageAlignment.Left, -1, True, Nothing, WindowsArrow.WIN_ARROW_DOWN)
             End If
             ContestEntriesSortBy = e.Column

@@ -31,7 +31,7 @@ Partial Public Class MainWindow
                 ' Assigning a sorter re-sorts the ListView at once, so the loop below numbers the
                 ' entries in the new order. Positions start at 1, and CByte limits a list to 255
                 ' entries.
-                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc3(5)
+                ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal.Items.Count - 1
                     EntryRow = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal.Items(i).SubItems(CheckType).Text))
@@ -40,7 +40,7 @@ Partial Public Class MainWindow
 
                 ' The second semifinal reuses the ID column index found in the first list, so both
                 ' lists need the same column layout.
-                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc3(5)
+                ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow2 As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal2.Items.Count - 1
                     EntryRow2 = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal2.Items(i).SubItems(CheckType).Text))

@@ -184,7 +184,7 @@ End Class
     ''' Compares the column as text with culture rules, so "10" sorts before "9". The column index
     ''' must exist in every item's SubItems.
     ''' </summary>
-    Friend Class ListViewItemComparerAsc3
+    Friend Class ListViewItemComparerAsc
         Implements IComparer
         Private col As Integer
         Public Sub New()
@@ -198,7 +198,7 @@ End Class
         End Function
     End Class
     ' Implements the manual sorting of items by columns.
-    Friend Class ListViewItemComparerDesc3
+    Friend Class ListViewItemComparerDesc
         Implements IComparer
         Private col As Integer
         Public Sub New()
@@ -211,24 +211,5 @@ End Class
             ' Swapping x and y reverses the ascending order.
             Return [String].Compare(CType(y, ListViewItem).SubItems(col).Text, CType(x, ListViewItem).SubItems(col).Text)
         End Function
-    End Class
-    ''' <summary>
-    ''' Sorts as ListViewItemComparerAsc3 does; the lists of EditLists, the search results and the
-    ''' points tables take it under this name.
-    ''' </summary>
-    Friend Class ListViewItemComparerAsc
-        Inherits ListViewItemComparerAsc3
-        Public Sub New(ByVal column As Integer)
-            MyBase.New(column)
-        End Sub
-    End Class
-    ''' <summary>
-    ''' Sorts as ListViewItemComparerDesc3 does, under the name the same callers use.
-    ''' </summary>
-    Friend Class ListViewItemComparerDesc
-        Inherits ListViewItemComparerDesc3
-        Public Sub New(ByVal column As Integer)
-            MyBase.New(column)
-        End Sub
     End Class
 #End Region
