@@ -181,7 +181,7 @@ Module ES
             iniDirPathName = RTrim(iniDirPathName)
         End If
         Dim INIFile As String = iniDirPathName & "\" & strFileName
-        Return GetPrivateProfileInt(Section, Key, CInt([Default]), INIFile)
+        Return GetPrivateProfileInt(Section, Key, [Default], INIFile)
     End Function
 
     Public Sub WriteINI(ByVal strSection As String, ByVal strKeyName As String, ByVal strText As String, _
@@ -262,8 +262,8 @@ Module ES
         WriteINI("Internal", "CheckOnStartup", CInt(CheckUpdateOnStartup), "settings.ini")
         WriteINI("Internal", "CountdownClockActive", CInt(CountdownClockActive), "settings.ini")
         WriteINI("Internal", "LeftView", CInt(LeftViewAsDetails), "settings.ini")
-        WriteINI("Internal", "DefaultVideo", CInt(DefaultVideoProgram), "settings.ini")
-        WriteINI("Internal", "DoubleClick", CInt(DoubleClickAction), "settings.ini")
+        WriteINI("Internal", "DefaultVideo", DefaultVideoProgram, "settings.ini")
+        WriteINI("Internal", "DoubleClick", DoubleClickAction, "settings.ini")
         WriteINI("Directories", "Pictures", DirForPic, "settings.ini")
         WriteINI("Directories", "Music", DirForMusic, "settings.ini")
         WriteINI("Directories", "Videos", DirForVideo, "settings.ini")
