@@ -379,9 +379,9 @@ Module ES
     End Function
 
     Public Sub BackupOperations(ByVal Type As Byte, ByVal SourceFile As String, ByVal Targetfile As String, ByVal Silent As Boolean)
-        Dim tempb As Byte = 2
-        Dim tempv As String = ""
-        Dim tempt2 As String = ""
+        Dim CopyNumber As Byte = 2
+        Dim NumberedTarget As String = ""
+        Dim FirstField As String = ""
         ' Type 1 makes a backup copy without overwriting, Type 0 restores over the live file, and
         ' any other value does nothing.
         Select Case Type
@@ -391,12 +391,12 @@ Module ES
                         ' A "-N" counter starting at 2 is placed before the last four characters,
                         ' which assumes a dot and a three-letter extension. If db.mdb is taken the
                         ' copy goes to db-2.mdb, then db-3.mdb, and so on.
-                        tempv = Left(Targetfile, Len(Targetfile) - 4) & "-" & tempb & Right(Targetfile, 4)
-                        While My.Computer.FileSystem.FileExists(tempv) = True
-                            tempb += 1
-                            tempv = Left(Targetfile, Len(Targetfile) - 4) & "-" & tempb & Right(Targetfile, 4)
+                        NumberedTarget = Left(Targetfile, Len(Targetfile) - 4) & "-" & CopyNumber & Right(Targetfile, 4)
+                        While My.Computer.FileSystem.FileExists(NumberedTarget) = True
+                            CopyNumber += 1
+                            NumberedTarget = Left(Targetfile, Len(Targetfile) - 4) & "-" & CopyNumber & Right(Targetfile, 4)
                         End While
-                        Targetfile = tempv
+                        Targetfile = NumberedTarget
                     End If
 
                     My.Computer.FileSystem.CopyFile(SourceFile, Targetfile)
@@ -415,11 +415,11 @@ Module ES
                     ' File number 1 is also used by CheckForNewVersion, so the two must not have
                     ' it open at the same time.
                     FileOpen(1, SourceFile, OpenMode.Input)
-                    Input(1, tempt2)
+                    Input(1, FirstField)
                     FileClose(1)
                     ' Input reads the file's first field as text, and a restore source is accepted
                     ' only if that text contains the Jet database signature.
-                    If InStr(tempt2, "Standard Jet DB") = 0 Then
+                    If InStr(FirstField, "Standard Jet DB") = 0 Then
                         MsgBox(MainWindow.TranslateLine("TextNotValidBackupFile"), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Wrong backup file")
                         Exit Sub
                     End If
