@@ -465,8 +465,8 @@ Module ES
     End Function
 
     Public Sub RunAVideo(ByVal VideoFile As String)
-        Dim TimeHold0 As String
-        Dim TimeHold1 As String
+        Dim StartOption As String
+        Dim RunTimeOption As String
         Dim TimeArray() As String = Split(VideoFile, "@")
         ' Nothing is played unless Dir finds the file.
         If Microsoft.VisualBasic.FileSystem.Dir(TimeArray(0), FileAttribute.Normal) <> "" And TimeArray(0) <> "" Then
@@ -481,20 +481,20 @@ Module ES
                     ' the player starts from the beginning.
                     Select Case TimeArray.Length - 2
                         Case 0
-                            TimeHold0 = " --start-time=" & TimeArray(1)
-                            TimeHold1 = ""
+                            StartOption = " --start-time=" & TimeArray(1)
+                            RunTimeOption = ""
                         Case 1
-                            TimeHold0 = " --start-time=" & TimeArray(1)
-                            TimeHold1 = " --run-time=" & TimeArray(2)
+                            StartOption = " --start-time=" & TimeArray(1)
+                            RunTimeOption = " --run-time=" & TimeArray(2)
                         Case Else
-                            TimeHold0 = ""
-                            TimeHold1 = ""
+                            StartOption = ""
+                            RunTimeOption = ""
                     End Select
                     Try
                         ' VLC takes --start-time and --run-time in seconds. The video path is
                         ' quoted so spaces survive, and Shell returns at once because Wait is
                         ' False.
-                        Shell(VLCDir & " """ & TimeArray(0) & """" & TimeHold0 & TimeHold1, AppWinStyle.MinimizedFocus, False, -1)
+                        Shell(VLCDir & " """ & TimeArray(0) & """" & StartOption & RunTimeOption, AppWinStyle.MinimizedFocus, False, -1)
                     Catch exp As Exception
                         MsgBox((MainWindow.TranslateLine("TextUnablePlayVideo") & vbCrLf & exp.Message))
                     End Try
@@ -504,32 +504,32 @@ Module ES
                             ' KMPlayer takes the start in milliseconds, so a start of 75 becomes
                             ' /start "75000". A run time, if present, is ignored here and in the
                             ' BSPlayer branch.
-                            TimeHold0 = " /start """ & CInt(TimeArray(1) * 1000) & """"
-                            TimeHold1 = ""
+                            StartOption = " /start """ & CInt(TimeArray(1) * 1000) & """"
+                            RunTimeOption = ""
                         Case 1
-                            TimeHold0 = " /start """ & CInt(TimeArray(1) * 1000) & """"
+                            StartOption = " /start """ & CInt(TimeArray(1) * 1000) & """"
                         Case Else
-                            TimeHold0 = ""
-                            TimeHold1 = ""
+                            StartOption = ""
+                            RunTimeOption = ""
                     End Select
                     Try
-                        Shell(KMPlayerDir & " """ & TimeArray(0) & """" & TimeHold0, AppWinStyle.MinimizedFocus, False, -1)
+                        Shell(KMPlayerDir & " """ & TimeArray(0) & """" & StartOption, AppWinStyle.MinimizedFocus, False, -1)
                     Catch exp As Exception
                         MsgBox((MainWindow.TranslateLine("TextUnablePlayVideo") & vbCrLf & exp.Message))
                     End Try
                 Case 3
                     Select Case TimeArray.Length - 2
                         Case 0
-                            TimeHold0 = " -stime=" & TimeArray(1)
-                            TimeHold1 = ""
+                            StartOption = " -stime=" & TimeArray(1)
+                            RunTimeOption = ""
                         Case 1
-                            TimeHold0 = " -stime=" & TimeArray(1)
+                            StartOption = " -stime=" & TimeArray(1)
                         Case Else
-                            TimeHold0 = ""
-                            TimeHold1 = ""
+                            StartOption = ""
+                            RunTimeOption = ""
                     End Select
                     Try
-                        Shell(BSPlayerDir & " """ & TimeArray(0) & """" & TimeHold0, AppWinStyle.MinimizedFocus, False, -1)
+                        Shell(BSPlayerDir & " """ & TimeArray(0) & """" & StartOption, AppWinStyle.MinimizedFocus, False, -1)
                     Catch exp As Exception
                         MsgBox((MainWindow.TranslateLine("TextUnablePlayVideo") & vbCrLf & exp.Message))
                     End Try
