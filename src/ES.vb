@@ -649,7 +649,7 @@ Module ES
     End Function
 
     Public Sub CheckForNewVersion(ByVal ShowNoNew As Boolean)
-        Dim FileCheck As String = ""
+        Dim PublishedVersion As String = ""
         ' DownloadFile with these arguments does not overwrite, so an existing copy would make the
         ' download throw.
         If Not FileSystem.Dir(RealDirectoryPath() & "curversion.txt", FileAttribute.Normal) = "" Then My.Computer.FileSystem.DeleteFile(RealDirectoryPath() & "curversion.txt")
@@ -665,19 +665,19 @@ Module ES
         End Try
         FileOpen(1, RealDirectoryPath() & "curversion.txt", OpenMode.Input)
         ' Input reads comma- or line-separated fields, and only the last field read is kept in
-        ' FileCheck.
+        ' PublishedVersion.
         Do Until EOF(1)
-            Input(1, FileCheck)
+            Input(1, PublishedVersion)
         Loop
         FileClose(1)
-        Dim tempv As String = Replace(FileCheck, " ", ".")
+        Dim DottedVersion As String = Replace(PublishedVersion, " ", ".")
         ' Major, Minor and Build are joined without separators and the revision is ignored, so 4,
         ' 1, 2 compare as 412. Val skips spaces, so a file holding "4 1 2" also gives 412, and
-        ' tempv shows it as 4.1.2.
-        If Val(My.Application.Info.Version.Major & My.Application.Info.Version.Minor & My.Application.Info.Version.Build) < Val(FileCheck) Then
+        ' DottedVersion shows it as 4.1.2.
+        If Val(My.Application.Info.Version.Major & My.Application.Info.Version.Minor & My.Application.Info.Version.Build) < Val(PublishedVersion) Then
             SplashScreen.Hide()
-            Dim MatchVar As MsgBoxResult = MsgBox("Version " & tempv & " released" & vbCr & vbCrLf & MainWindow.TranslateLine("TextNewVersion"), MsgBoxStyle.Information + MsgBoxStyle.YesNo, "New version detected")
-            If MatchVar = MsgBoxResult.Yes Then
+            Dim Answer As MsgBoxResult = MsgBox("Version " & DottedVersion & " released" & vbCr & vbCrLf & MainWindow.TranslateLine("TextNewVersion"), MsgBoxStyle.Information + MsgBoxStyle.YesNo, "New version detected")
+            If Answer = MsgBoxResult.Yes Then
                 Try
                     System.Diagnostics.Process.Start("http://updates.example/Download-v4-x.php")
                 Catch ex As System.Exception
@@ -689,7 +689,7 @@ Module ES
             SplashScreen.Show()
         Else
             If ShowNoNew Then
-                Dim MatchVar As MsgBoxResult = MsgBox((MainWindow.TranslateLine("TextNewVersionNot")), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "No new version")
+                Dim Answer As MsgBoxResult = MsgBox((MainWindow.TranslateLine("TextNewVersionNot")), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "No new version")
             End If
         End If
         My.Computer.FileSystem.DeleteFile(RealDirectoryPath() & "curversion.txt")
