@@ -689,7 +689,7 @@ Module ES
             SplashScreen.Show()
         Else
             If ShowNoNew Then
-                Dim Answer As MsgBoxResult = MsgBox((MainWindow.TranslateLine("TextNewVersionNot")), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "No new version")
+                MsgBox((MainWindow.TranslateLine("TextNewVersionNot")), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "No new version")
             End If
         End If
         My.Computer.FileSystem.DeleteFile(RealDirectoryPath() & "curversion.txt")
