@@ -789,27 +789,27 @@ Module ES
             ' deleting the file forces a rebuild. The files are read and written through a
             ' FileStream, and the returned image is a copy that keeps no file open.
             If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "thumb\" & id & ".png") = False Then
-                Dim tempBMP As PictureBox = New PictureBox
-                Dim Origndef As Image
+                Dim ThumbBox As PictureBox = New PictureBox
+                Dim SourceImage As Image
                 Dim NewWidth = 200
                 Dim NewHeight = 200
-                tempBMP.Height = NewHeight
-                tempBMP.Width = NewWidth
-                tempBMP.SizeMode = PictureBoxSizeMode.Zoom
+                ThumbBox.Height = NewHeight
+                ThumbBox.Width = NewWidth
+                ThumbBox.SizeMode = PictureBoxSizeMode.Zoom
                 'this line is important or you will take an error
-                tempBMP.Visible = False
+                ThumbBox.Visible = False
                 Dim thumbFunc As New Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
 
                 If IsURL(Multirow.Link) Then
                     Try
-                        Origndef = New Bitmap(New System.IO.MemoryStream(New WebClient().DownloadData(Multirow.Link)))
+                        SourceImage = New Bitmap(New System.IO.MemoryStream(New WebClient().DownloadData(Multirow.Link)))
                     Catch exp As Exception
                         Return My.Resources.brokenlink
                     End Try
                 Else
                     Try
                         Using PictureStream As New FileStream(ES.FilenameUnited(Multirow.Link, "Picture"), FileMode.Open, FileAccess.Read)
-                            Origndef = New Bitmap(Image.FromStream(PictureStream))
+                            SourceImage = New Bitmap(Image.FromStream(PictureStream))
                         End Using
                     Catch exp As Exception
                         Return My.Resources.nopreview128
@@ -818,18 +818,18 @@ Module ES
                 ' The thumbnail is 200 wide, with its height scaled by the aspect ratio, so
                 ' 800x600 gives 200x150. The 200x200 box in Zoom mode centres it, so the saved PNG
                 ' is always 200x200 with empty bands, 25 px top and bottom in this example.
-                Dim resizeF = System.Convert.ToDecimal((Origndef.Width / Origndef.Height))
-                Dim NewThumb As System.Drawing.Image = Origndef.GetThumbnailImage(NewWidth, System.Convert.ToInt32(NewWidth / resizeF), thumbFunc, Nothing)
-                tempBMP.Image = NewThumb
-                Dim b As New Bitmap(tempBMP.ClientSize.Width, tempBMP.ClientSize.Height)
+                Dim resizeF = System.Convert.ToDecimal((SourceImage.Width / SourceImage.Height))
+                Dim NewThumb As System.Drawing.Image = SourceImage.GetThumbnailImage(NewWidth, System.Convert.ToInt32(NewWidth / resizeF), thumbFunc, Nothing)
+                ThumbBox.Image = NewThumb
+                Dim b As New Bitmap(ThumbBox.ClientSize.Width, ThumbBox.ClientSize.Height)
 
-                tempBMP.DrawToBitmap(b, tempBMP.ClientRectangle)
+                ThumbBox.DrawToBitmap(b, ThumbBox.ClientRectangle)
                 Try
                     Using ThumbStream As New FileStream(RealDirectoryPath() & "thumb\" & id & ".png", FileMode.Create)
                         b.Save(ThumbStream, Imaging.ImageFormat.Png)
                     End Using
-                    Origndef.Dispose()
-                    tempBMP.Dispose()
+                    SourceImage.Dispose()
+                    ThumbBox.Dispose()
                     Return b
                 Catch exp As Exception
                     If IsURL(Multirow.Link) Then
