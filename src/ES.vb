@@ -885,13 +885,13 @@ Module ES
         ' The file is created empty if missing, so the shell has something to open.
         If Not My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\descriptions.txt") Then IO.File.Create(My.Application.Info.DirectoryPath & "\descriptions.txt").Dispose()
         Try
-            Dim wait As New Process
-            wait.StartInfo.FileName = My.Application.Info.DirectoryPath & "\descriptions.txt"
-            wait.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            wait.Start()
+            Dim EditorProcess As New Process
+            EditorProcess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\descriptions.txt"
+            EditorProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            EditorProcess.Start()
             ' Blocks until the editor closes, then reloads the list from the edited file.
-            wait.WaitForExit()
-            wait.Close()
+            EditorProcess.WaitForExit()
+            EditorProcess.Close()
             ReadListsFromFiles(My.Application.Info.DirectoryPath & "\descriptions.txt", whatlist)
         Catch
             MessageBox.Show("Could not start process ", "Error")
