@@ -95,13 +95,13 @@ Module ES
     ''' repaint or respond in the meantime.
     ''' </summary>
     Public Sub Delay(ByVal nSeconds As Long)
-        Dim nCurrentSecond As Long
-        Dim nDown As Long
+        Dim nSpins As Long
+        Dim nTargetSecond As Long
 
-        nDown = GetTickCount / 1000.0 + nSeconds
+        nTargetSecond = GetTickCount / 1000.0 + nSeconds
         Do
-            nCurrentSecond = nCurrentSecond + 1
-        Loop Until nDown < GetTickCount / 1000.0
+            nSpins = nSpins + 1
+        Loop Until nTargetSecond < GetTickCount / 1000.0
 
     End Sub
 
