@@ -14,15 +14,15 @@ Public Class ErrorReport
     End Sub
 #Region "Email procedure"
     ''' <summary>
-    ''' FileName holds file paths to attach. Nothing sends no attachments.
+    ''' AttachmentFiles holds file paths to attach. Nothing sends no attachments.
     ''' </summary>
-    Sub SendThis(ByVal SubjectText As String, ByVal BodyText As String, ByVal FromAddress As String, ByVal ToAddress As String, Optional ByVal FileName As Microsoft.VisualBasic.Collection = Nothing)
+    Sub SendThis(ByVal SubjectText As String, ByVal BodyText As String, ByVal FromAddress As String, ByVal ToAddress As String, Optional ByVal AttachmentFiles As Microsoft.VisualBasic.Collection = Nothing)
         Try
             Dim Msg As New MailMessage(FromAddress, ToAddress)
             Msg.Subject = SubjectText
             Msg.Body = BodyText
-            If FileName IsNot Nothing Then
-                For Each S As String In FileName
+            If AttachmentFiles IsNot Nothing Then
+                For Each S As String In AttachmentFiles
                     Dim FileAttachment As New Attachment(S)
                     Msg.Attachments.Add(FileAttachment)
                 Next
