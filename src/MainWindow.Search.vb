@@ -14,7 +14,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub CheckAndCorrect2008SFOrder()
         ' order of 2008 Semis in database is wrong
-        Dim CheckType As Byte = Nothing
+        Dim IDColumn As Byte = Nothing
         Dim i As Integer
 
         If ListOfEntriesSemifinal.Items.Count > 1 Then
@@ -23,7 +23,7 @@ Partial Public Class MainWindow
             If ListOfEntriesSemifinal.Items(1).Text = "03" Then
                 For i = 0 To ListOfEntriesSemifinal.Columns.Count - 1
                     If ListOfEntriesSemifinal.Columns(i).Text = "ID" Then
-                        CheckType = CByte(i)
+                        IDColumn = CByte(i)
                         Exit For
                     End If
                 Next
@@ -34,7 +34,7 @@ Partial Public Class MainWindow
                 ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal.Items.Count - 1
-                    EntryRow = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal.Items(i).SubItems(CheckType).Text))
+                    EntryRow = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal.Items(i).SubItems(IDColumn).Text))
                     EntryRow.PositionSemiFinal = CByte(i + 1)
                 Next
 
@@ -43,7 +43,7 @@ Partial Public Class MainWindow
                 ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow2 As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal2.Items.Count - 1
-                    EntryRow2 = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal2.Items(i).SubItems(CheckType).Text))
+                    EntryRow2 = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal2.Items(i).SubItems(IDColumn).Text))
                     EntryRow2.PositionSemiFinal = CByte(i + 1)
                 Next
 
