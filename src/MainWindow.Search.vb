@@ -73,14 +73,13 @@ Partial Public Class MainWindow
         End If
         Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
 
-        Dim IDColumn As Integer
+        Dim EntryID As Integer
         For Each Index As Integer In SelectedItemsCollection
             Dim i As Integer
             For i = 0 To colref.Columns.Count - 1
                 If colref.Columns(i).Text = "ID" Then
-                    ' IDColumn holds the entry ID read from the ID column, not a column index. If
-                    ' no column is titled "ID", it keeps the previous value, 0 at first.
-                    IDColumn = CInt(colref.Items(Index).SubItems(i).Text)
+                    ' If no column is titled "ID", EntryID keeps the previous value, 0 at first.
+                    EntryID = CInt(colref.Items(Index).SubItems(i).Text)
                     Exit For
                 End If
             Next
@@ -88,11 +87,11 @@ Partial Public Class MainWindow
             ' Only values 0 and 1 act. Any other value makes a double click do nothing.
             Select Case ES.DoubleClickAction
                 Case 0 ' Eintrag einzeln editieren
-                    CreateEntryPage(IDColumn, True)
+                    CreateEntryPage(EntryID, True)
 
                 Case 1 ' Eintrag im Editierfenster anzeigen
                     Me.Cursor = Cursors.WaitCursor
-                    EditEntry.DisplayEntry(IDColumn)
+                    EditEntry.DisplayEntry(EntryID)
                     EditEntry.ShowDialog()
                     Me.Cursor = Cursors.Default
                     ' The page is rebuilt only when the dialog closes with OK.
@@ -121,18 +120,18 @@ Partial Public Class MainWindow
                 colref = ListOfEntriesSemifinal2
             End If
             Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
-            Dim IDColumn As Integer
+            Dim EntryID As Integer
             For Each Index As Integer In SelectedItemsCollection
                 Dim i As Integer
                 For i = 0 To colref.Columns.Count - 1
                     If colref.Columns(i).Text = "ID" Then
-                        IDColumn = CInt(colref.Items(Index).SubItems(i).Text)
+                        EntryID = CInt(colref.Items(Index).SubItems(i).Text)
                         Exit For
                     End If
                 Next
 
                 Me.Cursor = Cursors.WaitCursor
-                EditEntry.DisplayEntry(IDColumn)
+                EditEntry.DisplayEntry(EntryID)
                 EditEntry.ShowDialog()
                 Me.Cursor = Cursors.Default
                 If EditEntry.DialogResult = DialogResult.OK Then
@@ -301,11 +300,11 @@ Partial Public Class MainWindow
 
     Private Sub ListOfResults_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim SelectedItemsCollection As ListView.SelectedIndexCollection = ListOfResults.SelectedIndices
-        Dim IDColumn As Integer
+        Dim EntryID As Integer
         For Each Index As Integer In SelectedItemsCollection
             ' The item text is the hidden ID, so this holds for any sort order.
-            IDColumn = CInt(ListOfResults.Items(Index).Text)
-            CreateEntryPage(IDColumn, False)
+            EntryID = CInt(ListOfResults.Items(Index).Text)
+            CreateEntryPage(EntryID, False)
         Next
         ListOfResults.Focus()
     End Sub
