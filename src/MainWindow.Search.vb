@@ -71,10 +71,9 @@ Partial Public Class MainWindow
         Else
             colref = ListOfEntriesSemifinal2
         End If
-        Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
 
         Dim EntryID As Integer
-        For Each Index As Integer In SelectedItemsCollection
+        For Each Index As Integer In colref.SelectedIndices
             Dim i As Integer
             For i = 0 To colref.Columns.Count - 1
                 If colref.Columns(i).Text = "ID" Then
@@ -119,9 +118,8 @@ Partial Public Class MainWindow
             Else
                 colref = ListOfEntriesSemifinal2
             End If
-            Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
             Dim EntryID As Integer
-            For Each Index As Integer In SelectedItemsCollection
+            For Each Index As Integer In colref.SelectedIndices
                 Dim i As Integer
                 For i = 0 To colref.Columns.Count - 1
                     If colref.Columns(i).Text = "ID" Then
@@ -299,9 +297,8 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub ListOfResults_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim SelectedItemsCollection As ListView.SelectedIndexCollection = ListOfResults.SelectedIndices
         Dim EntryID As Integer
-        For Each Index As Integer In SelectedItemsCollection
+        For Each Index As Integer In ListOfResults.SelectedIndices
             ' The item text is the hidden ID, so this holds for any sort order.
             EntryID = CInt(ListOfResults.Items(Index).Text)
             CreateEntryPage(EntryID, False)
