@@ -280,19 +280,20 @@ Partial Public Class MainWindow
 #Region "Sound"
     ''' <summary>
     ''' Plays the chosen recording and shows scrolling lyrics. EntryButtonsSound.Tag must hold at
-    ''' least two fields separated by "@". Otherwise reading CurrentYear(1) throws before the item
-    ''' is even checked. Field 1 is passed first and field 0 second.
+    ''' least two fields separated by "@", the country and the year. Otherwise reading
+    ''' CountryAndYear(1) throws before the item is even checked. The year is passed first and the
+    ''' country second.
     ''' </summary>
     Private Sub EntrySound_DropDownItemClicked(sender As System.Object, _
                                                e As System.Windows.Forms.ToolStripItemClickedEventArgs)
-        Dim CurrentYear As String() = Split(EntryButtonsSound.Tag, "@")
+        Dim CountryAndYear As String() = Split(EntryButtonsSound.Tag, "@")
 
         If IsURL(e.ClickedItem.Tag) Then
             Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
             ' Lyrics start right after playback is launched, since Process.Start does not wait for
             ' the player.
-            DisplayScrolledLyrics(CurrentYear(1), CurrentYear(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Cursor = Cursors.Default
         Else
             ' Dir returns an empty string when nothing matches. It also accepts wildcards and by
@@ -300,7 +301,7 @@ Partial Public Class MainWindow
             If Dir(e.ClickedItem.Tag) <> "" Then
                 Cursor = Cursors.WaitCursor
                 Process.Start(e.ClickedItem.Tag)
-                DisplayScrolledLyrics(CurrentYear(1), CurrentYear(0))
+                DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
                 Cursor = Cursors.Default
             Else
                 ' The message shows the missing path on its own line.

@@ -13,20 +13,21 @@ Partial Public Class MainWindow
     Friend WithEvents ContestsListView As System.Windows.Forms.ListView
 
     Private Sub EntryVideo_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
-        ' The tag must hold at least two "@"-separated parts: part 0 is shown as the title and
-        ' part 1 in parentheses. With no "@" in it, the index 1 reads below fail.
-        Dim SongTitleBinNumberArray As String() = Split(EntryButtonsVideo.Tag, "@")
+        ' The tag must hold at least two "@"-separated parts: the country (part 0) is shown as the
+        ' title and the year (part 1) in parentheses. With no "@" in it, the index 1 reads below
+        ' fail.
+        Dim CountryAndYear As String() = Split(EntryButtonsVideo.Tag, "@")
         If IsURL(e.ClickedItem.Tag.ToString) = True Then 'click on youtube video
-            YoutubePlayer.Text = TranslateLine("TextShowingYTVideo") & " " & SongTitleBinNumberArray(0) & " (" & SongTitleBinNumberArray(1) & ")"
+            YoutubePlayer.Text = TranslateLine("TextShowingYTVideo") & " " & CountryAndYear(0) & " (" & CountryAndYear(1) & ")"
             YoutubePlayer.YoutubeShockwaveFlash.Movie = e.ClickedItem.Tag
             YoutubePlayer.Show()
             ' Part 1 goes in as the first argument and part 0 as the second, the reverse of the
             ' order used in the caption.
-            DisplayScrolledLyrics(SongTitleBinNumberArray(1), SongTitleBinNumberArray(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
         ElseIf Dir(VideoSeparateFile(e.ClickedItem.Tag)) <> "" Then 'click on downloaded video
             Cursor = Cursors.WaitCursor
             RunAVideo(e.ClickedItem.Tag)
-            DisplayScrolledLyrics(SongTitleBinNumberArray(1), SongTitleBinNumberArray(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Cursor = Cursors.Default
         Else
             MsgBox(TranslateLine("TextFileNotFound"), MsgBoxStyle.Critical, "File not found")
