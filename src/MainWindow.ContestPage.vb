@@ -298,18 +298,18 @@ Partial Public Class MainWindow
             ' Rows are ordered by semifinal points, while the position column shows the stored
             ' Item(11).
             MainEntriesFiltered.Sort = "PointsSemiFinal DESC"
-            Dim YouWhere As New ListView
+            Dim SemifinalList As New ListView
             For i = 0 To MainEntriesFiltered.Count - 1
 
                 ' Item(15) equal to "2" sends the entry to the second semifinal; any other value,
                 ' empty included, goes to the first.
                 If MainEntriesFiltered(i).Item(15).ToString = "2" Then
-                    YouWhere = ListOfEntriesSemifinal2
+                    SemifinalList = ListOfEntriesSemifinal2
                 Else
-                    YouWhere = ListOfEntriesSemifinal
+                    SemifinalList = ListOfEntriesSemifinal
                 End If
 
-                YouWhere.BeginUpdate()
+                SemifinalList.BeginUpdate()
 
                 ArtistName = ""
                 ' Exactly one image is added per entry, so SmallFlags.Images.Count - 1 is always
@@ -332,14 +332,14 @@ Partial Public Class MainWindow
                 End If
 
 
-                YouWhere.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SmallFlags.Images.Count - 1)
+                SemifinalList.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SmallFlags.Images.Count - 1)
                 If MainEntriesFiltered(i).Item(13).ToString <> "" Then
-                    YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(13).ToString, 2))
+                    SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(13).ToString, 2))
                 Else
-                    YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNotAvailable"))
+                    SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNotAvailable"))
                 End If
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(3).ToString)
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(4).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(3).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(4).ToString)
                 If MainEntriesFiltered(i).Item(7).ToString <> "" Then
                     ' Item(7) holds comma-separated artist IDs; names are joined with ", " and a
                     ' null first name leaves only the last name.
@@ -366,22 +366,22 @@ Partial Public Class MainWindow
                         End If
                     Next
                 End If
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ArtistName)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ArtistName)
                 ' Semifinal points come from Item(12), while the final table uses Item(5).
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(12).ToString, 3))
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(0).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(12).ToString, 3))
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(0).ToString)
 
                 ' One DataView is reused; each new RowFilter replaces the previous one, giving
                 ' separate picture, music and video counts per country and year.
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
-                YouWhere.EndUpdate()
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                SemifinalList.EndUpdate()
             Next
         End If
 
