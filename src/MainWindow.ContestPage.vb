@@ -51,7 +51,7 @@ Partial Public Class MainWindow
         Dim GrpMultimediaButtons As New GroupBox
         MultimediaPicturesThumbList = New ListView
         MultimediaPicturesImageList = New ImageList
-        Dim ThumbCount As Integer = 150
+        Dim ThumbSize As Integer = 150
 
         ' The page is rebuilt inside whatever tab is selected, so its old controls are removed
         ' first.
@@ -505,14 +505,14 @@ Partial Public Class MainWindow
             .Height = TableAndMultimediaTab.Height - MultimediaButtons.Height
             ' Thumbnail size is a fifth of the group width minus 10, capped at 100: width 400
             ' gives 70, width 800 gives 150 and is capped to 100.
-            ThumbCount = (.Width / 5) - 10
-            If ThumbCount > 100 Then ThumbCount = 100
+            ThumbSize = (.Width / 5) - 10
+            If ThumbSize > 100 Then ThumbSize = 100
             .Text = TranslateLine("TextPictures")
             .BackColor = ES.WhatBackColor
         End With
 
         With MultimediaPicturesImageList
-            .ImageSize = New Size(ThumbCount, ThumbCount)
+            .ImageSize = New Size(ThumbSize, ThumbSize)
             .ColorDepth = ColorDepth.Depth32Bit
         End With
 
