@@ -16,17 +16,17 @@ Partial Public Class MainWindow
 #Region "TabPanel2"
 
     Private Sub AddTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTabToolStripMenuItem.Click
-        Dim MyTab2 As New TabPage
-        TabPanel2.TabPages.Add(MyTab2)
+        Dim NewTab As New TabPage
+        TabPanel2.TabPages.Add(NewTab)
         ' The page is added before the count is read, so the number matches the new count. With 2
         ' tabs open, the new one becomes "#3" / "TabPage3".
-        MyTab2.Text = TranslateLine("TextNewTab") & " #" & CStr(TabPanel2.TabPages.Count)
-        MyTab2.Name = "TabPage" & CStr(TabPanel2.TabPages.Count)
-        TabPanel2.SelectedTab = MyTab2
+        NewTab.Text = TranslateLine("TextNewTab") & " #" & CStr(TabPanel2.TabPages.Count)
+        NewTab.Name = "TabPage" & CStr(TabPanel2.TabPages.Count)
+        TabPanel2.SelectedTab = NewTab
     End Sub
 
     Private Sub CloseAllTabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllTabsToolStripMenuItem.Click
-        Dim MyTab1 As New TabPage
+        Dim NewTab As New TabPage
         ' After closing, a fresh "#1" tab is added, so TabPanel2 is never left without a page.
         If TabPanel2.TabPages.Count > 1 Then
             Do Until TabPanel2.TabPages.Count = 0
@@ -35,21 +35,21 @@ Partial Public Class MainWindow
         Else
             TabPanel2.TabPages.Remove(TabPanel2.SelectedTab)
         End If
-        MyTab1.Text = TranslateLine("TextNewTab") & " #1"
-        TabPanel2.TabPages.Add(MyTab1)
-        TabPanel2.SelectedTab = MyTab1
+        NewTab.Text = TranslateLine("TextNewTab") & " #1"
+        TabPanel2.TabPages.Add(NewTab)
+        TabPanel2.SelectedTab = NewTab
     End Sub
 
     Private Sub RemoveTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveTabToolStripMenuItem.Click
-        Dim MyTab1 As New TabPage
+        Dim NewTab As New TabPage
         ' Removing the only tab replaces it with a fresh "#1" tab.
         If TabPanel2.TabPages.Count > 1 Then
             TabPanel2.TabPages.Remove(TabPanel2.SelectedTab)
         Else
             TabPanel2.TabPages.Remove(TabPanel2.SelectedTab)
-            MyTab1.Text = TranslateLine("TextNewTab") & " #1"
-            TabPanel2.TabPages.Add(MyTab1)
-            TabPanel2.SelectedTab = MyTab1
+            NewTab.Text = TranslateLine("TextNewTab") & " #1"
+            TabPanel2.TabPages.Add(NewTab)
+            TabPanel2.SelectedTab = NewTab
         End If
     End Sub
 
@@ -147,16 +147,16 @@ Partial Public Class MainWindow
 #Region "EntryTabPages"
 
     Private Sub TabPanel2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPanel2.DoubleClick
-        Dim MyTab1 As New TabPage
+        Dim NewTab As New TabPage
         ' Double-clicking the tab strip closes the selected tab, the same way the remove command
         ' does.
         If TabPanel2.TabPages.Count > 1 Then
             TabPanel2.TabPages.Remove(TabPanel2.SelectedTab)
         Else
             TabPanel2.TabPages.Remove(TabPanel2.SelectedTab)
-            MyTab1.Text = TranslateLine("TextNewTab") & " #1"
-            TabPanel2.TabPages.Add(MyTab1)
-            TabPanel2.SelectedTab = MyTab1
+            NewTab.Text = TranslateLine("TextNewTab") & " #1"
+            TabPanel2.TabPages.Add(NewTab)
+            TabPanel2.SelectedTab = NewTab
         End If
     End Sub
 
