@@ -33,7 +33,7 @@ Partial Public Class MainWindow
         Dim SmallFlags As New ImageList
         Dim LargeFlags As New ImageList
         TableAndMultimediaTab = New TabControl
-        Dim GrpEntriesFinal As New GroupBox
+        Dim GrpSemifinals As New GroupBox
         Dim GrpFinal As New GroupBox
         ListOfEntriesSemifinal = New ListView
         ListOfEntriesSemifinal2 = New ListView
@@ -187,7 +187,7 @@ Partial Public Class MainWindow
 
         End With
 
-        With GrpEntriesFinal
+        With GrpSemifinals
             ' Half of the tab height left after the status strip, e.g. (500 - 22) / 2 = 239; the
             ' final group is stacked directly below this one.
             .Height = ((TableAndMultimediaTab.Height - StatusStrip.Height) / 2)
@@ -258,7 +258,7 @@ Partial Public Class MainWindow
 
 
         With GrpFinal
-            .Top = TableAndMultimediaTab.TabPages(0).Top + GrpEntriesFinal.Height
+            .Top = TableAndMultimediaTab.TabPages(0).Top + GrpSemifinals.Height
             .Height = ((TableAndMultimediaTab.Height - StatusStrip.Height) / 2)
             .Width = TableAndMultimediaTab.Width
             .Left = 0
@@ -672,10 +672,10 @@ Partial Public Class MainWindow
             ' shown only then.
             If SemifinalsTab.TabPages.Count > 1 Then SemifinalsTab.TabPages(1).Controls.Add(ListOfEntriesSemifinal2)
 
-            GrpEntriesFinal.Controls.Add(SemifinalsTab)
+            GrpSemifinals.Controls.Add(SemifinalsTab)
             GrpFinal.Controls.Add(ListOfEntriesFinal)
 
-            TableAndMultimediaTab.TabPages(0).Controls.Add(GrpEntriesFinal)
+            TableAndMultimediaTab.TabPages(0).Controls.Add(GrpSemifinals)
             TableAndMultimediaTab.TabPages(0).Controls.Add(GrpFinal)
             TableAndMultimediaTab.TabPages(1).Controls.Add(MultimediaButtons)
             TableAndMultimediaTab.TabPages(1).Controls.Add(GrpMultimediaButtons)
