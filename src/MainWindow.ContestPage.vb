@@ -33,7 +33,7 @@ Partial Public Class MainWindow
         Dim SmallFlags As New ImageList
         Dim LargeFlags As New ImageList
         TableAndMultimediaTab = New TabControl
-        Dim GrpEntriesFinal As New GroupBox
+        Dim GrpSemifinals As New GroupBox
         Dim GrpFinal As New GroupBox
         ListOfEntriesSemifinal = New ListView
         ListOfEntriesSemifinal2 = New ListView
@@ -51,7 +51,7 @@ Partial Public Class MainWindow
         Dim GrpMultimediaButtons As New GroupBox
         MultimediaPicturesThumbList = New ListView
         MultimediaPicturesImageList = New ImageList
-        Dim ThumbCount As Integer = 150
+        Dim ThumbSize As Integer = 150
 
         ' The page is rebuilt inside whatever tab is selected, so its old controls are removed
         ' first.
@@ -187,7 +187,7 @@ Partial Public Class MainWindow
 
         End With
 
-        With GrpEntriesFinal
+        With GrpSemifinals
             ' Half of the tab height left after the status strip, e.g. (500 - 22) / 2 = 239; the
             ' final group is stacked directly below this one.
             .Height = ((TableAndMultimediaTab.Height - StatusStrip.Height) / 2)
@@ -258,7 +258,7 @@ Partial Public Class MainWindow
 
 
         With GrpFinal
-            .Top = TableAndMultimediaTab.TabPages(0).Top + GrpEntriesFinal.Height
+            .Top = TableAndMultimediaTab.TabPages(0).Top + GrpSemifinals.Height
             .Height = ((TableAndMultimediaTab.Height - StatusStrip.Height) / 2)
             .Width = TableAndMultimediaTab.Width
             .Left = 0
@@ -298,18 +298,18 @@ Partial Public Class MainWindow
             ' Rows are ordered by semifinal points, while the position column shows the stored
             ' Item(11).
             MainEntriesFiltered.Sort = "PointsSemiFinal DESC"
-            Dim YouWhere As New ListView
+            Dim SemifinalList As New ListView
             For i = 0 To MainEntriesFiltered.Count - 1
 
                 ' Item(15) equal to "2" sends the entry to the second semifinal; any other value,
                 ' empty included, goes to the first.
                 If MainEntriesFiltered(i).Item(15).ToString = "2" Then
-                    YouWhere = ListOfEntriesSemifinal2
+                    SemifinalList = ListOfEntriesSemifinal2
                 Else
-                    YouWhere = ListOfEntriesSemifinal
+                    SemifinalList = ListOfEntriesSemifinal
                 End If
 
-                YouWhere.BeginUpdate()
+                SemifinalList.BeginUpdate()
 
                 ArtistName = ""
                 ' Exactly one image is added per entry, so SmallFlags.Images.Count - 1 is always
@@ -332,14 +332,14 @@ Partial Public Class MainWindow
                 End If
 
 
-                YouWhere.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SmallFlags.Images.Count - 1)
+                SemifinalList.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SmallFlags.Images.Count - 1)
                 If MainEntriesFiltered(i).Item(13).ToString <> "" Then
-                    YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(13).ToString, 2))
+                    SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(13).ToString, 2))
                 Else
-                    YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNotAvailable"))
+                    SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNotAvailable"))
                 End If
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(3).ToString)
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(4).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(3).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(4).ToString)
                 If MainEntriesFiltered(i).Item(7).ToString <> "" Then
                     ' Item(7) holds comma-separated artist IDs; names are joined with ", " and a
                     ' null first name leaves only the last name.
@@ -366,22 +366,22 @@ Partial Public Class MainWindow
                         End If
                     Next
                 End If
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ArtistName)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ArtistName)
                 ' Semifinal points come from Item(12), while the final table uses Item(5).
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(12).ToString, 3))
-                YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(0).ToString)
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(12).ToString, 3))
+                SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MainEntriesFiltered(i).Item(0).ToString)
 
                 ' One DataView is reused; each new RowFilter replaces the previous one, giving
                 ' separate picture, music and video counts per country and year.
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Picture'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Music'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
 
                 MultimediaFiltered.RowFilter = "Country = '" & MainEntriesFiltered(i).Item(3).ToString.Replace("'", "''") & "' and ContestYear = '" & WhatYear & "' and Type = 'Video'"
-                If MultimediaFiltered.Count > 0 Then YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else YouWhere.Items(YouWhere.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
-                YouWhere.EndUpdate()
+                If MultimediaFiltered.Count > 0 Then SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(MultimediaFiltered.Count & "x") Else SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(TranslateLine("TextNo"))
+                SemifinalList.EndUpdate()
             Next
         End If
 
@@ -505,14 +505,14 @@ Partial Public Class MainWindow
             .Height = TableAndMultimediaTab.Height - MultimediaButtons.Height
             ' Thumbnail size is a fifth of the group width minus 10, capped at 100: width 400
             ' gives 70, width 800 gives 150 and is capped to 100.
-            ThumbCount = (.Width / 5) - 10
-            If ThumbCount > 100 Then ThumbCount = 100
+            ThumbSize = (.Width / 5) - 10
+            If ThumbSize > 100 Then ThumbSize = 100
             .Text = TranslateLine("TextPictures")
             .BackColor = ES.WhatBackColor
         End With
 
         With MultimediaPicturesImageList
-            .ImageSize = New Size(ThumbCount, ThumbCount)
+            .ImageSize = New Size(ThumbSize, ThumbSize)
             .ColorDepth = ColorDepth.Depth32Bit
         End With
 
@@ -672,10 +672,10 @@ Partial Public Class MainWindow
             ' shown only then.
             If SemifinalsTab.TabPages.Count > 1 Then SemifinalsTab.TabPages(1).Controls.Add(ListOfEntriesSemifinal2)
 
-            GrpEntriesFinal.Controls.Add(SemifinalsTab)
+            GrpSemifinals.Controls.Add(SemifinalsTab)
             GrpFinal.Controls.Add(ListOfEntriesFinal)
 
-            TableAndMultimediaTab.TabPages(0).Controls.Add(GrpEntriesFinal)
+            TableAndMultimediaTab.TabPages(0).Controls.Add(GrpSemifinals)
             TableAndMultimediaTab.TabPages(0).Controls.Add(GrpFinal)
             TableAndMultimediaTab.TabPages(1).Controls.Add(MultimediaButtons)
             TableAndMultimediaTab.TabPages(1).Controls.Add(GrpMultimediaButtons)

@@ -14,7 +14,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub CheckAndCorrect2008SFOrder()
         ' order of 2008 Semis in database is wrong
-        Dim CheckType As Byte = Nothing
+        Dim IDColumn As Byte = Nothing
         Dim i As Integer
 
         If ListOfEntriesSemifinal.Items.Count > 1 Then
@@ -23,7 +23,7 @@ Partial Public Class MainWindow
             If ListOfEntriesSemifinal.Items(1).Text = "03" Then
                 For i = 0 To ListOfEntriesSemifinal.Columns.Count - 1
                     If ListOfEntriesSemifinal.Columns(i).Text = "ID" Then
-                        CheckType = CByte(i)
+                        IDColumn = CByte(i)
                         Exit For
                     End If
                 Next
@@ -34,7 +34,7 @@ Partial Public Class MainWindow
                 ListOfEntriesSemifinal.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal.Items.Count - 1
-                    EntryRow = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal.Items(i).SubItems(CheckType).Text))
+                    EntryRow = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal.Items(i).SubItems(IDColumn).Text))
                     EntryRow.PositionSemiFinal = CByte(i + 1)
                 Next
 
@@ -43,7 +43,7 @@ Partial Public Class MainWindow
                 ListOfEntriesSemifinal2.ListViewItemSorter = New ListViewItemComparerDesc(5)
                 Dim EntryRow2 As ContestsDataSet.MainEntriesRow
                 For i = 0 To ListOfEntriesSemifinal2.Items.Count - 1
-                    EntryRow2 = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal2.Items(i).SubItems(CheckType).Text))
+                    EntryRow2 = ContestsDataSet.MainEntries.FindByID(CInt(ListOfEntriesSemifinal2.Items(i).SubItems(IDColumn).Text))
                     EntryRow2.PositionSemiFinal = CByte(i + 1)
                 Next
 
@@ -71,16 +71,14 @@ Partial Public Class MainWindow
         Else
             colref = ListOfEntriesSemifinal2
         End If
-        Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
 
-        Dim IDColumn As Integer
-        For Each Index As Integer In SelectedItemsCollection
+        Dim EntryID As Integer
+        For Each Index As Integer In colref.SelectedIndices
             Dim i As Integer
             For i = 0 To colref.Columns.Count - 1
                 If colref.Columns(i).Text = "ID" Then
-                    ' IDColumn holds the entry ID read from the ID column, not a column index. If
-                    ' no column is titled "ID", it keeps the previous value, 0 at first.
-                    IDColumn = CInt(colref.Items(Index).SubItems(i).Text)
+                    ' If no column is titled "ID", EntryID keeps the previous value, 0 at first.
+                    EntryID = CInt(colref.Items(Index).SubItems(i).Text)
                     Exit For
                 End If
             Next
@@ -88,11 +86,11 @@ Partial Public Class MainWindow
             ' Only values 0 and 1 act. Any other value makes a double click do nothing.
             Select Case ES.DoubleClickAction
                 Case 0 ' Eintrag einzeln editieren
-                    CreateEntryPage(IDColumn, True)
+                    CreateEntryPage(EntryID, True)
 
                 Case 1 ' Eintrag im Editierfenster anzeigen
                     Me.Cursor = Cursors.WaitCursor
-                    EditEntry.DisplayEntry(IDColumn)
+                    EditEntry.DisplayEntry(EntryID)
                     EditEntry.ShowDialog()
                     Me.Cursor = Cursors.Default
                     ' The page is rebuilt only when the dialog closes with OK.
@@ -120,19 +118,18 @@ Partial Public Class MainWindow
             Else
                 colref = ListOfEntriesSemifinal2
             End If
-            Dim SelectedItemsCollection As ListView.SelectedIndexCollection = colref.SelectedIndices
-            Dim IDColumn As Integer
-            For Each Index As Integer In SelectedItemsCollection
+            Dim EntryID As Integer
+            For Each Index As Integer In colref.SelectedIndices
                 Dim i As Integer
                 For i = 0 To colref.Columns.Count - 1
                     If colref.Columns(i).Text = "ID" Then
-                        IDColumn = CInt(colref.Items(Index).SubItems(i).Text)
+                        EntryID = CInt(colref.Items(Index).SubItems(i).Text)
                         Exit For
                     End If
                 Next
 
                 Me.Cursor = Cursors.WaitCursor
-                EditEntry.DisplayEntry(IDColumn)
+                EditEntry.DisplayEntry(EntryID)
                 EditEntry.ShowDialog()
                 Me.Cursor = Cursors.Default
                 If EditEntry.DialogResult = DialogResult.OK Then
@@ -300,12 +297,11 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub ListOfResults_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim SelectedItemsCollection As ListView.SelectedIndexCollection = ListOfResults.SelectedIndices
-        Dim IDColumn As Integer
-        For Each Index As Integer In SelectedItemsCollection
+        Dim EntryID As Integer
+        For Each Index As Integer In ListOfResults.SelectedIndices
             ' The item text is the hidden ID, so this holds for any sort order.
-            IDColumn = CInt(ListOfResults.Items(Index).Text)
-            CreateEntryPage(IDColumn, False)
+            EntryID = CInt(ListOfResults.Items(Index).Text)
+            CreateEntryPage(EntryID, False)
         Next
         ListOfResults.Focus()
     End Sub
