@@ -17,8 +17,8 @@ Partial Public Class MainWindow
 
 
     Sub EntryPointsG_Click()
-        Dim RedEntry As New DataView(ContestsDataSet.MainEntries)
-        Dim GreyEntry As Integer = 0
+        Dim YearEntries As New DataView(ContestsDataSet.MainEntries)
+        Dim CountryColumn As Integer = 0
         Dim same As Boolean = False
 
         ' Rows and columns are cleared so a repeated call rebuilds the scoresheet from scratch.
@@ -28,8 +28,8 @@ Partial Public Class MainWindow
         Scoresheet.AllCountriesList.Sorted = False
         PointsTable.PointsList.Items.Clear()
         PointsTable.FlagsImages.Images.Clear()
-        ' Sorting and the sorter of the last call stay off while filling, so Items(WP) still
-        ' refers to the item just added.
+        ' Sorting and the sorter of the last call stay off while filling, so Items(ItemIndex)
+        ' still refers to the item just added.
         PointsTable.PointsList.Sorting = SortOrder.None
         PointsTable.PointsList.ListViewItemSorter = Nothing
         PointsTable.StatusStrip1.Visible = True
@@ -39,31 +39,31 @@ Partial Public Class MainWindow
         PointsTable.PointsJList.ListViewItemSorter = Nothing
         PointsTable.StatusStrip1.Visible = False
 
-        ' Year is compared as text against the tag of the red button. Semifinal countries are
-        ' collected first.
-        RedEntry.RowFilter = "Year = '" & EntryButtonsPointsR.Tag & "' and PositionSemiFinal > '0'"
-        If RedEntry.Count > 0 Then
-            For x = 0 To RedEntry.Count - 1
-                Scoresheet.AllCountriesList.Items.Add(RedEntry.Item(x)(3).ToString)
+        ' Year is compared as text against the tag of the points-received button. Semifinal
+        ' countries are collected first.
+        YearEntries.RowFilter = "Year = '" & EntryButtonsPointsR.Tag & "' and PositionSemiFinal > '0'"
+        If YearEntries.Count > 0 Then
+            For x = 0 To YearEntries.Count - 1
+                Scoresheet.AllCountriesList.Items.Add(YearEntries.Item(x)(3).ToString)
             Next
         End If
         ' The filter is replaced here. The grid rows added below come from this filter, so rows
         ' are the finalists in view order, while semifinal countries only become columns.
-        RedEntry.RowFilter = "Year = '" & EntryButtonsPointsR.Tag & "' and Position > '0'"
-        For x = 0 To RedEntry.Count - 1
+        YearEntries.RowFilter = "Year = '" & EntryButtonsPointsR.Tag & "' and Position > '0'"
+        For x = 0 To YearEntries.Count - 1
             ' Finalists already listed from a semifinal are not added a second time.
             If Scoresheet.AllCountriesList.Items.Count > 0 Then
                 For y = 0 To Scoresheet.AllCountriesList.Items.Count - 1
-                    If Scoresheet.AllCountriesList.Items(y).ToString = RedEntry.Item(x)(3).ToString Then
+                    If Scoresheet.AllCountriesList.Items(y).ToString = YearEntries.Item(x)(3).ToString Then
                         same = True
                         Exit For
                     End If
                 Next
                 If same = False Then
-                    Scoresheet.AllCountriesList.Items.Add(RedEntry.Item(x)(3).ToString)
+                    Scoresheet.AllCountriesList.Items.Add(YearEntries.Item(x)(3).ToString)
                 End If
             Else
-                Scoresheet.AllCountriesList.Items.Add(RedEntry.Item(x)(3).ToString)
+                Scoresheet.AllCountriesList.Items.Add(YearEntries.Item(x)(3).ToString)
             End If
             ' Reset for every finalist, otherwise one match would suppress all later additions.
             same = False
@@ -81,16 +81,16 @@ Partial Public Class MainWindow
         Scoresheet.ScoresheetDataGrid.ColumnHeadersVisible = True
         Scoresheet.ScoresheetDataGrid.Columns(0).Name = TranslateLine("TextCountries")
         Scoresheet.ScoresheetDataGrid.Columns(0).Frozen = True
-        For x = 0 To RedEntry.Count - 1
-            Scoresheet.ScoresheetDataGrid.Rows.Add(RedEntry.Item(x)(3).ToString)
+        For x = 0 To YearEntries.Count - 1
+            Scoresheet.ScoresheetDataGrid.Rows.Add(YearEntries.Item(x)(3).ToString)
         Next
         For x = 0 To Scoresheet.AllCountriesList.Items.Count - 1
             Scoresheet.ScoresheetDataGrid.Columns(x + 1).Name = Scoresheet.AllCountriesList.Items(x).ToString
 
-            ' The match ignores case. If no column matches, GreyEntry stays 0.
+            ' The match ignores case. If no column matches, CountryColumn stays 0.
             If UCase(Scoresheet.ScoresheetDataGrid.Columns(x + 1).Name) = UCase(EntryButtonsPointsG.Tag) Then
 
-                GreyEntry = x + 1
+                CountryColumn = x + 1
             End If
         Next
         Scoresheet.ScoresheetDataGrid.Columns(Scoresheet.ScoresheetDataGrid.ColumnCount - 1).Name = "Total"
@@ -137,11 +137,11 @@ Partial Public Class MainWindow
         End If
 
 
-        Dim WP As Integer = 0
+        Dim ItemIndex As Integer = 0
         For x = 0 To Scoresheet.ScoresheetDataGrid.RowCount - 1
             ' Cells the file left empty convert to 0, so only countries that gave this entry
             ' points are listed.
-            If Not CInt(Scoresheet.ScoresheetDataGrid(GreyEntry, x).Value) = 0 Then
+            If Not CInt(Scoresheet.ScoresheetDataGrid(CountryColumn, x).Value) = 0 Then
 
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileAttribute.Normal) <> "" Then
                     Dim fs As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileMode.Open, FileAccess.Read) 'Load the current image into a filestream
@@ -156,14 +156,14 @@ Partial Public Class MainWindow
                     fs.Dispose()
                     PointsTable.FlagsImages.Images.Add(I)
                 End If
-                ' WP is both the item index and the image index. Exactly one image is added per
-                ' listed item, so the two stay aligned.
-                PointsTable.PointsList.Items.Add(Scoresheet.ScoresheetDataGrid(0, x).Value, WP)
+                ' ItemIndex is both the item index and the image index. Exactly one image is added
+                ' per listed item, so the two stay aligned.
+                PointsTable.PointsList.Items.Add(Scoresheet.ScoresheetDataGrid(0, x).Value, ItemIndex)
                 ' RSet right-aligns the points in three characters, so 8 becomes "  8" and 12
                 ' becomes " 12", and a text comparison of this column agrees with numeric order.
-                PointsTable.PointsList.Items(WP).SubItems.Add(RSet(CInt(Scoresheet.ScoresheetDataGrid(GreyEntry, x).Value), 3))
+                PointsTable.PointsList.Items(ItemIndex).SubItems.Add(RSet(CInt(Scoresheet.ScoresheetDataGrid(CountryColumn, x).Value), 3))
 
-                WP = WP + 1
+                ItemIndex = ItemIndex + 1
             End If
         Next
 
@@ -200,9 +200,9 @@ Partial Public Class MainWindow
                 End If
             End Try
             ' The jury list and its image list start again from index 0.
-            WP = 0
+            ItemIndex = 0
             For x = 0 To Scoresheet.ScoresheetDataGrid.RowCount - 1
-                If Not CInt(Scoresheet.ScoresheetDataGrid(GreyEntry, x).Value) = 0 Then
+                If Not CInt(Scoresheet.ScoresheetDataGrid(CountryColumn, x).Value) = 0 Then
 
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileAttribute.Normal) <> "" Then
                         Dim fs As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid(0, x).Value & ".gif", FileMode.Open, FileAccess.Read) 'Load the current image into a filestream
@@ -215,10 +215,10 @@ Partial Public Class MainWindow
                         fs.Dispose()
                         PointsTable.FlagsJImages.Images.Add(I)
                     End If
-                    PointsTable.PointsJList.Items.Add(Scoresheet.ScoresheetDataGrid(0, x).Value, WP)
-                    PointsTable.PointsJList.Items(WP).SubItems.Add(RSet(CInt(Scoresheet.ScoresheetDataGrid(GreyEntry, x).Value), 3))
+                    PointsTable.PointsJList.Items.Add(Scoresheet.ScoresheetDataGrid(0, x).Value, ItemIndex)
+                    PointsTable.PointsJList.Items(ItemIndex).SubItems.Add(RSet(CInt(Scoresheet.ScoresheetDataGrid(CountryColumn, x).Value), 3))
 
-                    WP = WP + 1
+                    ItemIndex = ItemIndex + 1
                 End If
             Next
             PointsTable.GroupBox2.Enabled = True
