@@ -252,53 +252,53 @@ Partial Public Class MainWindow
 
 
     Private Sub EntryMenuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuOpen.Click
-        Dim CurrentListButt As ListView
+        Dim FocusedList As ListView
         If ListOfEntriesSemifinal.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal
+            FocusedList = ListOfEntriesSemifinal
         ElseIf ListOfEntriesFinal.Focused = True Then
-            CurrentListButt = ListOfEntriesFinal
+            FocusedList = ListOfEntriesFinal
         ElseIf ListOfEntriesSemifinal2.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal2
+            FocusedList = ListOfEntriesSemifinal2
         End If
 
         ' Only the list that has focus is used, and a page is created for each selected item.
-        For Each SelectedIndexIterator As Integer In CurrentListButt.SelectedIndices
+        For Each SelectedIndexIterator As Integer In FocusedList.SelectedIndices
 
-            Dim IndexOfEntry As Integer
+            Dim EntryID As Integer
             ' Lists with more than 10 columns keep the entry index in sub-item 7, the others in
             ' sub-item 6. The text is converted to Integer on assignment.
-            If CurrentListButt.Columns.Count > 10 Then
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(7).Text
+            If FocusedList.Columns.Count > 10 Then
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(7).Text
             Else
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(6).Text
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(6).Text
             End If
-            Call CreateEntryPage(IndexOfEntry, True)
+            Call CreateEntryPage(EntryID, True)
         Next
     End Sub
 
     Private Sub EntryMenuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuEdit.Click
-        Dim CurrentListButt As ListView
+        Dim FocusedList As ListView
         If ListOfEntriesSemifinal.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal
+            FocusedList = ListOfEntriesSemifinal
         ElseIf ListOfEntriesFinal.Focused = True Then
-            CurrentListButt = ListOfEntriesFinal
+            FocusedList = ListOfEntriesFinal
         ElseIf ListOfEntriesSemifinal2.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal2
+            FocusedList = ListOfEntriesSemifinal2
         End If
 
-        For Each SelectedIndexIterator As Integer In CurrentListButt.SelectedIndices
+        For Each SelectedIndexIterator As Integer In FocusedList.SelectedIndices
 
-            Dim IndexOfEntry As Integer
-            If CurrentListButt.Columns.Count > 10 Then
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(7).Text
+            Dim EntryID As Integer
+            If FocusedList.Columns.Count > 10 Then
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(7).Text
             Else
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(6).Text
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(6).Text
             End If
 
             ' ShowDialog blocks, so the wait cursor stays during loading and display and is reset
             ' only once the dialog closes.
             Cursor = Cursors.WaitCursor
-            EditEntry.DisplayEntry(IndexOfEntry)
+            EditEntry.DisplayEntry(EntryID)
             EditEntry.ShowDialog()
             Cursor = Cursors.Default
 
@@ -311,25 +311,25 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub EntryMenuOpenSame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuOpenSame.Click
-        Dim CurrentListButt As ListView
+        Dim FocusedList As ListView
         If ListOfEntriesSemifinal.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal
+            FocusedList = ListOfEntriesSemifinal
         ElseIf ListOfEntriesFinal.Focused = True Then
-            CurrentListButt = ListOfEntriesFinal
+            FocusedList = ListOfEntriesFinal
         ElseIf ListOfEntriesSemifinal2.Focused = True Then
-            CurrentListButt = ListOfEntriesSemifinal2
+            FocusedList = ListOfEntriesSemifinal2
         End If
 
-        For Each SelectedIndexIterator As Integer In CurrentListButt.SelectedIndices
+        For Each SelectedIndexIterator As Integer In FocusedList.SelectedIndices
 
-            Dim IndexOfEntry As Integer
-            If CurrentListButt.Columns.Count > 10 Then
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(7).Text
+            Dim EntryID As Integer
+            If FocusedList.Columns.Count > 10 Then
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(7).Text
             Else
-                IndexOfEntry = CurrentListButt.Items(SelectedIndexIterator).SubItems(6).Text
+                EntryID = FocusedList.Items(SelectedIndexIterator).SubItems(6).Text
             End If
 
-            Call CreateEntryPage(IndexOfEntry, False)
+            Call CreateEntryPage(EntryID, False)
         Next
     End Sub
 
