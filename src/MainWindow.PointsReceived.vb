@@ -87,8 +87,8 @@ Partial Public Class MainWindow
         Scoresheet.ScoresheetDataGrid.Columns(Scoresheet.ScoresheetDataGrid.ColumnCount - 1).Name = "Total"
         Dim ReadTextFile As Microsoft.VisualBasic.FileIO.TextFieldParser = _
           New Microsoft.VisualBasic.FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt"))
-        Dim CurrentRow1 As String()
-        Dim CurrentField1 As String
+        Dim CurrentRow As String()
+        Dim CurrentField As String
         Try
             ReadTextFile.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             ReadTextFile.SetDelimiters(",")
@@ -96,18 +96,18 @@ Partial Public Class MainWindow
             CountriesColumn = 0
             While Not ReadTextFile.EndOfData
                 Try
-                    CurrentRow1 = ReadTextFile.ReadFields()
-                    For Each CurrentField1 In CurrentRow1
+                    CurrentRow = ReadTextFile.ReadFields()
+                    For Each CurrentField In CurrentRow
                         ' Item takes the column first and then the row. Each line of the file
                         ' becomes a grid row and each field fills the next column, so a line must
                         ' not hold more fields than the grid has columns.
-                        If CurrentField1 <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField1
+                        If CurrentField <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField
                         ' Any field equal to the chosen country, ignoring case, marks this line as
                         ' its row, and later matches override earlier ones. If the name never
                         ' appears, Country stays 0 and the first row is shown.
-                        If UCase(CurrentField1) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
+                        If UCase(CurrentField) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
                         CountriesRow = CountriesRow + 1
-                    Next CurrentField1
+                    Next CurrentField
                     CountriesRow = 0
                     CountriesColumn = CountriesColumn + 1
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
@@ -120,9 +120,9 @@ Partial Public Class MainWindow
             If Not ReadTextFile Is Nothing Then ReadTextFile.Dispose()
         End Try
         If Dir(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif") <> "" Then
-            Dim FileStreamGStream As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read)
-            Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamGStream))
-            FileStreamGStream.Dispose()
+            Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read)
+            Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+            ImageStream.Dispose()
             PointsTable.PictureBox1.Image = FlagImage
         End If
         'Televoting points
@@ -133,14 +133,14 @@ Partial Public Class MainWindow
         For CountriesRow = 1 To Scoresheet.ScoresheetDataGrid.ColumnCount - 2
             If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
-                    Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                    FileStreamStream.Dispose()
+                    Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                    ImageStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 Else
-                    Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                    FileStreamStream.Dispose()
+                    Dim ImageStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                    ImageStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 End If
                 ' CountriesColumn counts added items, which always matches the index of the image
@@ -191,14 +191,14 @@ Partial Public Class MainWindow
                 ' Same voter columns as for televoting, now read from the jury figures.
                 If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
-                        Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                        FileStreamStream.Dispose()
+                        Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                        ImageStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     Else
-                        Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                        FileStreamStream.Dispose()
+                        Dim ImageStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                        ImageStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     End If
                     PointsTable.PointsJList.Items.Add(Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name, CountriesColumn)
