@@ -16,10 +16,10 @@ Partial Public Class MainWindow
 
     'Display points
     Public Sub EntryPointsR_Click()
-        Dim Country As Integer
+        Dim CountryRow As Integer
         Dim ExistCountry As Boolean
         Dim DataViewAll As DataView = New DataView(ContestsDataSet.MainEntries)
-        Country = 0
+        CountryRow = 0
         Dim CountriesRow, CountriesColumn, TotalJ As Integer
         Dim TotalR As Integer = 0
         TotalJ = 0
@@ -104,8 +104,8 @@ Partial Public Class MainWindow
                         If CurrentField <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField
                         ' Any field equal to the chosen country, ignoring case, marks this line as
                         ' its row, and later matches override earlier ones. If the name never
-                        ' appears, Country stays 0 and the first row is shown.
-                        If UCase(CurrentField) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
+                        ' appears, CountryRow stays 0 and the first row is shown.
+                        If UCase(CurrentField) = UCase(EntryButtonsPointsG.Tag) Then CountryRow = CountriesColumn
                         CountriesRow = CountriesRow + 1
                     Next CurrentField
                     CountriesRow = 0
@@ -129,9 +129,9 @@ Partial Public Class MainWindow
         CountriesColumn = 0
         TotalR = 0
         ' Columns 0 and the last one hold the names and the total, so only the voter columns are
-        ' read. CountriesRow is a column index here and Country is the row.
+        ' read. CountriesRow is a column index here and CountryRow is the row.
         For CountriesRow = 1 To Scoresheet.ScoresheetDataGrid.ColumnCount - 2
-            If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
+            If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value) <> 0 Then
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
                     Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
                     Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
@@ -148,8 +148,8 @@ Partial Public Class MainWindow
                 PointsTable.PointsList.Items.Add(Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name, CountriesColumn)
                 ' Pads to three characters, so 8 becomes "  8" and 12 becomes " 12", keeping point
                 ' values of up to three digits the same width.
-                PointsTable.PointsList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)), 3))
-                TotalR += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)
+                PointsTable.PointsList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)), 3))
+                TotalR += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)
                 CountriesColumn += 1
             End If
         Next CountriesRow
@@ -170,9 +170,9 @@ Partial Public Class MainWindow
                         For Each CurrentFieldJ In CurrentRowJ
                             ' The jury file is written over the same cells, an empty field as no
                             ' points, and any cell it does not reach keeps its televoting value.
-                            ' Country is found again from this file.
+                            ' CountryRow is found again from this file.
                             Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = If(CurrentFieldJ = "", Nothing, CurrentFieldJ)
-                            If UCase(CurrentFieldJ) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
+                            If UCase(CurrentFieldJ) = UCase(EntryButtonsPointsG.Tag) Then CountryRow = CountriesColumn
                             CountriesRow = CountriesRow + 1
                         Next CurrentFieldJ
                         CountriesRow = 0
@@ -189,7 +189,7 @@ Partial Public Class MainWindow
             TotalJ = 0
             For CountriesRow = 1 To Scoresheet.ScoresheetDataGrid.ColumnCount - 2
                 ' Same voter columns as for televoting, now read from the jury figures.
-                If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
+                If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value) <> 0 Then
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
                         Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
                         Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
@@ -202,8 +202,8 @@ Partial Public Class MainWindow
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     End If
                     PointsTable.PointsJList.Items.Add(Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name, CountriesColumn)
-                    PointsTable.PointsJList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)), 3))
-                    TotalJ += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)
+                    PointsTable.PointsJList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)), 3))
+                    TotalJ += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)
                     CountriesColumn += 1
                 End If
             Next CountriesRow
