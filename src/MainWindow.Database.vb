@@ -19,17 +19,16 @@ Partial Public Class MainWindow
 
     Private Sub CreateXMLFileWithAllEntries()
         LanveLin3TableAdapter.Fill(LanveLin3DataSet.MainEntries)
-        Dim UnicodeEncoding As New UnicodeEncoding
         ' The file is written as UTF-16. The import reader detects this from the byte order mark.
-        Dim XMLDocument As New XmlTextWriter(RealDirectoryPath() & "allentries.xml", UnicodeEncoding)
-        Dim iSem As Integer
+        Dim XMLDocument As New XmlTextWriter(RealDirectoryPath() & "allentries.xml", New UnicodeEncoding)
+        Dim i As Integer
         XMLDocument.Formatting = Formatting.Indented
         XMLDocument.Indentation = 3
         XMLDocument.WriteStartDocument()
         XMLDocument.WriteStartElement("AllEntries")
         ' An empty table still produces a document with an empty AllEntries root.
-        For iSem = 0 To LanveLin3DataSet.MainEntries.Count - 1
-            With LanveLin3DataSet.MainEntries(iSem)
+        For i = 0 To LanveLin3DataSet.MainEntries.Count - 1
+            With LanveLin3DataSet.MainEntries(i)
                 XMLDocument.WriteStartElement("Entry")
                 ' Country and Year are joined with no separator. The import step takes the last
                 ' four characters back off as the year.
