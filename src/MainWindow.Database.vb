@@ -124,11 +124,11 @@ Partial Public Class MainWindow
         Dim XmlReader As XmlReader
         Dim FoundedEntry() As DataRow
         Dim MultimediaRow As ContestsDataSet.MultimediaRow
-        Dim EntryCountryYear As String
+        Dim EntryCountry As String
         Dim EntryYear As String
         Const PAGESOUND = 0
         Const PAGEVIDEO = 1
-        Dim twocats() As String
+        Dim VideoParts() As String
         If Dir(RealDirectoryPath() & "allentries.xml") <> "" Then
             XmlReader = New XmlTextReader(RealDirectoryPath() & "allentries.xml")
             WaitProcedure(TranslateLine("TextWaitUpdating") & "...")
@@ -137,9 +137,9 @@ Partial Public Class MainWindow
                     XmlReader.MoveToAttribute("CountryYear")
                     ' This split works only because Year always makes up the last four characters
                     ' of CountryYear. For example, "Sweden1974" gives "Sweden" and "1974".
-                    EntryCountryYear = Strings.Left(XmlReader.Value, Len(XmlReader.Value) - 4)
+                    EntryCountry = Strings.Left(XmlReader.Value, Len(XmlReader.Value) - 4)
                     EntryYear = Strings.Right(XmlReader.Value, 4)
-                    FoundedEntry = ContestsDataSet.Tables("MainEntries").Select("Country = '" & EntryCountryYear.Replace("'", "''") & "' and Year = '" & EntryYear & "'")
+                    FoundedEntry = ContestsDataSet.Tables("MainEntries").Select("Country = '" & EntryCountry.Replace("'", "''") & "' and Year = '" & EntryYear & "'")
                     ' An entry with no matching Country and Year in MainEntries is skipped
                     ' entirely, including its notes.
                     If FoundedEntry.GetLength(0) > 0 Then
@@ -152,7 +152,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Picture"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -164,7 +164,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Picture"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -176,7 +176,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Picture"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -188,7 +188,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Picture"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -200,7 +200,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Picture"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -212,7 +212,7 @@ Partial Public Class MainWindow
                             If DVMultimedia.Count = 0 Then
                                 MultimediaRow = ContestsDataSet.Multimedia.NewRow
                                 MultimediaRow.Link = XmlReader.Value
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Music"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
@@ -226,20 +226,20 @@ Partial Public Class MainWindow
                                 ' The stored value is "link@start@duration", and the start and
                                 ' duration parts are optional. For example, "clip.avi@30@120"
                                 ' gives Link "clip.avi", StartTime "30" and Duration "120".
-                                twocats = Strings.Split(XmlReader.Value, "@")
-                                MultimediaRow.Link = twocats(0)
+                                VideoParts = Strings.Split(XmlReader.Value, "@")
+                                MultimediaRow.Link = VideoParts(0)
                                 ' The number of extra parts picks the case, so the two constants
                                 ' act as counts here. Three parts give 1 (start and duration), two
                                 ' parts give 0 (start only), and a bare link gives -1, which sets
                                 ' neither.
-                                Select Case twocats.Count - 2
+                                Select Case VideoParts.Count - 2
                                     Case PAGEVIDEO
-                                        MultimediaRow.StartTime = twocats(1)
-                                        MultimediaRow.Duration = twocats(2)
+                                        MultimediaRow.StartTime = VideoParts(1)
+                                        MultimediaRow.Duration = VideoParts(2)
                                     Case PAGESOUND
-                                        MultimediaRow.StartTime = twocats(1)
+                                        MultimediaRow.StartTime = VideoParts(1)
                                 End Select
-                                MultimediaRow.Country = EntryCountryYear
+                                MultimediaRow.Country = EntryCountry
                                 MultimediaRow.ContestYear = EntryYear
                                 MultimediaRow.Type = "Video"
                                 ContestsDataSet.Multimedia.Rows.Add(MultimediaRow)
