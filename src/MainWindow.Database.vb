@@ -126,8 +126,8 @@ Partial Public Class MainWindow
         Dim MultimediaRow As ContestsDataSet.MultimediaRow
         Dim EntryCountry As String
         Dim EntryYear As String
-        Const PAGESOUND = 0
-        Const PAGEVIDEO = 1
+        Const START_ONLY = 0
+        Const START_AND_DURATION = 1
         Dim VideoParts() As String
         If Dir(RealDirectoryPath() & "allentries.xml") <> "" Then
             XmlReader = New XmlTextReader(RealDirectoryPath() & "allentries.xml")
@@ -228,15 +228,14 @@ Partial Public Class MainWindow
                                 ' gives Link "clip.avi", StartTime "30" and Duration "120".
                                 VideoParts = Strings.Split(XmlReader.Value, "@")
                                 MultimediaRow.Link = VideoParts(0)
-                                ' The number of extra parts picks the case, so the two constants
-                                ' act as counts here. Three parts give 1 (start and duration), two
-                                ' parts give 0 (start only), and a bare link gives -1, which sets
-                                ' neither.
+                                ' The number of parts less two picks the case. Three parts give
+                                ' START_AND_DURATION (1), two parts give START_ONLY (0), and a bare
+                                ' link gives -1, which sets neither.
                                 Select Case VideoParts.Count - 2
-                                    Case PAGEVIDEO
+                                    Case START_AND_DURATION
                                         MultimediaRow.StartTime = VideoParts(1)
                                         MultimediaRow.Duration = VideoParts(2)
-                                    Case PAGESOUND
+                                    Case START_ONLY
                                         MultimediaRow.StartTime = VideoParts(1)
                                 End Select
                                 MultimediaRow.Country = EntryCountry
