@@ -12,7 +12,6 @@ Partial Public Class MainWindow
 
     Public Sub AddMultimediaLinks(ByVal year As String)
         'Adds links to multimedia
-        Dim S As String
         Dim picscount, soundcount, videocount As Integer
         Dim out, country, typ, link, description As String
 
@@ -32,8 +31,7 @@ Partial Public Class MainWindow
             Dim reader As XmlReader = New XmlTextReader(RealDirectoryPath() & "mf.xml")
             Do While reader.Read()
                 If (reader.NodeType = XmlNodeType.Element) Then
-                    S = reader.Name
-                    Select Case S
+                    Select Case reader.Name
                         Case "MultiFile"
                             If reader.AttributeCount > 0 Then
                                 'Retreive each attribute
