@@ -106,7 +106,7 @@ Partial Public Class MainWindow
 
     Private Sub EntryMenuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuDelete.Click
         'Deletes an entry
-        Dim item As Integer
+        Dim EntryID As Integer
         Dim ctrl As ListView
 
         If ListOfEntriesSemifinal.Focused Then
@@ -123,12 +123,12 @@ Partial Public Class MainWindow
 
             ' Find the row you want to change
             If ctrl.Columns.Count > 10 Then
-                item = ctrl.Items.Item(j).SubItems(7).Text
+                EntryID = ctrl.Items.Item(j).SubItems(7).Text
             Else
-                item = ctrl.Items.Item(j).SubItems(6).Text
+                EntryID = ctrl.Items.Item(j).SubItems(6).Text
             End If
-            If MsgBox(Replace(TranslateLine("TextConfirmDeleteEntries"), "%%", item), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm Delete") = MsgBoxResult.Yes Then
-                Dim drFind As DataRow = Me.ContestsDataSet.MainEntries.FindByID(item)
+            If MsgBox(Replace(TranslateLine("TextConfirmDeleteEntries"), "%%", EntryID), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm Delete") = MsgBoxResult.Yes Then
+                Dim drFind As DataRow = Me.ContestsDataSet.MainEntries.FindByID(EntryID)
                 drFind.Delete()
             End If
         Next
