@@ -26,7 +26,7 @@ Partial Public Class MainWindow
         Catch ex As Exception
             MsgBox(TranslateLine("TextDownloadFileError"), MsgBoxStyle.Critical, "Error downloading")
         End Try
-        ' and then parse it here.
+        ' The downloaded file, when there is one, is parsed here.
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "mf.xml") Then
             Dim reader As XmlReader = New XmlTextReader(RealDirectoryPath() & "mf.xml")
             Do While reader.Read()
