@@ -12,7 +12,6 @@ Partial Public Class MainWindow
 
     Public Sub AddMultimediaLinks(ByVal year As String)
         'Adds links to multimedia
-        Dim S As String
         Dim picscount, soundcount, videocount As Integer
         Dim out, country, typ, link, description As String
 
@@ -27,13 +26,12 @@ Partial Public Class MainWindow
         Catch ex As Exception
             MsgBox(TranslateLine("TextDownloadFileError"), MsgBoxStyle.Critical, "Error downloading")
         End Try
-        ' and then parse it here.
+        ' The downloaded file, when there is one, is parsed here.
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "mf.xml") Then
             Dim reader As XmlReader = New XmlTextReader(RealDirectoryPath() & "mf.xml")
             Do While reader.Read()
                 If (reader.NodeType = XmlNodeType.Element) Then
-                    S = reader.Name
-                    Select Case S
+                    Select Case reader.Name
                         Case "MultiFile"
                             If reader.AttributeCount > 0 Then
                                 'Retreive each attribute
@@ -108,7 +106,7 @@ Partial Public Class MainWindow
 
     Private Sub EntryMenuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryMenuDelete.Click
         'Deletes an entry
-        Dim item As Integer
+        Dim EntryID As Integer
         Dim ctrl As ListView
 
         If ListOfEntriesSemifinal.Focused Then
@@ -125,12 +123,12 @@ Partial Public Class MainWindow
 
             ' Find the row you want to change
             If ctrl.Columns.Count > 10 Then
-                item = ctrl.Items.Item(j).SubItems(7).Text
+                EntryID = ctrl.Items.Item(j).SubItems(7).Text
             Else
-                item = ctrl.Items.Item(j).SubItems(6).Text
+                EntryID = ctrl.Items.Item(j).SubItems(6).Text
             End If
-            If MsgBox(Replace(TranslateLine("TextConfirmDeleteEntries"), "%%", item), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm Delete") = MsgBoxResult.Yes Then
-                Dim drFind As DataRow = Me.ContestsDataSet.MainEntries.FindByID(item)
+            If MsgBox(Replace(TranslateLine("TextConfirmDeleteEntries"), "%%", EntryID), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm Delete") = MsgBoxResult.Yes Then
+                Dim drFind As DataRow = Me.ContestsDataSet.MainEntries.FindByID(EntryID)
                 drFind.Delete()
             End If
         Next

@@ -16,10 +16,10 @@ Partial Public Class MainWindow
 
     'Display points
     Public Sub EntryPointsR_Click()
-        Dim Country As Integer
+        Dim CountryRow As Integer
         Dim ExistCountry As Boolean
         Dim DataViewAll As DataView = New DataView(ContestsDataSet.MainEntries)
-        Country = 0
+        CountryRow = 0
         Dim CountriesRow, CountriesColumn, TotalJ As Integer
         Dim TotalR As Integer = 0
         TotalJ = 0
@@ -87,8 +87,8 @@ Partial Public Class MainWindow
         Scoresheet.ScoresheetDataGrid.Columns(Scoresheet.ScoresheetDataGrid.ColumnCount - 1).Name = "Total"
         Dim ReadTextFile As Microsoft.VisualBasic.FileIO.TextFieldParser = _
           New Microsoft.VisualBasic.FileIO.TextFieldParser(CStr(RealDirectoryPath() & "Contests\Scoresheets\" & EntryButtonsPointsR.Tag & ".txt"))
-        Dim CurrentRow1 As String()
-        Dim CurrentField1 As String
+        Dim CurrentRow As String()
+        Dim CurrentField As String
         Try
             ReadTextFile.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             ReadTextFile.SetDelimiters(",")
@@ -96,18 +96,18 @@ Partial Public Class MainWindow
             CountriesColumn = 0
             While Not ReadTextFile.EndOfData
                 Try
-                    CurrentRow1 = ReadTextFile.ReadFields()
-                    For Each CurrentField1 In CurrentRow1
+                    CurrentRow = ReadTextFile.ReadFields()
+                    For Each CurrentField In CurrentRow
                         ' Item takes the column first and then the row. Each line of the file
                         ' becomes a grid row and each field fills the next column, so a line must
                         ' not hold more fields than the grid has columns.
-                        If CurrentField1 <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField1
+                        If CurrentField <> "" Then Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = CurrentField
                         ' Any field equal to the chosen country, ignoring case, marks this line as
                         ' its row, and later matches override earlier ones. If the name never
-                        ' appears, Country stays 0 and the first row is shown.
-                        If UCase(CurrentField1) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
+                        ' appears, CountryRow stays 0 and the first row is shown.
+                        If UCase(CurrentField) = UCase(EntryButtonsPointsG.Tag) Then CountryRow = CountriesColumn
                         CountriesRow = CountriesRow + 1
-                    Next CurrentField1
+                    Next CurrentField
                     CountriesRow = 0
                     CountriesColumn = CountriesColumn + 1
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
@@ -120,27 +120,27 @@ Partial Public Class MainWindow
             If Not ReadTextFile Is Nothing Then ReadTextFile.Dispose()
         End Try
         If Dir(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif") <> "" Then
-            Dim FileStreamGStream As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read)
-            Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamGStream))
-            FileStreamGStream.Dispose()
+            Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & EntryButtonsPointsG.Tag & ".gif", FileMode.Open, FileAccess.Read)
+            Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+            ImageStream.Dispose()
             PointsTable.PictureBox1.Image = FlagImage
         End If
         'Televoting points
         CountriesColumn = 0
         TotalR = 0
         ' Columns 0 and the last one hold the names and the total, so only the voter columns are
-        ' read. CountriesRow is a column index here and Country is the row.
+        ' read. CountriesRow is a column index here and CountryRow is the row.
         For CountriesRow = 1 To Scoresheet.ScoresheetDataGrid.ColumnCount - 2
-            If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
+            If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value) <> 0 Then
                 If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
-                    Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                    FileStreamStream.Dispose()
+                    Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                    ImageStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 Else
-                    Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                    Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                    FileStreamStream.Dispose()
+                    Dim ImageStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
+                    Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                    ImageStream.Dispose()
                     PointsTable.FlagsImages.Images.Add(FlagImage)
                 End If
                 ' CountriesColumn counts added items, which always matches the index of the image
@@ -148,8 +148,8 @@ Partial Public Class MainWindow
                 PointsTable.PointsList.Items.Add(Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name, CountriesColumn)
                 ' Pads to three characters, so 8 becomes "  8" and 12 becomes " 12", keeping point
                 ' values of up to three digits the same width.
-                PointsTable.PointsList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)), 3))
-                TotalR += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)
+                PointsTable.PointsList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)), 3))
+                TotalR += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)
                 CountriesColumn += 1
             End If
         Next CountriesRow
@@ -170,9 +170,9 @@ Partial Public Class MainWindow
                         For Each CurrentFieldJ In CurrentRowJ
                             ' The jury file is written over the same cells, an empty field as no
                             ' points, and any cell it does not reach keeps its televoting value.
-                            ' Country is found again from this file.
+                            ' CountryRow is found again from this file.
                             Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountriesColumn).Value = If(CurrentFieldJ = "", Nothing, CurrentFieldJ)
-                            If UCase(CurrentFieldJ) = UCase(EntryButtonsPointsG.Tag) Then Country = CountriesColumn
+                            If UCase(CurrentFieldJ) = UCase(EntryButtonsPointsG.Tag) Then CountryRow = CountriesColumn
                             CountriesRow = CountriesRow + 1
                         Next CurrentFieldJ
                         CountriesRow = 0
@@ -189,21 +189,21 @@ Partial Public Class MainWindow
             TotalJ = 0
             For CountriesRow = 1 To Scoresheet.ScoresheetDataGrid.ColumnCount - 2
                 ' Same voter columns as for televoting, now read from the jury figures.
-                If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value) <> 0 Then
+                If CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value) <> 0 Then
                     If Dir(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif") <> "" Then
-                        Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                        FileStreamStream.Dispose()
+                        Dim ImageStream As New FileStream(RealDirectoryPath() & "Flags\S\" & Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name & ".gif", FileMode.Open, FileAccess.Read)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                        ImageStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     Else
-                        Dim FileStreamStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
-                        Dim FlagImage As Image = New Bitmap(Image.FromStream(FileStreamStream))
-                        FileStreamStream.Dispose()
+                        Dim ImageStream As New FileStream(RealDirectoryPath() & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
+                        Dim FlagImage As Image = New Bitmap(Image.FromStream(ImageStream))
+                        ImageStream.Dispose()
                         PointsTable.FlagsJImages.Images.Add(FlagImage)
                     End If
                     PointsTable.PointsJList.Items.Add(Scoresheet.ScoresheetDataGrid.Columns(CountriesRow).Name, CountriesColumn)
-                    PointsTable.PointsJList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)), 3))
-                    TotalJ += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, Country).Value)
+                    PointsTable.PointsJList.Items.Item(CountriesColumn).SubItems.Add(RSet(CStr(CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)), 3))
+                    TotalJ += CInt(Scoresheet.ScoresheetDataGrid.Item(CountriesRow, CountryRow).Value)
                     CountriesColumn += 1
                 End If
             Next CountriesRow
