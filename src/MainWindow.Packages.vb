@@ -28,10 +28,9 @@ Partial Public Class MainWindow
         Dim CheckDoubleArtists As New DataView(ContestsDataSet.Artists)
         Dim CheckCountry As New DataView(ContestsDataSet.Countries)
         Dim DateValue As Date
-        Dim ToUpdateCount As Integer = 1
 
         'Backup database just in case
-        BackupOperations(ToUpdateCount, RealDirectoryPath() & "LanveLin.mdb", RealDirectoryPath() & "Backups\Autobackup database " & DatePart(DateInterval.Day, Date.Now) & "-" & DatePart(DateInterval.Month, Date.Now) & "-" & DatePart(DateInterval.Year, Date.Now) & ".esb", True)
+        BackupOperations(1, RealDirectoryPath() & "LanveLin.mdb", RealDirectoryPath() & "Backups\Autobackup database " & DatePart(DateInterval.Day, Date.Now) & "-" & DatePart(DateInterval.Month, Date.Now) & "-" & DatePart(DateInterval.Year, Date.Now) & ".esb", True)
 
         'Waiting notice
         WaitProcedure(TranslateLine("TextUpdatePackage") & "...", True)
