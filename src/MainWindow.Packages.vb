@@ -569,9 +569,7 @@ Partial Public Class MainWindow
     ''' does nothing.
     ''' </summary>
     Public Sub DisplayScrolledLyrics(ByVal whatyear As String, ByVal whatcountry As String)
-        Dim lyricstosong As Boolean = ShowLyricsWin
-
-        If lyricstosong And My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Countries\" & whatcountry & "\" & whatyear & ".txt") Then
+        If ShowLyricsWin And My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Countries\" & whatcountry & "\" & whatyear & ".txt") Then
             LyricsDisplay.ReadLyrics(whatyear, whatcountry)
             LyricsDisplay.Text = TranslateLine("TextLyrics") & " " & whatcountry & " (" & whatyear & ")"
             LyricsDisplay.Show()
