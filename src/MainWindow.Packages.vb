@@ -544,19 +544,19 @@ Partial Public Class MainWindow
         ' The Tag holds the country before "@" and the year after it. For example, "Sweden@2015"
         ' shows the lyrics for Sweden, 2015. A Tag without "@" has no second part, and the call
         ' below fails.
-        Dim TitleAuthor() As String = Split(EntryMenuMusic.Tag, "@")
+        Dim CountryAndYear() As String = Split(EntryMenuMusic.Tag, "@")
 
         ' A URL is handed to the system's default handler. Otherwise the Tag is treated as a local
         ' file path. Either way, the lyrics window opens after the start.
         If IsURL(e.ClickedItem.Tag) Then
             Me.Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
-            DisplayScrolledLyrics(TitleAuthor(1), TitleAuthor(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Me.Cursor = Cursors.Default
         ElseIf My.Computer.FileSystem.FileExists(e.ClickedItem.Tag) Then
             Me.Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
-            DisplayScrolledLyrics(TitleAuthor(1), TitleAuthor(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Me.Cursor = Cursors.Default
         Else
             MsgBox(TranslateLine("TextFileNotFound") & vbNewLine & e.ClickedItem.Tag, MsgBoxStyle.Critical, "File not found")
