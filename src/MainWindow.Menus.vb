@@ -24,7 +24,7 @@ Partial Public Class MainWindow
 
     Private Sub EntryMenuVideo_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles EntryMenuVideo.DropDownItemClicked
         Dim SplitText As String()
-        ' EntryMenuVideo.Tag must hold at least "title@artist", because SplitText(1) is read on
+        ' EntryMenuVideo.Tag must hold at least "country@year", because SplitText(1) is read on
         ' both branches.
         SplitText = Split(EntryMenuVideo.Tag, "@")
 
