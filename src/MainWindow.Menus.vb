@@ -294,7 +294,7 @@ Partial Public Class MainWindow
 
 
     Private Sub ContestsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContestsContextMenuStrip.Opening
-        Dim ContestYearText As Integer = 0
+        Dim ContestYear As Integer = 0
 
         If ContestsListView.SelectedItems.Count = 0 Then
             EditToolStripMenuItem.Enabled = False
@@ -306,7 +306,7 @@ Partial Public Class MainWindow
             ContestMusicToolStripMenuItem.Enabled = False
             ContestVideosToolStripMenuItem.Enabled = False
         Else
-            ContestYearText = Val(ContestsListView.SelectedItems(0).Text)
+            ContestYear = Val(ContestsListView.SelectedItems(0).Text)
 
             EditToolStripMenuItem.Enabled = True
             EditMultimediaToolStripMenuItem.Enabled = True
@@ -321,7 +321,7 @@ Partial Public Class MainWindow
             ' The blanket enables above are then narrowed per media type by what the Multimedia
             ' table holds for the contest year.
             Dim DV As New DataView(ContestsDataSet.Multimedia)
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Picture'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Picture'"
 
             If DV.Count > 0 Then
                 ContestPicsToolStripMenuItem.Enabled = True
@@ -329,7 +329,7 @@ Partial Public Class MainWindow
                 ContestPicsToolStripMenuItem.Enabled = False
             End If
 
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Music'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Music'"
             If DV.Count > 0 Then        'Εvτοπίστηκε υλικό τύπου Μουσική
                 ContestMusicToolStripMenuItem.Enabled = True
                 ' Cleared on every opening so items from a previously selected year do not
@@ -357,10 +357,10 @@ Partial Public Class MainWindow
                 ContestMusicToolStripMenuItem.Enabled = False
             End If
 
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Video'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Video'"
             If DV.Count > 0 Then        'Βρέθηκε εμφανιζόμενο υλικό τύπου Βίντεο
                 ContestVideosToolStripMenuItem.Enabled = True
-                ContestVideosToolStripMenuItem.Tag = ContestYearText
+                ContestVideosToolStripMenuItem.Tag = ContestYear
                 ContestVideosToolStripMenuItem.DropDownItems.Clear()
                 For i = 0 To DV.Count - 1
                     If Not IsDBNull(DV.Item(i)(6)) Then
