@@ -164,7 +164,6 @@ Partial Public Class MainWindow
 
         Dim TextSeconds As String
         Dim DaysX, HoursX, MinutesX As Short
-        Dim tmpText As String
 
         Seconds = Fix(Seconds)
         If Seconds >= 86400 Then DaysX = Fix(Seconds / 86400) Else DaysX = 0
@@ -174,18 +173,15 @@ Partial Public Class MainWindow
 
         TextSeconds = Seconds
         If MinutesX > 0 Or HoursX > 0 Then
-            tmpText = MinutesX & ":"
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = MinutesX & ":" & TextSeconds
         End If
         If HoursX > 0 Then
-            tmpText = HoursX & ":"
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = HoursX & ":" & TextSeconds
         End If
         If DaysX > 0 Then
             ' A ToolStripLabel treats a single "&" as a mnemonic marker, so "&&" is needed to
             ' display one ampersand.
-            tmpText = DaysX & " " & NextContestDays & " && "
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = DaysX & " " & NextContestDays & " && " & TextSeconds
         End If
 
         Return TextSeconds
