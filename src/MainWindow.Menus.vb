@@ -200,7 +200,6 @@ Partial Public Class MainWindow
         Dim Result As String = InputBox("Γράψε το έτος του διαγωνισμού που θέλεις να γίνει πακέτο.", "Έτος", Date.Now.Year)
         If Result = "" Then Exit Sub
 
-        Dim U As UnicodeEncoding
         Dim xmlWriter As XmlTextWriter
         Dim EntriesFound As Integer = 0
 
@@ -211,10 +210,9 @@ Partial Public Class MainWindow
 
         If DV.Count > 0 Then
             Cursor = Cursors.WaitCursor
-            U = New UnicodeEncoding()
             ' UnicodeEncoding makes the file UTF-16, and WriteStartDocument declares that
             ' encoding.
-            xmlWriter = New XmlTextWriter(RealDirectoryPath() & Result & ".esx", U)
+            xmlWriter = New XmlTextWriter(RealDirectoryPath() & Result & ".esx", New UnicodeEncoding())
             xmlWriter.Formatting = Formatting.Indented
             xmlWriter.Indentation = 3
 
