@@ -25,21 +25,21 @@ Public Class UpdatePackagesList
         If Date.Now.Year < 2013 Then
             Exit Sub
         End If
-        Dim ExistOnPackage As Boolean
+        Dim InDatabase As Boolean
         ES.NoInternet = False
         For YearByYear As Integer = 2012 To Date.Now.Year
             If ES.NoInternet Then
                 Exit For
             End If
-            ExistOnPackage = False
+            InDatabase = False
             tempview.RowFilter = "Year = '" & YearByYear & "'"
             If tempview.Count > 0 Then
 
-                ExistOnPackage = True
+                InDatabase = True
             End If
             Dim Downloadable As Boolean = ES.RemoteFileExists("http://www.songcontestdata.example/downloads/esc" & YearByYear & ".es4")
             If Downloadable Then
-                If ExistOnPackage Then
+                If InDatabase Then
                     PackagesListView.Items.Add(YearByYear.ToString, 0)
                 Else
                     PackagesListView.Items.Add(YearByYear.ToString, 1)
@@ -50,7 +50,7 @@ Public Class UpdatePackagesList
             Else
                 Downloadable = ES.RemoteFileExists("http://www.songcontestdata.example/downloads/esc" & YearByYear & "pre.es4")
                 If Downloadable Then
-                    If ExistOnPackage Then
+                    If InDatabase Then
                         PackagesListView.Items.Add(YearByYear.ToString, 0)
                     Else
                         PackagesListView.Items.Add(YearByYear.ToString, 1)
