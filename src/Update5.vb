@@ -14,9 +14,8 @@ Public Class Update5
             i += 1
         End While
         'Create XML Data
-        Dim oUnicodeEncoding As New System.Text.UnicodeEncoding
         ' Writes UTF-16 and replaces any existing allentries.xml in that folder.
-        Dim newxmlFile As New System.Xml.XmlTextWriter(ES.ES5DirectoryPath() & "\allentries.xml", oUnicodeEncoding)
+        Dim newxmlFile As New System.Xml.XmlTextWriter(ES.ES5DirectoryPath() & "\allentries.xml", New System.Text.UnicodeEncoding)
         newxmlFile.Formatting = System.Xml.Formatting.Indented
         newxmlFile.Indentation = 3
         newxmlFile.WriteStartDocument()
