@@ -24,60 +24,60 @@ Public Class Update5
 
         'Write Artists
 
-        Dim ir As Integer = 0
-        While ir <= Me.ContestsDataSet.Artists.Rows.Count - 1
+        Dim ArtistIndex As Integer = 0
+        While ArtistIndex <= Me.ContestsDataSet.Artists.Rows.Count - 1
             newxmlFile.WriteStartElement("Name")
-            newxmlFile.WriteAttributeString("ID", Me.ContestsDataSet.Artists.Rows(ir).Item(0).ToString)
-            newxmlFile.WriteAttributeString("Surname", Me.ContestsDataSet.Artists.Rows(ir).Item(1).ToString)
-            newxmlFile.WriteAttributeString("Firstname", Me.ContestsDataSet.Artists.Rows(ir).Item(2).ToString)
+            newxmlFile.WriteAttributeString("ID", Me.ContestsDataSet.Artists.Rows(ArtistIndex).Item(0).ToString)
+            newxmlFile.WriteAttributeString("Surname", Me.ContestsDataSet.Artists.Rows(ArtistIndex).Item(1).ToString)
+            newxmlFile.WriteAttributeString("Firstname", Me.ContestsDataSet.Artists.Rows(ArtistIndex).Item(2).ToString)
             newxmlFile.WriteEndElement()
-            ir += 1
+            ArtistIndex += 1
         End While
 
         'Write Countries
 
-        Dim ic As Integer = 0
-        While ic <= Me.ContestsDataSet.Countries.Rows.Count - 1
+        Dim CountryIndex As Integer = 0
+        While CountryIndex <= Me.ContestsDataSet.Countries.Rows.Count - 1
             newxmlFile.WriteStartElement("Country")
-            newxmlFile.WriteAttributeString("Name", Me.ContestsDataSet.Countries.Rows(ic).Item(0).ToString)
+            newxmlFile.WriteAttributeString("Name", Me.ContestsDataSet.Countries.Rows(CountryIndex).Item(0).ToString)
             newxmlFile.WriteEndElement()
-            ic += 1
+            CountryIndex += 1
         End While
 
         'Write Contests
 
-        Dim ic2 As Integer = 0
-        While ic2 <= Me.ContestsDataSet.Contests.Rows.Count - 1
+        Dim ContestIndex As Integer = 0
+        While ContestIndex <= Me.ContestsDataSet.Contests.Rows.Count - 1
             newxmlFile.WriteStartElement("Contest")
-            newxmlFile.WriteAttributeString("Year", Me.ContestsDataSet.Contests.Rows(ic2).Item(0).ToString)
-            newxmlFile.WriteAttributeString("City", Me.ContestsDataSet.Contests.Rows(ic2).Item(1).ToString)
-            If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ic2).Item(2)) Then
+            newxmlFile.WriteAttributeString("Year", Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(0).ToString)
+            newxmlFile.WriteAttributeString("City", Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(1).ToString)
+            If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(2)) Then
                 ' Dates are written with a slash in any culture, so 19 May 2009 gives 05/19/2009.
-                newxmlFile.WriteAttributeString("SemifinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(2)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+                newxmlFile.WriteAttributeString("SemifinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(2)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
             Else
                 ' The attribute is always written, and is empty when the date is null, so every
                 ' Contest element has the same attributes.
                 newxmlFile.WriteAttributeString("SemifinalDate", "")
             End If
-            If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ic2).Item(3)) Then
-                newxmlFile.WriteAttributeString("FinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ic2).Item(3)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+            If Not IsDBNull(Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(3)) Then
+                newxmlFile.WriteAttributeString("FinalDate", CDate(Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(3)).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
             Else
                 newxmlFile.WriteAttributeString("FinalDate", "")
             End If
-            newxmlFile.WriteAttributeString("Venue", Me.ContestsDataSet.Contests.Rows(ic2).Item(4).ToString)
-            newxmlFile.WriteAttributeString("Presenters", Me.ContestsDataSet.Contests.Rows(ic2).Item(5).ToString)
-            newxmlFile.WriteAttributeString("FinalAct", Me.ContestsDataSet.Contests.Rows(ic2).Item(6).ToString)
+            newxmlFile.WriteAttributeString("Venue", Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(4).ToString)
+            newxmlFile.WriteAttributeString("Presenters", Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(5).ToString)
+            newxmlFile.WriteAttributeString("FinalAct", Me.ContestsDataSet.Contests.Rows(ContestIndex).Item(6).ToString)
             newxmlFile.WriteEndElement()
-            ic2 += 1
+            ContestIndex += 1
         End While
         ' Only MainEntries is loaded here. Artists, Countries and Contests are written from
         ' whatever rows the DataSet already holds, and an empty table writes no elements.
         ' ClearBeforeFill is set, so a second click reloads the entries rather than appending
         ' them.
         Me.MainEntriesTableAdapter.Fill(Me.ContestsDataSet.MainEntries)
-        Dim ic1 As Integer = 0
-        While ic1 <= Me.ContestsDataSet.MainEntries.Count - 1
-            oMainEntriesRow = Me.ContestsDataSet.MainEntries.Item(ic1)
+        Dim EntryIndex As Integer = 0
+        While EntryIndex <= Me.ContestsDataSet.MainEntries.Count - 1
+            oMainEntriesRow = Me.ContestsDataSet.MainEntries.Item(EntryIndex)
             newxmlFile.WriteStartElement("Entry")
             ' Reading a typed column that holds DBNull throws, which is why the nullable columns
             ' below are tested with their Is...Null methods first. These six are read without a
@@ -127,7 +127,7 @@ Public Class Update5
                 newxmlFile.WriteAttributeString("Points", "")
             End If
             newxmlFile.WriteEndElement()
-            ic1 += 1
+            EntryIndex += 1
         End While
         newxmlFile.WriteEndElement()
         newxmlFile.Close()
