@@ -2,15 +2,15 @@ Public Class Update5
 
     Private Sub MainEntriesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MainEntriesButton.Click
         Dim i As Integer = 0
-        Dim oPersonsList As ES.PersonsList
+        Dim Artist As ES.PersonsList
         While i <= Me.ContestsDataSet.Artists.Rows.Count - 1
-            oPersonsList = New ES.PersonsList
-            oPersonsList.Surname = Me.ContestsDataSet.Artists.Rows(i).Item(1).ToString
-            oPersonsList.FirstName = Me.ContestsDataSet.Artists.Rows(i).Item(2).ToString
+            Artist = New ES.PersonsList
+            Artist.Surname = Me.ContestsDataSet.Artists.Rows(i).Item(1).ToString
+            Artist.FirstName = Me.ContestsDataSet.Artists.Rows(i).Item(2).ToString
             ' CInt throws if the ID text is not numeric, which stops the export before the file is
             ' created.
-            oPersonsList.ID = CInt(Me.ContestsDataSet.Artists.Rows(i).Item(0).ToString)
-            ES.Persons.Add(oPersonsList)
+            Artist.ID = CInt(Me.ContestsDataSet.Artists.Rows(i).Item(0).ToString)
+            ES.Persons.Add(Artist)
             i += 1
         End While
         'Create XML Data
