@@ -24,7 +24,7 @@ Partial Public Class MainWindow
 
     Private Sub EntryMenuVideo_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles EntryMenuVideo.DropDownItemClicked
         Dim SplitText As String()
-        ' EntryMenuVideo.Tag must hold at least "title@artist", because SplitText(1) is read on
+        ' EntryMenuVideo.Tag must hold at least "country@year", because SplitText(1) is read on
         ' both branches.
         SplitText = Split(EntryMenuVideo.Tag, "@")
 
@@ -164,7 +164,6 @@ Partial Public Class MainWindow
 
         Dim TextSeconds As String
         Dim DaysX, HoursX, MinutesX As Short
-        Dim tmpText As String
 
         Seconds = Fix(Seconds)
         If Seconds >= 86400 Then DaysX = Fix(Seconds / 86400) Else DaysX = 0
@@ -174,18 +173,15 @@ Partial Public Class MainWindow
 
         TextSeconds = Seconds
         If MinutesX > 0 Or HoursX > 0 Then
-            tmpText = MinutesX & ":"
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = MinutesX & ":" & TextSeconds
         End If
         If HoursX > 0 Then
-            tmpText = HoursX & ":"
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = HoursX & ":" & TextSeconds
         End If
         If DaysX > 0 Then
             ' A ToolStripLabel treats a single "&" as a mnemonic marker, so "&&" is needed to
             ' display one ampersand.
-            tmpText = DaysX & " " & NextContestDays & " && "
-            TextSeconds = tmpText & TextSeconds
+            TextSeconds = DaysX & " " & NextContestDays & " && " & TextSeconds
         End If
 
         Return TextSeconds
@@ -204,7 +200,6 @@ Partial Public Class MainWindow
         Dim Result As String = InputBox("Γράψε το έτος του διαγωνισμού που θέλεις να γίνει πακέτο.", "Έτος", Date.Now.Year)
         If Result = "" Then Exit Sub
 
-        Dim U As UnicodeEncoding
         Dim xmlWriter As XmlTextWriter
         Dim EntriesFound As Integer = 0
 
@@ -215,10 +210,9 @@ Partial Public Class MainWindow
 
         If DV.Count > 0 Then
             Cursor = Cursors.WaitCursor
-            U = New UnicodeEncoding()
             ' UnicodeEncoding makes the file UTF-16, and WriteStartDocument declares that
             ' encoding.
-            xmlWriter = New XmlTextWriter(RealDirectoryPath() & Result & ".esx", U)
+            xmlWriter = New XmlTextWriter(RealDirectoryPath() & Result & ".esx", New UnicodeEncoding())
             xmlWriter.Formatting = Formatting.Indented
             xmlWriter.Indentation = 3
 
@@ -294,7 +288,7 @@ Partial Public Class MainWindow
 
 
     Private Sub ContestsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContestsContextMenuStrip.Opening
-        Dim ContestYearText As Integer = 0
+        Dim ContestYear As Integer = 0
 
         If ContestsListView.SelectedItems.Count = 0 Then
             EditToolStripMenuItem.Enabled = False
@@ -306,7 +300,7 @@ Partial Public Class MainWindow
             ContestMusicToolStripMenuItem.Enabled = False
             ContestVideosToolStripMenuItem.Enabled = False
         Else
-            ContestYearText = Val(ContestsListView.SelectedItems(0).Text)
+            ContestYear = Val(ContestsListView.SelectedItems(0).Text)
 
             EditToolStripMenuItem.Enabled = True
             EditMultimediaToolStripMenuItem.Enabled = True
@@ -321,7 +315,7 @@ Partial Public Class MainWindow
             ' The blanket enables above are then narrowed per media type by what the Multimedia
             ' table holds for the contest year.
             Dim DV As New DataView(ContestsDataSet.Multimedia)
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Picture'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Picture'"
 
             If DV.Count > 0 Then
                 ContestPicsToolStripMenuItem.Enabled = True
@@ -329,7 +323,7 @@ Partial Public Class MainWindow
                 ContestPicsToolStripMenuItem.Enabled = False
             End If
 
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Music'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Music'"
             If DV.Count > 0 Then        'Εvτοπίστηκε υλικό τύπου Μουσική
                 ContestMusicToolStripMenuItem.Enabled = True
                 ' Cleared on every opening so items from a previously selected year do not
@@ -357,10 +351,10 @@ Partial Public Class MainWindow
                 ContestMusicToolStripMenuItem.Enabled = False
             End If
 
-            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYearText & "' and Type = 'Video'"
+            DV.RowFilter = "Country = 'Contest' and ContestYear = '" & ContestYear & "' and Type = 'Video'"
             If DV.Count > 0 Then        'Βρέθηκε εμφανιζόμενο υλικό τύπου Βίντεο
                 ContestVideosToolStripMenuItem.Enabled = True
-                ContestVideosToolStripMenuItem.Tag = ContestYearText
+                ContestVideosToolStripMenuItem.Tag = ContestYear
                 ContestVideosToolStripMenuItem.DropDownItems.Clear()
                 For i = 0 To DV.Count - 1
                     If Not IsDBNull(DV.Item(i)(6)) Then

@@ -28,10 +28,9 @@ Partial Public Class MainWindow
         Dim CheckDoubleArtists As New DataView(ContestsDataSet.Artists)
         Dim CheckCountry As New DataView(ContestsDataSet.Countries)
         Dim DateValue As Date
-        Dim ToUpdateCount As Integer = 1
 
         'Backup database just in case
-        BackupOperations(ToUpdateCount, RealDirectoryPath() & "LanveLin.mdb", RealDirectoryPath() & "Backups\Autobackup database " & DatePart(DateInterval.Day, Date.Now) & "-" & DatePart(DateInterval.Month, Date.Now) & "-" & DatePart(DateInterval.Year, Date.Now) & ".esb", True)
+        BackupOperations(1, RealDirectoryPath() & "LanveLin.mdb", RealDirectoryPath() & "Backups\Autobackup database " & DatePart(DateInterval.Day, Date.Now) & "-" & DatePart(DateInterval.Month, Date.Now) & "-" & DatePart(DateInterval.Year, Date.Now) & ".esb", True)
 
         'Waiting notice
         WaitProcedure(TranslateLine("TextUpdatePackage") & "...", True)
@@ -545,19 +544,19 @@ Partial Public Class MainWindow
         ' The Tag holds the country before "@" and the year after it. For example, "Sweden@2015"
         ' shows the lyrics for Sweden, 2015. A Tag without "@" has no second part, and the call
         ' below fails.
-        Dim TitleAuthor() As String = Split(EntryMenuMusic.Tag, "@")
+        Dim CountryAndYear() As String = Split(EntryMenuMusic.Tag, "@")
 
         ' A URL is handed to the system's default handler. Otherwise the Tag is treated as a local
         ' file path. Either way, the lyrics window opens after the start.
         If IsURL(e.ClickedItem.Tag) Then
             Me.Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
-            DisplayScrolledLyrics(TitleAuthor(1), TitleAuthor(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Me.Cursor = Cursors.Default
         ElseIf My.Computer.FileSystem.FileExists(e.ClickedItem.Tag) Then
             Me.Cursor = Cursors.WaitCursor
             Process.Start(e.ClickedItem.Tag)
-            DisplayScrolledLyrics(TitleAuthor(1), TitleAuthor(0))
+            DisplayScrolledLyrics(CountryAndYear(1), CountryAndYear(0))
             Me.Cursor = Cursors.Default
         Else
             MsgBox(TranslateLine("TextFileNotFound") & vbNewLine & e.ClickedItem.Tag, MsgBoxStyle.Critical, "File not found")
@@ -570,9 +569,7 @@ Partial Public Class MainWindow
     ''' does nothing.
     ''' </summary>
     Public Sub DisplayScrolledLyrics(ByVal whatyear As String, ByVal whatcountry As String)
-        Dim lyricstosong As Boolean = ShowLyricsWin
-
-        If lyricstosong And My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Countries\" & whatcountry & "\" & whatyear & ".txt") Then
+        If ShowLyricsWin And My.Computer.FileSystem.FileExists(RealDirectoryPath() & "Countries\" & whatcountry & "\" & whatyear & ".txt") Then
             LyricsDisplay.ReadLyrics(whatyear, whatcountry)
             LyricsDisplay.Text = TranslateLine("TextLyrics") & " " & whatcountry & " (" & whatyear & ")"
             LyricsDisplay.Show()
