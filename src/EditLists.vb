@@ -214,10 +214,10 @@ Public Class EditLists
 
 #Region "print"
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
-        PrintBIll()
+        PrintList()
     End Sub
 
-    Sub PrintBIll()
+    Sub PrintList()
         Dim counter As Integer = ListViewType.Items.Count
         Dim pagewidth As Integer
         With PrintDocument1.DefaultPageSettings
