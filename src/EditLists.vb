@@ -218,11 +218,8 @@ Public Class EditLists
     End Sub
 
     Sub PrintList()
-        Dim counter As Integer = ListViewType.Items.Count
         Dim pagewidth As Integer
         With PrintDocument1.DefaultPageSettings
-            Dim height As Double = counter * 20 + 350
-
             .Margins.Top = 15
             .Margins.Bottom = 20
         End With
@@ -380,7 +377,6 @@ Public Class EditLists
     ''' and those artists are then deleted.
     ''' </summary>
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        Dim counter As Integer = 0
         Dim artistrow As ContestsDataSet.ArtistsRow
         If Not ListViewType.SelectedItems.Count < 2 Then
             If MsgBox(MainWindow.TranslateLine("TextEntriesReplaced") & " " & _
