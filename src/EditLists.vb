@@ -263,10 +263,10 @@ Public Class EditLists
         Dim namelines As Integer
 
         Dim linecount As Integer = 0
-        Dim linecounter As Single = 0
+        Dim linesperpage As Single = 0
         ' Rows that fit on a page: for example, a 1065-high margin area with header heights 26 and
         ' 19 and a row height of 16 gives (1065 - 26 - 19 - 70) / (16 + 5), about 45 rows.
-        linecounter = ((e.MarginBounds.Height) - headfont.GetHeight(e.Graphics) - titlefont.GetHeight(e.Graphics) - ((70))) / (tableFont.GetHeight(e.Graphics) + 5)
+        linesperpage = ((e.MarginBounds.Height) - headfont.GetHeight(e.Graphics) - titlefont.GetHeight(e.Graphics) - ((70))) / (tableFont.GetHeight(e.Graphics) + 5)
         Y = PrintDocument1.DefaultPageSettings.Margins.Top
 
         'е.графикс, искать где находится узкая часть, рисовать с помощью дрейстринг этой строки в узком  месте, запоминать количество строк, для которых хватило, в следующий передавать номер итема до которого допечатали
@@ -295,7 +295,7 @@ Public Class EditLists
 
         Y += 30
         'печатаем таблицу
-        Do While linecount < linecounter
+        Do While linecount < linesperpage
             If itm < ListViewType.Items.Count Then
                 e.Graphics.DrawString(CStr(itm + 1), tableFont, Brushes.Black, X1, Y)
                 line = ListViewType.Items(itm).Text
