@@ -212,12 +212,12 @@ Public Class EditOnlyNames
             Next_Button.Visible = False
 
             IDText.Text = CStr(IDNo)
-            ' The ID must exist in Artists, because compRow is used without a Nothing check; only
+            ' The ID must exist in Artists, because artistRow is used without a Nothing check; only
             ' the first name may be null.
-            Dim compRow As ContestsDataSet.ArtistsRow = MainWindow.ContestsDataSet.Artists.FindByID(IDNo)
-            LastNameText.Text = compRow.Last_Name
-            If Not compRow.IsFirst_NameNull() Then
-                FirstNameText.Text = compRow.First_Name
+            Dim artistRow As ContestsDataSet.ArtistsRow = MainWindow.ContestsDataSet.Artists.FindByID(IDNo)
+            LastNameText.Text = artistRow.Last_Name
+            If Not artistRow.IsFirst_NameNull() Then
+                FirstNameText.Text = artistRow.First_Name
             End If
         End If
         OnlyNamesPanel.Top = 0
