@@ -214,15 +214,12 @@ Public Class EditLists
 
 #Region "print"
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
-        PrintBIll()
+        PrintList()
     End Sub
 
-    Sub PrintBIll()
-        Dim counter As Integer = ListViewType.Items.Count
+    Sub PrintList()
         Dim pagewidth As Integer
         With PrintDocument1.DefaultPageSettings
-            Dim height As Double = counter * 20 + 350
-
             .Margins.Top = 15
             .Margins.Bottom = 20
         End With
@@ -266,10 +263,10 @@ Public Class EditLists
         Dim namelines As Integer
 
         Dim linecount As Integer = 0
-        Dim linecounter As Single = 0
+        Dim linesperpage As Single = 0
         ' Rows that fit on a page: for example, a 1065-high margin area with header heights 26 and
         ' 19 and a row height of 16 gives (1065 - 26 - 19 - 70) / (16 + 5), about 45 rows.
-        linecounter = ((e.MarginBounds.Height) - headfont.GetHeight(e.Graphics) - titlefont.GetHeight(e.Graphics) - ((70))) / (tableFont.GetHeight(e.Graphics) + 5)
+        linesperpage = ((e.MarginBounds.Height) - headfont.GetHeight(e.Graphics) - titlefont.GetHeight(e.Graphics) - ((70))) / (tableFont.GetHeight(e.Graphics) + 5)
         Y = PrintDocument1.DefaultPageSettings.Margins.Top
 
         'е.графикс, искать где находится узкая часть, рисовать с помощью дрейстринг этой строки в узком  месте, запоминать количество строк, для которых хватило, в следующий передавать номер итема до которого допечатали
@@ -298,7 +295,7 @@ Public Class EditLists
 
         Y += 30
         'печатаем таблицу
-        Do While linecount < linecounter
+        Do While linecount < linesperpage
             If itm < ListViewType.Items.Count Then
                 e.Graphics.DrawString(CStr(itm + 1), tableFont, Brushes.Black, X1, Y)
                 line = ListViewType.Items(itm).Text
@@ -380,7 +377,6 @@ Public Class EditLists
     ''' and those artists are then deleted.
     ''' </summary>
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        Dim counter As Integer = 0
         Dim artistrow As ContestsDataSet.ArtistsRow
         If Not ListViewType.SelectedItems.Count < 2 Then
             If MsgBox(MainWindow.TranslateLine("TextEntriesReplaced") & " " & _
