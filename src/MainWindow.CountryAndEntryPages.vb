@@ -158,8 +158,8 @@ Partial Public Class MainWindow
         EntryButtonsSound.Enabled = EntryButtonsSound.DropDownItems.Count > 0
         EntryButtonsVideo.Enabled = EntryButtonsVideo.DropDownItems.Count > 0
 
-        SongDetails2 = New ListBox
-        With SongDetails2
+        SongDetails = New ListBox
+        With SongDetails
             .Top = EntryButtons.Top + EntryButtons.Height + 2
             .Left = 0
             .Width = (TabPanel2.SelectedTab.Width - 20) \ 2
@@ -179,10 +179,10 @@ Partial Public Class MainWindow
         End With
 
         With GrpPictures
-            .Top = SongDetails2.Top
-            .Left = SongDetails2.Width
-            .Width = SongDetails2.Width
-            .Height = SongDetails2.Height
+            .Top = SongDetails.Top
+            .Left = SongDetails.Width
+            .Width = SongDetails.Width
+            .Height = SongDetails.Height
             .ForeColor = ES.WhatTitleColor
             .Text = TranslateLine("TextPictures")
         End With
@@ -205,7 +205,7 @@ Partial Public Class MainWindow
             If ES.IsURL(Picture) Then
                 PicturesImageList.Images.Add(CStr(i), ES.ThumbPicture(CStr(MultimediaView(i)("ID"))))
             ElseIf My.Computer.FileSystem.FileExists(Picture) Then
-                CreateScreenThumb2(Picture, i)
+                CreateScreenThumb(Picture, i)
             Else
                 PicturesImageList.Images.Add(CStr(i), My.Resources.nopicfound)
             End If
@@ -221,12 +221,12 @@ Partial Public Class MainWindow
         AddHandler EntryButtonsVideo.DropDownItemClicked, AddressOf EntryVideo_DropDownItemClicked
         AddHandler EntryButtonsPointsR.Click, AddressOf EntryPointsR_Click
         AddHandler EntryButtonsPointsG.Click, AddressOf EntryPointsG_Click
-        AddHandler SongDetails2.MouseMove, AddressOf SongDetails2_MouseMove
+        AddHandler SongDetails.MouseMove, AddressOf SongDetails_MouseMove
         AddHandler PicturesThumbList.DoubleClick, AddressOf PicturesThumbList_DoubleClick
 
         GrpPictures.Controls.Add(PicturesThumbList)
         TabPanel2.SelectedTab.Controls.Add(EntryButtons)
-        TabPanel2.SelectedTab.Controls.Add(SongDetails2)
+        TabPanel2.SelectedTab.Controls.Add(SongDetails)
         TabPanel2.SelectedTab.Controls.Add(GrpPictures)
         StatusStrip.Items(1).Text = ""
         StatusStrip.Items(2).Text = ""

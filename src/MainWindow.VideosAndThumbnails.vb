@@ -5,7 +5,7 @@ Imports System
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
-    Public SongDetails2 As System.Windows.Forms.ListBox
+    Public SongDetails As System.Windows.Forms.ListBox
     Public EntryButtonsVideo As System.Windows.Forms.ToolStripDropDownButton
     Public PicturesImageList As System.Windows.Forms.ImageList
     Public MultimediaButtonsVideo As System.Windows.Forms.ToolStripDropDownButton
@@ -51,7 +51,7 @@ Partial Public Class MainWindow
 	'Parameters:
 	'     Filename: full name of the file
 	'     Imagenumber: number used as the key of the thumbnail in the imagelist
-	Public Sub CreateScreenThumb2(ByVal Filename As String, ByVal Imagenumber As Integer)
+	Public Sub CreateScreenThumb(ByVal Filename As String, ByVal Imagenumber As Integer)
 		Dim Pict As New PictureBox With { _
 			.Height = 160, _
 			.Width = 160, _
@@ -77,19 +77,19 @@ Partial Public Class MainWindow
 		provImage.Dispose()
 		PictureStream.Dispose()
 	End Sub
-    Private Sub SongDetails2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim hovered = SongDetails2.PointToClient(MousePosition)
-        Dim n As Integer = SongDetails2.IndexFromPoint(hovered)
+    Private Sub SongDetails_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Dim hovered = SongDetails.PointToClient(MousePosition)
+        Dim n As Integer = SongDetails.IndexFromPoint(hovered)
         ' IndexFromPoint returns -1 when the pointer is below the last line.
         If n > -1 Then 'inside text area
-            Dim txt = SongDetails2.Items(n).ToString
-            Dim gr = SongDetails2.CreateGraphics
-            Dim strSize As SizeF = gr.MeasureString(txt, SongDetails2.Font)
-            If strSize.Width > SongDetails2.ClientRectangle.Width Then
-                ToolTip.SetToolTip(SongDetails2, txt)
+            Dim txt = SongDetails.Items(n).ToString
+            Dim gr = SongDetails.CreateGraphics
+            Dim strSize As SizeF = gr.MeasureString(txt, SongDetails.Font)
+            If strSize.Width > SongDetails.ClientRectangle.Width Then
+                ToolTip.SetToolTip(SongDetails, txt)
             Else
                 ' Clearing matters, or a short line would keep the tooltip of the last long one.
-                ToolTip.SetToolTip(SongDetails2, "")
+                ToolTip.SetToolTip(SongDetails, "")
             End If
             gr.Dispose()
         End If

@@ -40,7 +40,7 @@ Public Class MainWindowTests
         Main.EntryMenuOpen.PerformClick()
         Assert.Equal(2, Main.TabPanel2.TabCount)
         Assert.StartsWith("E", Main.TabPanel2.SelectedTab.Name)
-        Assert.Contains(Main.SongDetails2.Items.Cast(Of String), Function(l) l.EndsWith("Song B"))
+        Assert.Contains(Main.SongDetails.Items.Cast(Of String), Function(l) l.EndsWith("Song B"))
         ' Open country, from the contest page's list.
         Main.TabPanel2.SelectedIndex = 0
         SelectItem(Main.ListOfEntriesFinal, "Norway", 2)
