@@ -30,8 +30,8 @@ Partial Public Class MainWindow
         Dim LbDetails As New ListBox
         Dim ContestInfo As ContestsDataSet.ContestsRow
 
-        Dim SmallFlags As New ImageList
-        Dim LargeFlags As New ImageList
+        Dim SemifinalFlags As New ImageList
+        Dim FinalFlags As New ImageList
         TableAndMultimediaTab = New TabControl
         Dim GrpSemifinals As New GroupBox
         Dim GrpFinal As New GroupBox
@@ -165,12 +165,12 @@ Partial Public Class MainWindow
 
         End With
 
-        ' SmallFlags serves both semifinal lists and LargeFlags the final list.
-        With SmallFlags
+        ' SemifinalFlags serves both semifinal lists and FinalFlags the final list.
+        With SemifinalFlags
             .ImageSize = New Size(27, 18)
         End With
 
-        With LargeFlags
+        With FinalFlags
             .ImageSize = New Size(27, 18)
         End With
 
@@ -229,7 +229,7 @@ Partial Public Class MainWindow
             .FullRowSelect = True
             .GridLines = True
             .MultiSelect = False
-            .SmallImageList = SmallFlags
+            .SmallImageList = SemifinalFlags
             .ForeColor = ES.WhatListColor
             .BackColor = ES.WhatBackColor
         End With
@@ -251,7 +251,7 @@ Partial Public Class MainWindow
             .FullRowSelect = True
             .GridLines = True
             .MultiSelect = False
-            .SmallImageList = SmallFlags
+            .SmallImageList = SemifinalFlags
             .ForeColor = ES.WhatListColor
             .BackColor = ES.WhatBackColor
         End With
@@ -284,7 +284,7 @@ Partial Public Class MainWindow
             .FullRowSelect = True
             .GridLines = True
             .MultiSelect = False
-            .SmallImageList = LargeFlags
+            .SmallImageList = FinalFlags
             .BackColor = ES.WhatBackColor
             .ForeColor = ES.WhatListColor
         End With
@@ -312,14 +312,14 @@ Partial Public Class MainWindow
                 SemifinalList.BeginUpdate()
 
                 ArtistName = ""
-                ' Exactly one image is added per entry, so SmallFlags.Images.Count - 1 is always
-                ' this row's flag; both semifinal lists share SmallFlags, so indices stay unique
+                ' Exactly one image is added per entry, so SemifinalFlags.Images.Count - 1 is always
+                ' this row's flag; both semifinal lists share SemifinalFlags, so indices stay unique
                 ' across them.
                 If Dir(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif") <> "" Then
                     Dim imagestream As New FileStream(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif", FileMode.Open, FileAccess.Read)
                     Dim img As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream))
                     imagestream.Dispose()
-                    SmallFlags.Images.Add(img)
+                    SemifinalFlags.Images.Add(img)
                 Else
 
                     ' When no flag file exists, Contests\Logos\1957.jpg is added instead so the
@@ -327,12 +327,12 @@ Partial Public Class MainWindow
                     Dim imagestream2 As New FileStream(ES.RealDirectoryPath & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
                     Dim img2 As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream2))
                     imagestream2.Dispose()
-                    SmallFlags.Images.Add(img2)
+                    SemifinalFlags.Images.Add(img2)
 
                 End If
 
 
-                SemifinalList.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SmallFlags.Images.Count - 1)
+                SemifinalList.Items.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(11).ToString, 2), SemifinalFlags.Images.Count - 1)
                 If MainEntriesFiltered(i).Item(13).ToString <> "" Then
                     SemifinalList.Items(SemifinalList.Items.Count - 1).SubItems.Add(ES.FormatLeadingZero(MainEntriesFiltered(i).Item(13).ToString, 2))
                 Else
@@ -392,19 +392,19 @@ Partial Public Class MainWindow
             ArtistName = ""
 
             If Dir(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif") <> "" Then
-                Dim LargeImageStream As New FileStream(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif", FileMode.Open, FileAccess.Read)
-                Dim LargeImage As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(LargeImageStream))
-                LargeImageStream.Dispose()
-                LargeFlags.Images.Add(LargeImage)
+                Dim FlagStream As New FileStream(ES.RealDirectoryPath & "Flags\S\" & MainEntriesFiltered(i).Item(3).ToString & ".gif", FileMode.Open, FileAccess.Read)
+                Dim FlagImage As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(FlagStream))
+                FlagStream.Dispose()
+                FinalFlags.Images.Add(FlagImage)
             Else
 
                 Dim imagestream2 As New FileStream(ES.RealDirectoryPath & "Contests\Logos\1957.jpg", FileMode.Open, FileAccess.Read)
                 Dim img2 As System.Drawing.Image = New Bitmap(Drawing.Image.FromStream(imagestream2))
                 imagestream2.Dispose()
-                LargeFlags.Images.Add(img2)
+                FinalFlags.Images.Add(img2)
             End If
             ' The rank column is the row index plus one after sorting by Points descending, not
-            ' the stored Position, and image index i matches only because LargeFlags gains exactly
+            ' the stored Position, and image index i matches only because FinalFlags gains exactly
             ' one image per row.
             ListOfEntriesFinal.Items.Add(ES.FormatLeadingZero(Str(i + 1), 2), i)
             If MainEntriesFiltered(i).Item(14).ToString <> "" Then
