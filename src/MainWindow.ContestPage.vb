@@ -701,11 +701,11 @@ Partial Public Class MainWindow
             AddHandler ListOfEntriesSemifinal2.ColumnClick, AddressOf ListOfEntriesSemifinal_ColumnClick
             AddHandler ListOfEntriesFinal.ColumnClick, AddressOf ListOfEntriesFinal_ColumnClick
 
-            AddHandler MultimediaButtonsEdit.Click, AddressOf EditEntryToolStripMenuItem_Click
-            AddHandler MultimediaButtonsPics.Click, AddressOf ViewPicturesToolStripMenuItem_Click
+            AddHandler MultimediaButtonsEdit.Click, AddressOf MultimediaButtonsEdit_Click
+            AddHandler MultimediaButtonsPics.Click, AddressOf MultimediaButtonsPics_Click
             AddHandler MultimediaButtonsSound.DropDownItemClicked, AddressOf MultimediaSound_DropDownItemClicked
             AddHandler MultimediaButtonsVideo.DropDownItemClicked, AddressOf MultimediaVideo_DropDownItemClicked
-            AddHandler MultimediaButtonsPrint.Click, AddressOf PrintEntryToolStripMenuItem_Click
+            AddHandler MultimediaButtonsPrint.Click, AddressOf PrintToolStripMenuItem_Click
             AddHandler MultimediaButtonsScoresheet.DropDownItemClicked, AddressOf MultimediaButtonsScoresheet_DropDownItemClicked
 
             AddHandler MultimediaPicturesThumbList.DoubleClick, AddressOf MultimediaPicturesThumbList_DoubleClick
@@ -755,12 +755,12 @@ Partial Public Class MainWindow
             AddHandler ListOfEntriesFinal.MouseUp, AddressOf ListOfEntries_MouseUp
             AddHandler ListOfEntriesFinal.ColumnClick, AddressOf ListOfEntriesFinal_ColumnClick
 
-            ' Years without semifinals wire the _1 variants of the edit and print handlers.
-            AddHandler MultimediaButtonsEdit.Click, AddressOf EditEntryToolStripMenuItem_Click_1
-            AddHandler MultimediaButtonsPics.Click, AddressOf ViewPicturesToolStripMenuItem_Click
+            ' Years without semifinals print the final list alone.
+            AddHandler MultimediaButtonsEdit.Click, AddressOf MultimediaButtonsEdit_Click
+            AddHandler MultimediaButtonsPics.Click, AddressOf MultimediaButtonsPics_Click
             AddHandler MultimediaButtonsSound.DropDownItemClicked, AddressOf MultimediaSound_DropDownItemClicked
             AddHandler MultimediaButtonsVideo.DropDownItemClicked, AddressOf MultimediaVideo_DropDownItemClicked
-            AddHandler MultimediaButtonsPrint.Click, AddressOf PrintEntryToolStripMenuItem_Click_1
+            AddHandler MultimediaButtonsPrint.Click, AddressOf PrintFinalList_Click
 
             AddHandler MultimediaButtonsScoresheet.DropDownItemClicked, AddressOf MultimediaButtonsScoresheet_DropDownItemClicked
             AddHandler MultimediaPicturesThumbList.DoubleClick, AddressOf MultimediaPicturesThumbList_DoubleClick

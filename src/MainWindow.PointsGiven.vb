@@ -241,7 +241,7 @@ Partial Public Class MainWindow
 #Region "Other Forms, Websites, Menu Items"
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteToolStripButton.Click
+    Private Sub SiteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteToolStripButton.Click
         Try
             ' A failure to start the browser shows a message instead of propagating.
             Process.Start("http://www.contestsite.example/Contact-Us.php")
@@ -355,7 +355,7 @@ Partial Public Class MainWindow
         End Try
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, ToolStripAbout.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, ToolStripAbout.Click
         Cursor = Cursors.WaitCursor
         About.ShowDialog()
         Cursor = Cursors.Default

@@ -80,19 +80,15 @@ Partial Public Class MainWindow
 
 #Region "Contest page"
 
-    Private Sub EditEntryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MultimediaButtonsEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
         MultimediaEditEntry_Click()
     End Sub
 
-    Private Sub EditEntryToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As EventArgs)
-        MultimediaEditEntry_Click()
-    End Sub
-
-    Private Sub PrintEntryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
         PrintEntryLists(ListOfEntriesSemifinal, ListOfEntriesSemifinal2, ListOfEntriesFinal)
     End Sub
 
-    Private Sub PrintEntryToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PrintFinalList_Click(ByVal sender As Object, ByVal e As EventArgs)
         PrintEntryLists(ListOfEntriesFinal)
     End Sub
 
@@ -100,7 +96,7 @@ Partial Public Class MainWindow
     ''' The contest's pictures, as the contest menu's Pictures item shows those of the selected
     ''' contest.
     ''' </summary>
-    Private Sub ViewPicturesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MultimediaButtonsPics_Click(ByVal sender As Object, ByVal e As EventArgs)
         ShowPictures(PictureFiles("Contest", CStr(MultimediaButtonsPics.Tag)), TranslateLine("TextPicturesOf") & " " & MultimediaButtonsPics.Tag)
     End Sub
 
